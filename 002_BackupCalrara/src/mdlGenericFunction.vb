@@ -354,9 +354,9 @@ Module mdlGenericFunction
         ' The search ignores case (compare mode 1). The result runs from "Data source" up to and
         ' including the first ";", e.g. "Provider=x;Data Source=C:\db.mdb;" → "Data
         ' Source=C:\db.mdb;".
-        Dim n As Integer = InStr(stringa, "Data source", 1)
+        Dim n As Integer = InStr(stringa, "Data source", CompareMethod.Text)
         EstrapolaPathDB = Mid(stringa, n)
-        n = InStr(EstrapolaPathDB, ";", 1)
+        n = InStr(EstrapolaPathDB, ";", CompareMethod.Text)
         EstrapolaPathDB = Mid(EstrapolaPathDB, 1, n)
     End Function
 
