@@ -116,7 +116,7 @@ Public Class TelleLix
 20:     ' Crea la finestra di cattura all'interno del picture box
         ' &H50000000 is WS_CHILD Or WS_VISIBLE, so the capture window lives inside objPreview. The
         ' 640x480 size is replaced by SetWindowPos below.
-        hHwnd = capture.capCreateCaptureWindowA(CStr(iDevice), &H50000000, 0, 0, 640, 480, objPreview.Handle.ToInt32, 0)
+        hHwnd = capCreateCaptureWindowA(CStr(iDevice), &H50000000, 0, 0, 640, 480, objPreview.Handle.ToInt32, 0)
 
 23:     ' Tenta la connessione al driver di acquisizione
         ' &H40A is WM_CAP_DRIVER_CONNECT. iDevice must be the same index that
