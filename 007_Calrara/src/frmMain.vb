@@ -386,7 +386,7 @@ Partial Friend Class frmMain
         If numControlli < 5 Then Exit Sub
         numControlli = 0
 
-        vRet = checkAndManageLicense()
+        vRet = checkAndManageLicense(True, True)
         ' A return of "-1" from the licence check hides the window, shows the licence request
         ' dialog and then ends the whole process, even if a new licence was entered there.
         If vRet = "-1" Then

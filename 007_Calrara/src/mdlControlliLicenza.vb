@@ -2,6 +2,10 @@ Module mdlControlliLicenza
 
     Public Const IDSOFT As Short = 1
 
+    Public mySwLockI As New MySwLock.MySwLockInterface
+    Public myTrial As MySwLock.SimpleTrial
+    Public myLicense As MySwLock.SimpleLicense
+
     Enum StatoLicenza
         NON_PRESENTE = -2
         NON_VALIDA = -1
