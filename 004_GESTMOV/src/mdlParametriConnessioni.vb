@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports ADODB.OleDb
 Imports System.Convert
 
 

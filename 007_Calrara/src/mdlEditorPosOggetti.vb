@@ -3,15 +3,15 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.IO
 
 Module mdlEditorPosOggetti
-    Private myconnection As OleDb.OleDbConnection
-    Private mycommand As OleDb.OleDbCommand
+    Private myconnection As ADODB.OleDb.OleDbConnection
+    Private mycommand As ADODB.OleDb.OleDbCommand
     Private cForm As Windows.Forms.Form
 
     Private Sub apriConnessione(ByVal strQuery As String)
-        myconnection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=db.mdb")
+        myconnection = New ADODB.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=db.mdb")
         myconnection.Open()
 
-        mycommand = New OleDb.OleDbCommand(strQuery, myconnection)
+        mycommand = New ADODB.OleDb.OleDbCommand(strQuery, myconnection)
         mycommand.ExecuteNonQuery()
     End Sub
 
@@ -47,7 +47,7 @@ Module mdlEditorPosOggetti
 
         Dim myByte() As Byte
 
-        Dim myReader As OleDb.OleDbDataReader = mycommand.ExecuteReader
+        Dim myReader As ADODB.OleDb.OleDbDataReader = mycommand.ExecuteReader
 
         Dim tipo_obj As Type
         Dim my_ctrl As Windows.Forms.Control = Nothing
@@ -186,7 +186,7 @@ Module mdlEditorPosOggetti
 
         Dim myByte(CInt(myStream.Length)) As Byte
         myStream.Read(myByte, 0, CInt(myStream.Length))
-        mycommand.Parameters.Add("@" & nomeParam, OleDb.OleDbType.Binary, CInt(myStream.Length)).Value = myByte
+        mycommand.Parameters.Add("@" & nomeParam, ADODB.OleDb.OleDbType.Binary, CInt(myStream.Length)).Value = myByte
         myStream.Close()
     End Sub
 

@@ -150,7 +150,7 @@ Friend Module Jet
                         row(i) = FromDb(RawValue(r, i + first), res.DeclTypes(i))
                     Next
                     res.Rows.Add(row)
-                    If first = 1 Then res.RowIds.Add(If(r.IsDBNull(0), 0L, r.GetInt64(0)))
+                    res.RowIds.Add(If(first = 0 OrElse r.IsDBNull(0), 0L, r.GetInt64(0)))
                 End While
             End Using
         End Using

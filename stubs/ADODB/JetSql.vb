@@ -37,7 +37,7 @@ Friend Module JetSql
             If m.Success Then top = m.Groups(1).Value : s = s.Remove(m.Index, m.Length)
             ' query.table.column: the column that Jet named "table.column" in a saved query
             s = Regex.Replace(s, "\b([A-Za-z_]\w*)\.([A-Za-z_]\w*)\.([A-Za-z_]\w*)\b", "$1.""$2.$3""")
-            If args IsNot Nothing Then
+            If args IsNot Nothing AndAlso Not sql.Contains("@") Then ' Jet binds unknown bare names to the parameters
                 For Each k In args.Keys
                     s = Regex.Replace(s, "(?<![@\w.""])" & Regex.Escape(k) & "\b(?!"")", "@" & k, RegexOptions.IgnoreCase)
                 Next

@@ -101,6 +101,9 @@ Namespace OleDb
                 Return _r.Rows(_pos)(i)
             End Get
         End Property
+
+        Public Sub Close()
+        End Sub
     End Class
 
     Public Class OleDbDataAdapter
