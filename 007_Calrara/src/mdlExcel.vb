@@ -16,10 +16,10 @@ Module mdlExcel
         'creo oggetto ex
         On Error Resume Next
         oExcel = GetObject(, "Excel.Application")
-        If Err.Number = 429 Then
+        If Err.Number <> 0 Then
             Err.Clear()
             oExcel = CreateObject("Excel.Application")
-            If Err.Number = 429 Then
+            If Err.Number <> 0 Then
                 MsgBox(Err.Number & ": Impossibile esportare il file su Excel." & vbNewLine & _
                        "Microsoft Office Excel non risulta installato", _
                        MsgBoxStyle.Exclamation, "EXCEL NON INSTALLATO")

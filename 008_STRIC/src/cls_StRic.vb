@@ -10,6 +10,12 @@ Public Class cls_StRic
     Sub New(ricevuta As List(Of RigaRicevuta))
         ricToPrint = ricevuta
     End Sub
+    ''' <summary>
+    ''' For exports, and for receipts whose rows the database gives.
+    ''' </summary>
+    Sub New()
+        ricToPrint = Nothing
+    End Sub
 
     ''' <summary>
     ''' Opens the receipt report form with the caller's title, id, print type and selected tab.

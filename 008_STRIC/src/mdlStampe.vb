@@ -67,6 +67,23 @@ Module mdlStampe
         eseguiQuery(strSQL)
     End Sub
 
+    ''' <summary>
+    ''' The rows of the receipt to print, handed in by the main program through cls_StRic.
+    ''' </summary>
+    Public ricToPrint As List(Of RigaRicevuta)
+
+    Public Function getTotaleRicevuta(righe As List(Of RigaRicevuta)) As Double
+        Dim totale As Double = 0
+        For Each riga As RigaRicevuta In righe
+            totale += riga.prezzo
+        Next
+        Return totale
+    End Function
+
+    Public Sub VisualizzaMessaggioErrore(ByVal errore As String)
+        MessageBox.Show("Impossibile eseguire l'operazione richiesta!" & vbNewLine & "Errore: " & errore, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
     Public Structure stampa
         Dim bEliminaRigheVuote As Boolean
         Dim strPiePagina As String
@@ -77,3 +94,15 @@ Module mdlStampe
         Dim bColori As Boolean
     End Structure
 End Module
+
+''' <summary>
+''' One row of a receipt: prezzo is the amount of the whole row (quantity included).
+''' </summary>
+Public Structure RigaRicevuta
+    Dim idListino As UInt32
+    Dim descrArticolo As String
+    Dim nquantita As UInt32
+    Dim posto As Int32
+    Dim prezzo As Double
+    Dim idOccupanti As List(Of Int32)
+End Structure

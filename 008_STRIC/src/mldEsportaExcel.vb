@@ -33,18 +33,25 @@ Module mldEsportaExcel
 
     End Sub
 
+    ''' <summary>
+    ''' The grid goes out through the main program's grid export (mdlExcel), which has no field list.
+    ''' </summary>
+    Public Sub ToExcel(ByRef ms As DataGridView, ByRef strCaption As String, Optional ByRef strCampi As Object = Nothing)
+        mdlExcel.EsportaExcel(ms, strCaption)
+    End Sub
+
     Private Function CreaOggettoExcel() As Object
         'crea un oggetto excel
         System.Windows.Forms.Application.DoEvents()
 
         On Error Resume Next
-        ' Reuse a running Excel if there is one. Error 429 means none is running, so a new one is
-        ' started.
+        ' Reuse a running Excel if there is one. An error (429 on Windows, 5 under Mono's runtime)
+        ' means none is running, so a new one is started.
         oExcel = GetObject(, "Excel.Application")
-        If Err.Number = 429 Then
+        If Err.Number <> 0 Then
             Err.Clear()
             oExcel = CreateObject("Excel.Application")
-            If Err.Number = 429 Then
+            If Err.Number <> 0 Then
                 MsgBox(Err.Number & ": Impossibile esportare il file su Excel." & vbCrLf & _
                        "Microsoft Office Excel non risulta installato", vbExclamation + vbOKOnly, "EXCEL NON INSTALLATO")
                 Return Nothing
