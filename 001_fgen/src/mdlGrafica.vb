@@ -59,7 +59,7 @@ Public Module mdlGrafica
         End Select
     End Function
 
-    Public Sub impostaSfondo(ByRef frm As Form, ByVal strTabSelezionato As String)
+    Public Sub impostaSfondo(ByRef frm As Form, Optional ByVal strTabSelezionato As String = "")
         frm.Icon = Icon.ExtractAssociatedIcon(Application.ExecutablePath)
 
         ' Trim turns Nothing into an empty string, so Nothing or blanks leave the caption
