@@ -8,6 +8,8 @@ Public Class frmRicercaCliente
     Dim rsRicerca As New Recordset
 
     Public Function visualizza(Optional ByVal id As String = "") As String
+        ' Calrara's forms open this search through objCercaCliente, not through cls_Mov.
+        inizializzaParametriXAvvio()
         ImpostaPermessiUtenteGriglia(dgvRicerca, False, False, False, True, False, False, True)
         txtRicerca.Text = ""
 

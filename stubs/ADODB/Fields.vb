@@ -11,6 +11,11 @@ Public Class Fields
             _list.Add(New Field(rs, i, names(i), declTypes(i)))
             If Not _byName.ContainsKey(names(i)) Then _byName.Add(names(i), i)
         Next
+        ' A Jet-style "table.column" name is also found by its column alone, as Jet finds it.
+        For i As Integer = 0 To names.Count - 1
+            Dim breve = names(i).Substring(names(i).LastIndexOf("."c) + 1)
+            If Not _byName.ContainsKey(breve) Then _byName.Add(breve, i)
+        Next
     End Sub
 
     Public ReadOnly Property Count As Integer

@@ -140,7 +140,7 @@ Friend Module Jet
         Using c = NewCommand(db, q, args)
             Using r = c.ExecuteReader
                 For i As Integer = first To r.FieldCount - 1
-                    res.Names.Add(r.GetName(i))
+                    res.Names.Add(Text.RegularExpressions.Regex.Replace(r.GetName(i), ":\d+$", ""))
                     res.DeclTypes.Add(If(r.GetDataTypeName(i), ""))
                 Next
                 JetNames(r, res.Names, first)
