@@ -650,9 +650,9 @@ Partial Friend Class frmClienteDip
 
             My.Computer.FileSystem.CopyFile(pathImmaginiCam, nomeFile, True)
 
-            ' Image.FromFile keeps the copy open while it is shown, so it is the original that
-            ' gets deleted.
-            imgUltimaFoto.BackgroundImage = Image.FromFile(nomeFile)
+            ' The copy is shown and the original deleted. The image is read through a stream, as
+            ' the imaging library cannot open a path written with backslashes under Mono.
+            imgUltimaFoto.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(nomeFile)))
 
             ' Removing the fixed-name file means the next tick picks up only a newer snapshot.
             My.Computer.FileSystem.DeleteFile(pathImmaginiCam)

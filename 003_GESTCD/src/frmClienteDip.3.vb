@@ -420,6 +420,8 @@ dopo:
         startInfo.WorkingDirectory = Application.StartupPath()
 
         System.Diagnostics.Process.Start(startInfo)
+        ' The timer picks up the snapshot that TelleLix leaves in pathImmaginiCam.
+        timerNotifiche.Start()
     End Sub
 
     Private Sub btnAggiornaLista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAggiornaLista.Click

@@ -95,7 +95,7 @@ Partial Friend Class frmClienteDip
             ' file. lblPathFoto gets the full path, while txtPathFoto keeps the stored name
             ' relative to the folder.
             If FileExists(strPathFotoOrig & txtPathFoto) And txtPathFoto <> "" Then
-                imgFoto.BackgroundImage = System.Drawing.Image.FromFile(strPathFotoOrig & txtPathFoto)
+                imgFoto.BackgroundImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strPathFotoOrig & txtPathFoto)))
                 lblPathFoto = strPathFotoOrig & txtPathFoto
             Else
                 imgFoto.BackgroundImage = getIconaNoImmagine()
@@ -382,7 +382,8 @@ Partial Friend Class frmClienteDip
 
             apriConnessione(strSql, False)
 
-            ' One list item is built per column of the current record, not per row.
+            ' One list item is built per column of the current record, not per row; with no record
+            ' (a person whose personal fields were never saved) the values are empty.
             For i = 0 To rs.Fields.Count - 1
                 Select Case rs.Fields(i).Name.ToLower
                     Case "cod_cli"
@@ -395,7 +396,7 @@ Partial Friend Class frmClienteDip
                         ' keeps p_data_visita for writing back.
                         campopersonale = rs.Fields(i).Name.Replace("p_", "").Replace("_", Space(1)).ToUpper
                         itmCampiPersonali.Text = campopersonale
-                        itmCampiPersonali.SubItems.Add(Nullo(rs.Fields(i)))
+                        itmCampiPersonali.SubItems.Add(If(rs.EOF, "", Nullo(rs.Fields(i))))
                         itmCampiPersonali.Tag = rs.Fields(i).Name
                         .Items.Add(itmCampiPersonali)
                 End Select

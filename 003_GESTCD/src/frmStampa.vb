@@ -365,7 +365,7 @@ Friend Class frmStampa
     End Sub
 
     Private Sub frmStampa_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        impostaSfondo(Me)
+        impostaSfondo(Me, "")
     End Sub
     Private Sub inizializzaForm()
         _Toolbar1_Button1.Visible = Not (bRicercaAvanzata)
@@ -432,7 +432,7 @@ Friend Class frmStampa
                 If bIncludiCampo(rs.Fields(i).Name) Then
                     ' With a cod_cli the condition column is prefilled with that record's current
                     ' values. Otherwise it starts blank.
-                    .Rows.Add(False, getStrUtenteDaCampo(rs.Fields(i).Name), "=", IIf(cod_cli = "", "", rs.Fields(i).Value))
+                    .Rows.Add(False, getStrUtenteDaCampo(rs.Fields(i).Name), "=", If(cod_cli = "", "", rs.Fields(i).Value))
                 End If
             Next i
             chiudiConnessione(False)

@@ -429,7 +429,7 @@ Module mdlRichiamoDll
     ''' </summary>
     Public Function getSaldoTotaleCliente(ByRef id As Long, ByRef prog As Short, ByRef acconti As Double, ByRef totale As Double, ByRef saldo As Double) As String
         Try
-            Dim c As New GEST_MOV.cls_Mov
+            Dim c As Object = Activator.CreateInstance("GEST_MOV", "GEST_MOV.cls_Mov").Unwrap()
             c.RicavaContoCliente(id, prog, acconti, totale, saldo)
         Catch ex As Exception
             VisualizzaMessaggioErrore(ex.Message)
@@ -438,8 +438,10 @@ Module mdlRichiamoDll
     End Function
     Public Function getSaldoGestioniCliente(ByRef id As Long, ByRef prog As Short, ByRef acconti As Double, ByRef totale As Double, ByRef saldo As Double) As String
         Try
-            Dim c As New GEST_MOV.cls_Mov
-            c.RicavaContoGestioniCliente(id, prog, acconti, totale, saldo)
+            Dim c As Object = Activator.CreateInstance("GEST_MOV", "GEST_MOV.cls_Mov").Unwrap()
+            Dim strApplicazioni As String = ""
+            getApplicazioniInstallate(strApplicazioni)
+            c.RicavaContoGestioniCliente(id, prog, acconti, totale, saldo, strApplicazioni)
         Catch ex As Exception
             VisualizzaMessaggioErrore(ex.Message)
         End Try
@@ -451,7 +453,7 @@ Module mdlRichiamoDll
     ''' </summary>
     Public Function getAccontiCliente(ByVal idpren As Long, ByVal idcliente As Long, tipoApertura As mdlStruttureEnumerazioni.tipoMovimenti, nTabSelezionato As Short) As String
         Try
-            Dim p As New GEST_MOV.cls_Mov
+            Dim p As Object = Activator.CreateInstance("GEST_MOV", "GEST_MOV.cls_Mov").Unwrap()
 
             Return p.MostraAcconti(idpren, idcliente, tipoApertura, nTabSelezionato)
         Catch ex As Exception
@@ -461,7 +463,7 @@ Module mdlRichiamoDll
     End Function
     Public Function getMovimentiCliente(ByVal id As Long, ByVal nTabSelezionato As Integer) As String
         Try
-            Dim p As New GEST_MOV.cls_Mov
+            Dim p As Object = Activator.CreateInstance("GEST_MOV", "GEST_MOV.cls_Mov").Unwrap()
             p.MostraMovimenti(id, nTabSelezionato)
         Catch ex As Exception
             VisualizzaMessaggioErrore(ex.Message)
@@ -474,7 +476,7 @@ Module mdlRichiamoDll
     ''' </summary>
     Public Sub getStampaRicevuta(strTitolo As String, ByVal id As Long, ByVal tipoStampa As Short, nTab As Short, strTab As String)
         Try
-            Dim c As New ST_RIC.cls_StRic
+            Dim c As New ST_RIC.cls_StRic(Nothing)
             c.StampaReport(strTitolo, id, tipoStampa, nTab, strTab)
         Catch ex As Exception
             VisualizzaMessaggioErrore(ex.Message)
@@ -483,7 +485,7 @@ Module mdlRichiamoDll
 
     Public Sub getEsportazioneExcel(ByVal rsExport As ADODB.Recordset, ByVal strTitolo As String, Optional ByVal strCampi As Object = Nothing)
         Try
-            Dim c As New ST_RIC.cls_StRic
+            Dim c As New ST_RIC.cls_StRic(Nothing)
             c.EsportaExcel(rsExport, strTitolo, strCampi)
         Catch ex As Exception
             VisualizzaMessaggioErrore(ex.Message)

@@ -11,7 +11,7 @@ Module mdlRunFile
     End Function
 
     ' Esegue/apre un programma
-    Public Function RunFile(ByVal File As String, ByVal FilePath As String, ByVal RunStyle As ProcessWindowStyle, ByVal Parameters) As Boolean
+    Public Function RunFile(ByVal File As String, ByVal FilePath As String, ByVal RunStyle As ProcessWindowStyle, ByVal Parameters As Object) As Boolean
         Dim Pr As Process
         Dim ErrorMsg As String = ""
         ' File is a name relative to FilePath, joined with a backslash.

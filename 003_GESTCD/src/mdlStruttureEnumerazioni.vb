@@ -32,6 +32,16 @@ Module mdlStruttureEnumerazioni
         AMMINISTRATORE
     End Enum
 
+    Public Enum tipoNotifica
+        REGISTRAZIONE = 1
+        CANCELLAZIONE
+        INGRESSO
+        USCITA
+        MODIFICA
+        INGRESSO_FORZATO
+        USCITA_FORZATA
+    End Enum
+
     Public Enum tipoIngresso As Integer
         CASSA = 1
         TESSERA = 2
@@ -46,6 +56,14 @@ Module mdlStruttureEnumerazioni
         NOLEGGIO
         INGRESSO
         ISCRIZIONE_ATTIVITA
+        PRENOTAZIONE_CALRARA = 10
+        PRENOTAZIONE_NOLEGGI
+        PRENOTAZIONE_INGRESSI
+        PRENOTAZIONE_ATTIVITA
+        attMovPrenotazione = 10
+        attMovNoleggio
+        attMovIngressi
+        attMovIscrizioni
     End Enum
 
     ''' <summary>

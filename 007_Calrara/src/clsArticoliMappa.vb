@@ -39,7 +39,7 @@ Public Class clsArticoliMappa
     ''' Default property: mappa("7") = True sets this flag. A Nothing id throws
     ''' ArgumentNullException from the Hashtable.
     ''' </summary>
-    Default Public Property SelezioneNumero(idArticolo As String) As Boolean
+    Default Public Property NumerazioneArticolo(idArticolo As String) As Boolean
         Set(value As Boolean)
             If htSelezioneNumero.ContainsKey(idArticolo) Then
                 htSelezioneNumero.Item(idArticolo) = value

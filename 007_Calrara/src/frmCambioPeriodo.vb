@@ -13,7 +13,7 @@ Public Class frmCambioPeriodo
     ''' Shows the dialog modally and writes the held values back into the ByRef arguments, even on
     ''' cancel. Returns True only when the user confirmed.
     ''' </summary>
-    Public Function Visualizza(ByRef dt1 As Date, ByRef dt2 As Date, ByRef ora1 As String, ByRef ora2 As String, bData As Boolean, bOra As Boolean) As Boolean
+    Public Function Visualizza(ByRef dt1 As Date, ByRef dt2 As Date, Optional ByRef ora1 As String = "", Optional ByRef ora2 As String = "", Optional bData As Boolean = True, Optional bOra As Boolean = False) As Boolean
         ' The height is reset on every call because each hidden group box subtracts its own
         ' height. With both hidden it becomes 410 - 179 - 107 = 124.
         Me.Height = 410

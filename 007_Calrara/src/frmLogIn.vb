@@ -66,7 +66,7 @@ Friend Class frmLogIn
         getImpostazioni()
 
         '--- imposto le informazioni del db ---
-        txtUtente.Text = strDataSource
+        If nApertura = 1 Then txtUtente.Text = strDataSource
         VisualizzaFormAttesa(tipoAttesa.VerificaConnessione, "")
 
         If bConnessioneOK() = False Then

@@ -859,8 +859,8 @@ Public Class frmMappaMain
         SQLstring = "SELECT idpren,saldato FROM tblPrenotazioni " &
             " WHERE nTab = " & nTabSelezionato
         If bNotDatasetEof(rs, SQLstring, strConn, Nothing) = True Then
-            For Each r As DataRow In rs.Tables(0).Rows
-                pagati.Add(r(0), r(1))
+            For Each dr As DataRow In rs.Tables(0).Rows
+                pagati.Add(dr(0), dr(1))
             Next
         Else
         End If
@@ -872,8 +872,8 @@ Public Class frmMappaMain
         SQLstring = "SELECT idaccessorio,usaIcona FROM tblArticoliPrenotazione " &
             " WHERE nTab = " & nTabSelezionato
         If bNotDatasetEof(rs, SQLstring, strConn, Nothing) = True Then
-            For Each r As DataRow In rs.Tables(0).Rows
-                tabellaTmp6.Add(r(0), r(1).ToString)
+            For Each dr As DataRow In rs.Tables(0).Rows
+                tabellaTmp6.Add(dr(0), dr(1).ToString)
             Next
         Else
         End If

@@ -109,8 +109,9 @@ Friend Class frmNotifiche
                 With rw
                     itmX = New ListViewItem
                     itmX.Text = .Item("idcomunicazione").ToString
-                    itmX.SubItems.Add(ConvertiDataOra(.Item("data").ToString).ToShortDateString)
-                    itmX.SubItems.Add(ConvertiDataOra(.Item("ora").ToString).ToShortTimeString)
+                    ' A message not yet communicated has no date and time.
+                    itmX.SubItems.Add(If(IsDBNull(.Item("data")), "", ConvertiDataOra(.Item("data").ToString).ToShortDateString))
+                    itmX.SubItems.Add(If(IsDBNull(.Item("ora")), "", ConvertiDataOra(.Item("ora").ToString).ToShortTimeString))
                     itmX.SubItems.Add(.Item("comunicazione").ToString)
                     itmX.SubItems.Add(getNominativoCliente(CInt(.Item("cod_cliente").ToString), Nothing))
                     itmX.BackColor = IIf(CBool(.Item("bComunicata")), Color.Lime, Color.Transparent)

@@ -42,7 +42,7 @@ Public Class frmSchedaAlloggiato
             ' whose guest this is.
             Dim idRsCapo As Integer = getCampoDaRs("tblAlloggiatiSchedeAlloggiati", "bcapo=true and idcliente=" & idCliente, "id", Nothing, Nothing)
 
-            lblCapo.Text = getCampoDaRs("tblAlloggiatiSchedeAlloggiati", idRsCapo, "nome,cognome", True, Nothing)
+            lblCapo.Text = getCampoDaRs("tblAlloggiatiSchedeAlloggiati", "id=" & idRsCapo, "nome,cognome", True, Nothing)
             If idUnico <> 0 Then
                 CaricaDatiCliente()
             End If
@@ -187,7 +187,7 @@ Public Class frmSchedaAlloggiato
                 .stato_nascita = txtLuogoNascita.Text
             End If
             ' An empty residence box blanks all residence and document values. SalvaAlloggiato
-            ' then decides from comune_residenza whether to write those columns.
+            ' then decides from stato_residenza whether to write those columns.
             If Me.txtLuogoResidenza.Text <> "" Then
                 If radioLR1.Checked Then
                     .comune_residenza = txtLuogoResidenza.Text
@@ -396,7 +396,7 @@ Public Class frmSchedaAlloggiato
             rs.Fields.Item(8).Value = .provincia_nascita
             rs.Fields.Item(9).Value = .stato_nascita
             rs.Fields.Item(10).Value = .cittadinanza
-            If .comune_residenza <> "" Then
+            If .stato_residenza <> "" Then
                 rs.Fields.Item(11).Value = .comune_residenza
                 rs.Fields.Item(12).Value = .provincia_residenza
                 rs.Fields.Item(13).Value = .stato_residenza

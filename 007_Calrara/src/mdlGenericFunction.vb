@@ -594,7 +594,7 @@ Module mdlGenericFunction
         End With
     End Sub
     Public Function getStringaConSpazi(stringa As String, totCaratteri As Integer) As String
-        Return stringa & Space(totCaratteri)
+        Return LSet(stringa, totCaratteri)
     End Function
     Public Sub RicercaTestoInLstView(ByRef lst As ListView, ByRef txtric As String, Optional ByRef txtassociazione As Object = Nothing)
         'sulla prima colonna

@@ -544,18 +544,18 @@ Module mdlImpronte
             'Controllo lo scadenzario
             strImpostazione = CaricaImpostazione(strFiltro, "g_scadenza_giornaliera")
             If strImpostazione <> "" Then
-                strScadenzaRitorno = DateDiff(DateInterval.Day, dt1, IIf(bAggiungiProxVal, DateAdd(DateInterval.Day, strImpostazione, dDataIscrizione), dDataIscrizione))
+                strScadenzaRitorno = DateDiff(DateInterval.Day, dt1, IIf(bAggiungiProxVal, DateAdd(DateInterval.Day, CDbl(strImpostazione), dDataIscrizione), dDataIscrizione))
                 Return strScadenzaRitorno
             End If
 
             strImpostazione = CaricaImpostazione(strFiltro, "g_scadenza_mensile")
             If strImpostazione <> "" Then
-                strScadenzaRitorno = DateDiff(DateInterval.Day, dt1, IIf(bAggiungiProxVal, DateAdd(DateInterval.Month, strImpostazione, dDataIscrizione), dDataIscrizione))
+                strScadenzaRitorno = DateDiff(DateInterval.Day, dt1, IIf(bAggiungiProxVal, DateAdd(DateInterval.Month, CDbl(strImpostazione), dDataIscrizione), dDataIscrizione))
                 Return strScadenzaRitorno
             End If
             strImpostazione = CaricaImpostazione(strFiltro, "g_scadenza_annuale")
             If strImpostazione <> "" Then
-                strScadenzaRitorno = DateDiff(DateInterval.Day, dt1, IIf(bAggiungiProxVal, DateAdd(DateInterval.Year, strImpostazione, dDataIscrizione), dDataIscrizione))
+                strScadenzaRitorno = DateDiff(DateInterval.Day, dt1, IIf(bAggiungiProxVal, DateAdd(DateInterval.Year, CDbl(strImpostazione), dDataIscrizione), dDataIscrizione))
                 Return strScadenzaRitorno
             End If
         End If
@@ -608,7 +608,7 @@ Module mdlImpronte
         If bNotDatasetEof(rs, strquery, strConn, Nothing) Then
             Dim dDataSoloElab As Date, dDataIscrizioneWithDate As Date
             Dim dtOggi As Date = CDate(DateAndTime.Now.ToShortDateString)
-            Dim strValoreFreq As String = strFreqValore
+            Dim strValoreFreq As Double = strFreqValore
 
             For i As Integer = 0 To rs.Tables(0).Rows.Count - 1
                     dDataIscrizione = CDate(getFormatoData(rs.Tables(0).Rows(i)(0).ToString, Nothing))
@@ -703,8 +703,8 @@ Module mdlImpronte
         strAppCorrente = FormattaInOreMinuti(Now, Nothing)
         For gg As Integer = 0 To UBound(vtApps)
             If vtApps(gg) <> "" Then
-                If vtOrariApplicazioni.GetUpperBound(0) > gg Then
-                    If vtOrariApplicazioni(vtApps(gg), 0) <= strAppCorrente And strAppCorrente <= vtOrariApplicazioni(vtApps(gg), 1) Then
+                If vtOrariApplicazioni.GetUpperBound(0) >= vtApps(gg) - 1 Then
+                    If vtOrariApplicazioni(vtApps(gg) - 1, 0) <= strAppCorrente And strAppCorrente <= vtOrariApplicazioni(vtApps(gg) - 1, 1) Then
                         FiltroOrarioAttivita = True
                         Exit Function
                     End If
@@ -1133,7 +1133,7 @@ Module mdlImpronte
         nCorrenteOriginale = nTabSelezionato
 
         contIngressi = -1 : strQueryBloccati = ""
-        For i As Integer = 1 To 2
+        For Each i As Integer In {EnumInstallazioni.CALRARA, EnumInstallazioni.ATTIVITA}
             strQueryBloccati = strQueryBloccati & ControllaPermessiIngresso(i, contIngressi)
         Next
         AggiungiEntratiAiGiornalieri(strQueryBloccati, String.Empty)

@@ -88,9 +88,10 @@ Module mdlParametriDaMain
     ''' </summary>
     Public Function inizializzaParametriXAvvio() As Boolean
         Try
-            If INI.PercorsoIni = "" Then SetIniPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Calrara\", "config.ini")
+            ' The settings file every part shares, read again at each start of a part.
+            SetIniPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Calrara\", "config.ini")
             SettaPercorsiImpostazioni()
-            If Not FileExists(objConnessioni.pathDBomnia) Then Return False
+            If Not FileExists(objConnessioni.pathDBomnia) Then strConn = "" : Return False
 
             vtStrMovimenti(0, 0) = "PRENOTAZIONE"
             vtStrMovimenti(0, 10) = "PRENOTAZIONE"

@@ -1165,6 +1165,7 @@ fine:
     Public Sub SettaPathIniCalrara()
         ' The INI lives under the user's roaming AppData, so each Windows user has their own.
         SetIniPath(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Calrara\", "config.ini")
+        CaricaImpostazioniSalvate()
     End Sub
 
     ''' <summary>

@@ -14,7 +14,7 @@ Module mdlStampa
     Private strTitolo As String
     Private bBordiCelle As Boolean
 
-    Public Sub StampaGriglia(ByRef grid As DataGridView, titolo As String, filtri As String,
+    Public Sub StampaGriglia(ByRef grid As DataGridView, titolo As String, Optional filtri As String = "",
         Optional bOrizzontale As Boolean = True, Optional bAnteprima As Boolean = False,
         Optional bDisegnaBordi As Boolean = True)
 

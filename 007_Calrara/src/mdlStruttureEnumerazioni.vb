@@ -102,10 +102,6 @@ Module mdlStruttureEnumerazioni
         ALTRO_PERIODO
     End Enum
 
-    ''' <summary>
-    ''' Same members and values as the namespace-level tipoAccessori, but a separate type; change
-    ''' both together.
-    ''' </summary>
     Public Enum tipoAccessori
         PASSAGGIO = -1
         BAR_CASSA = -2

@@ -1,0 +1,110 @@
+Imports System.Globalization
+
+Friend Class frmStagioni
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The price code reads the rows of a tab in idstagione order as low, mid and high season
+    ''' (calcolaPeriodoPrenotazione) and the 'stagionale' row as the whole season
+    ''' (setDataStagionale), so a tab without seasons gets these four rows in this order.
+    ''' </summary>
+    Private ReadOnly STAGIONI() As String = {"Bassa stagione", "Media stagione", "Alta stagione", "stagionale"}
+
+    Private Sub frmStagioni_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        For Each btn As ToolStripItem In Toolbar1.Items
+            btn.Image = getImmagineIcona(CStr(btn.Tag))
+        Next
+        Call impostaSfondo(Me)
+        Call caricaStagioni()
+    End Sub
+
+    Friend Sub caricaStagioni()
+        Dim sql As String = "Select * from tblStagioni where nTab=" & nTabSelezionato & " order by idstagione"
+        If bRsEOF(sql) Then
+            apriConnessione(sql)
+            For Each s As String In STAGIONI
+                rs.AddNew()
+                rs.Fields("descrizione").Value = s
+                rs.Fields("dal1").Value = ""
+                rs.Fields("al1").Value = ""
+                rs.Fields("dal2").Value = ""
+                rs.Fields("al2").Value = ""
+                rs.Fields("attiva1").Value = False
+                rs.Fields("attiva2").Value = False
+                rs.Fields("nTab").Value = nTabSelezionato
+                rs.Update()
+            Next
+        End If
+        chiudiConnessione()
+
+        msStagioni.Rows.Clear()
+        Dim ds As New DataSet
+        If bNotDatasetEof(ds, sql, strConn, Nothing) Then
+            For Each r As DataRow In ds.Tables(0).Rows
+                msStagioni.Rows.Add(r("idstagione"), r("descrizione").ToString, r("dal1").ToString, r("al1").ToString, NotNull(r("attiva1"), False), r("dal2").ToString, r("al2").ToString, NotNull(r("attiva2"), False))
+            Next
+            ds.Clear()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' "1/6" gives "01/06"; "" stays ""; anything that is no day of the year gives Nothing.
+    ''' </summary>
+    Private Function normalizzaData(ByVal s As Object) As String
+        Dim testo As String = Trim(CStr(NotNull(s, "")))
+        If testo = "" Then Return ""
+        Dim d As Date
+        ' A leap year, so that 29/02 is accepted.
+        If Date.TryParseExact(testo & "/2000", "d/M/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d.ToString("dd/MM", CultureInfo.InvariantCulture)
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Returns the reason for refusing, or "". An active period needs both of its dates.
+    ''' </summary>
+    Friend Function verificaDati() As String
+        msStagioni.EndEdit()
+        For Each r As DataGridViewRow In msStagioni.Rows
+            For p As Integer = 0 To 1
+                Dim dal As String = normalizzaData(r.Cells(2 + p * 3).Value)
+                Dim al As String = normalizzaData(r.Cells(3 + p * 3).Value)
+                If dal Is Nothing Or al Is Nothing Then Return "Data non valida nel " & (p + 1) & "° periodo di '" & CStr(r.Cells(1).Value) & "': usare il formato gg/mm."
+                If CBool(NotNull(r.Cells(4 + p * 3).Value, False)) And (dal = "" Or al = "") Then Return "Indicare le date del " & (p + 1) & "° periodo di '" & CStr(r.Cells(1).Value) & "' o disattivarlo."
+            Next
+        Next
+        Return ""
+    End Function
+
+    Friend Function salva() As Boolean
+        Dim msg As String = verificaDati()
+        If msg <> "" Then
+            MessageBox.Show(msg, "DATI NON VALIDI", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        End If
+        For Each r As DataGridViewRow In msStagioni.Rows
+            If Not bRsEOF("Select * from tblStagioni where idstagione=" & CInt(r.Cells(0).Value) & " and nTab=" & nTabSelezionato) Then
+                rs.Fields("dal1").Value = normalizzaData(r.Cells(2).Value)
+                rs.Fields("al1").Value = normalizzaData(r.Cells(3).Value)
+                rs.Fields("attiva1").Value = CBool(NotNull(r.Cells(4).Value, False))
+                rs.Fields("dal2").Value = normalizzaData(r.Cells(5).Value)
+                rs.Fields("al2").Value = normalizzaData(r.Cells(6).Value)
+                rs.Fields("attiva2").Value = CBool(NotNull(r.Cells(7).Value, False))
+                rs.Update()
+                chiudiConnessione()
+            End If
+        Next
+        caricaStagioni()
+        Return True
+    End Function
+
+    Private Sub Toolbar1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Toolbar1_Button1.Click, _Toolbar1_Button2.Click, _Toolbar1_Button3.Click
+        Select Case DirectCast(eventSender, ToolStripItem).Tag
+            Case "salva"
+                If salva() Then MessageBox.Show("Periodi salvati.", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Case "annulla"
+                caricaStagioni()
+            Case "chiudi"
+                Close()
+        End Select
+    End Sub
+End Class

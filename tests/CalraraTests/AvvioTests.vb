@@ -1,0 +1,203 @@
+Imports Mono.Data.Sqlite
+
+' The program keeps its connection, user and forms in shared modules: one test at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The start of the main program. Each test gets its own settings folder (XDG_CONFIG_HOME is
+''' %APPDATA% under Mono) whose Calrara\config.ini names it as the install folder, with a database
+''' built from 007_Calrara/Data/DB/dbCalrara.sql. Message boxes and the demo notice get OK.
+''' </summary>
+Public Class AvvioTests
+    Implements IDisposable
+
+    Private ReadOnly cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    Private ReadOnly db As SqliteConnection
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        Dim radice As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql"))
+            radice = radice.Parent
+        End While
+        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Calrara"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Data", "DB"))
+        IO.File.WriteAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & cartella & vbLf & "Locale=True" & vbLf)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
+        db = New SqliteConnection("Data Source=" & IO.Path.Combine(cartella, "Data", "DB", "dbCalrara.mdb") & ";Version=3")
+        db.Open()
+        Esegui(IO.File.ReadAllText(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql")))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mdlPublic.bUscitaPermessa = False
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        mdlGenericFunction.chiudiConnessione(False)
+        db.Close()
+        IO.Directory.Delete(cartella, True)
+    End Sub
+
+    Private Sub Esegui(ByVal sql As String)
+        Using c As New SqliteCommand(sql, db)
+            c.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>Runs passo while the modal windows it opens (message boxes, the demo notice) get OK.</summary>
+    Private Shared Sub Con(ByVal passo As Action)
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If f.Modal Then f.DialogResult = DialogResult.OK
+                                   Next
+                               End Sub
+            t.Start()
+            passo()
+        End Using
+    End Sub
+
+    Private Shared Sub Entra(ByVal f As frmLogIn, ByVal utente As String, ByVal password As String)
+        f.txtUtente.Text = utente
+        f.txtPassword.Text = password
+        Con(AddressOf f.btnLogin.PerformClick)
+    End Sub
+
+    Private Shared Function Principale() As frmMain
+        Return Application.OpenForms.OfType(Of frmMain)().SingleOrDefault()
+    End Function
+
+    <Fact>
+    Public Sub InizializzazioneDaImpostazioniEDatabase()
+        Esegui("insert into tblInstallazioni (id, applicazione) values (1, 'CALRARA'), (3, 'ATTIVITA')")
+        Dim percorso As String = cartella & "\Data\DB\dbCalrara.mdb"
+
+        ' The start reads the install settings with the settings file (the share folder comes from them).
+        mdlPublic.SettaPathIniCalrara()
+        Assert.Equal(cartella, ImpostazioniINI.strPathInstallazione)
+        Assert.True(mdlParametriDaMain.inizializzaParametriXAvvio())
+        Assert.Equal(DRIVER_CONN & percorso & ";Jet OLEDB:Database Password=<DB_PASSWORD>;", strConn)
+        Assert.True(objInstallazioni.CALRARA And objInstallazioni.ATTIVITA And Not objInstallazioni.IMPRONTE)
+
+        ' A folder without the database: no connection, so the configuration asks only for the folder.
+        db.Close()
+        IO.File.Delete(percorso.Replace("\", IO.Path.DirectorySeparatorChar))
+        Assert.False(mdlParametriDaMain.inizializzaParametriXAvvio())
+        Assert.Equal("", strConn)
+        db.Open()
+    End Sub
+
+    ''' <summary>
+    ''' Runs a start scenario (a Shared Sub of this class) in a process of its own, started from the build
+    ''' folder as the program is, so the licence lock's check of its folder holds; args is its command line.
+    ''' </summary>
+    Private Sub Avvia(ByVal prova As String, Optional ByVal args As String = "")
+        Dim psi As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalraraTests.exe") & """ " & args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        psi.EnvironmentVariables("XDG_CONFIG_HOME") = cartella
+        psi.EnvironmentVariables(Programma.PROVA) = prova
+        Using p As Process = Process.Start(psi)
+            Dim uscita As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Assert.True(p.ExitCode = 0, uscita)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AccessoUtentiRifiutatiEDipendente()
+        Esegui("insert into tblUtenti (id, x1, x2, x3, x4, x6) values (2, 'Mario', 'pw', 1, 0, 'Mario Rossi'), (3, 'Spento', 'pw', 0, 0, 'Ex')")
+        Avvia(NameOf(Utenti))
+    End Sub
+
+    <Fact>
+    Public Sub AmministratoreApreIlMainConLeSchedeECambiaUtente()
+        Avvia(NameOf(Amministratore))
+    End Sub
+
+    <Fact>
+    Public Sub TesseraDallaRigaDiComandoAccedeComeCliente()
+        Esegui("insert into tblClienti (cod_cli, nome, cognome, nTessera) values (7, 'Anna', 'Bianchi', '4242')")
+        Avvia(NameOf(Tessera), "4242")
+    End Sub
+
+    <Fact>
+    Public Sub SchedeDiFormAggiunteSelezionateEChiuse()
+        Dim schede As New Calrara.TabControl With {.Dock = DockStyle.Fill}
+        Using host As New Form
+            host.Controls.Add(schede)
+            host.Show()
+            Dim primo As New Form With {.Text = "Primo"}, secondo As New Form With {.Text = "Secondo"}
+            schede.TabPages.Add(primo)
+            schede.TabPages.Add(secondo)
+            schede.TabPages.Add(New Panel, "Pannello")
+
+            Assert.Equal({"Primo", "Secondo", "Pannello"}, schede.TabPages.Cast(Of Calrara.TabPage).Select(Function(p) p.MenuItem.Text))
+            ' The page added last is shown; a form shown inside its page.
+            Assert.False(schede.TabPages(primo).Visible Or primo.TopLevel)
+            schede.TabPages(primo).Select()
+            Assert.True(primo.Visible)
+            Assert.False(schede.TabPages(2).Visible)
+
+            ' Closing a page's form takes the page away.
+            secondo.Close()
+            Assert.Null(schede.TabPages(secondo))
+            Assert.Equal(2, schede.TabPages.Count)
+        End Using
+    End Sub
+
+    ' The start scenarios, each run by Programma in a process of its own.
+
+    Public Shared Sub Utenti()
+        Dim f As New frmLogIn
+        Con(AddressOf f.Show)
+        Entra(f, "Nessuno", "pw")
+        Assert.Equal("Utente non riconosciuto", f.lblErroreLogin.Text)
+        Entra(f, "Mario", "no")
+        Assert.Equal("Password errata", f.lblErroreLogin.Text)
+        Assert.Equal("", f.txtPassword.Text)
+        ' A disabled user is refused even with the right password.
+        Entra(f, "Spento", "pw")
+        Assert.Equal("Password errata", f.lblErroreLogin.Text)
+        Assert.Null(Principale())
+
+        Entra(f, "Mario", "pw")
+        Assert.Equal(Privilegi.DIPENDENTE, nPrivilegi)
+        Assert.Equal("2", strIDUtenteLoggato)
+        Assert.True(f.IsDisposed)
+        Assert.False(Principale().mnuArchivio.Available Or Principale().mnuInserimentoLicenza.Available)
+    End Sub
+
+    Public Shared Sub Amministratore()
+        Dim f As New frmLogIn
+        Con(AddressOf f.Show)
+        ' The trial's start names the built-in administrator.
+        Assert.Equal("Amministratore", f.txtUtente.Text)
+        Entra(f, "Amministratore", "")
+        Dim m As frmMain = Principale()
+        Assert.Equal(Privilegi.AMMINISTRATORE, nPrivilegi)
+        Assert.True(m.mnuArchivio.Available And m.mnuStrumenti.Available)
+        ' Activities are not among the installed modules: their tab is the "not in licence" panel.
+        Assert.Equal(3, m.TabControl1.TabPages.Count)
+        Assert.Null(m.TabControl1.TabPages(0).Form)
+        Assert.IsType(Of frmArchivioPrenotazioni)(m.TabControl1.TabPages(1).Form)
+        Assert.IsType(Of frmMappaMain)(m.TabControl1.TabPages(2).Form)
+        Assert.Equal(8, m.toolStripDownApplicazioni.DropDownItems.Count)
+        Assert.True(m.timerOra.Enabled And m.Timer1.Enabled)
+
+        ' File > Cambia utente: back to the login window, the main window closed.
+        Con(AddressOf m._mnuFileItem_0.PerformClick)
+        Assert.True(m.IsDisposed)
+        Assert.True(Application.OpenForms.OfType(Of frmLogIn)().Single().Visible)
+    End Sub
+
+    Public Shared Sub Tessera()
+        Dim f As New frmLogIn
+        Con(AddressOf f.Show)
+        Assert.False(f.txtUtente.Visible)
+        Con(AddressOf f.btnLogin.PerformClick)
+        Assert.Equal(Privilegi.CLIENTE, nPrivilegi)
+        Assert.Equal("7", strIDUtenteLoggato)
+        Assert.False(Principale().MainMenu1.Visible)
+    End Sub
+
+End Class
