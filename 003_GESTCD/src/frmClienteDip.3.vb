@@ -416,7 +416,8 @@ dopo:
         Dim startInfo As New System.Diagnostics.ProcessStartInfo
 
         startInfo.Arguments = "/auto"
-        startInfo.FileName = "TelleLix.exe"
+        ' The full path: Mono does not look for a bare name in WorkingDirectory.
+        startInfo.FileName = IO.Path.Combine(Application.StartupPath(), "TelleLix.exe")
         startInfo.WorkingDirectory = Application.StartupPath()
 
         System.Diagnostics.Process.Start(startInfo)

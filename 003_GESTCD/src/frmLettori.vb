@@ -7,7 +7,7 @@ Public Class frmLettori
     Dim bDirezioneIngresso As Boolean
 
     Private Sub frmLettori_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        impostaSfondo(Me, "")
+        impostaSfondo(Me)
 
     End Sub
 

@@ -14,7 +14,7 @@ Friend Class frmQualifiche
     Private bNew As Boolean
 
     Private Sub frmQualifiche_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        impostaSfondo(Me, "")
+        impostaSfondo(Me)
         caricaQualifiche()
         Show()
     End Sub

@@ -365,7 +365,7 @@ Friend Class frmStampa
     End Sub
 
     Private Sub frmStampa_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        impostaSfondo(Me, "")
+        impostaSfondo(Me)
     End Sub
     Private Sub inizializzaForm()
         _Toolbar1_Button1.Visible = Not (bRicercaAvanzata)

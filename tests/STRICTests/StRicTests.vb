@@ -15,7 +15,9 @@ Public Class StRicTests
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(pathDb))
         Dim schema As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "007_Calrara", "Data", "DB", "dbCalrara.sql")
         Esegui(IO.File.ReadAllText(schema))
-        SetIniPath(cartella, "config.ini")
+        ' Under Mono %APPDATA% is XDG_CONFIG_HOME: the settings go in its Calrara folder.
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
+        SetIniPath(IO.Path.Combine(cartella, "Calrara"), "config.ini")
         SalvaImpostazione("DATABASE", "Installazione", cartella)
         SalvaImpostazione("DATABASE", "Locale", "True")
     End Sub
