@@ -270,7 +270,7 @@ Friend Class frmConfigurazione
             Next
 
             If _txtIntestazioneAzienda_6.Text <> "" Then
-                If FileExists(_txtIntestazioneAzienda_6.Text) Then picLogo.BackgroundImage = System.Drawing.Image.FromFile(_txtIntestazioneAzienda_6.Text)
+                If FileExists(_txtIntestazioneAzienda_6.Text) Then picLogo.BackgroundImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(_txtIntestazioneAzienda_6.Text)))
 
             End If
             chiudiConnessione(False)
@@ -539,7 +539,7 @@ Friend Class frmConfigurazione
                 lblOraAlle.Text = FormattaInOreMinuti(rs.Fields("alle").Value, Nothing)
             End If
 
-            picSfondoMappa.BackgroundImage = System.Drawing.Image.FromFile(objConnessioni.pathImgPersonalizzate & rs.Fields("sfondo").Value)
+            picSfondoMappa.BackgroundImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgPersonalizzate & rs.Fields("sfondo").Value)))
 
             picSfondoMappa.Tag = objConnessioni.pathImgPersonalizzate & rs.Fields("sfondo").Value
 

@@ -140,9 +140,9 @@ Partial Class frmDisegnaCalendarioAttivita
         'cmbCalendario
         '
         Me.cmbCalendario.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbCalendario.Location = New System.Drawing.Point(620, 96)
+        Me.cmbCalendario.Location = New System.Drawing.Point(610, 96)
         Me.cmbCalendario.Name = "cmbCalendario"
-        Me.cmbCalendario.Size = New System.Drawing.Size(250, 21)
+        Me.cmbCalendario.Size = New System.Drawing.Size(200, 21)
         '
         'Label3
         '
@@ -155,7 +155,7 @@ Partial Class frmDisegnaCalendarioAttivita
         'dtDal
         '
         Me.dtDal.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtDal.Location = New System.Drawing.Point(620, 130)
+        Me.dtDal.Location = New System.Drawing.Point(610, 130)
         Me.dtDal.Name = "dtDal"
         Me.dtDal.Size = New System.Drawing.Size(110, 20)
         '
@@ -170,7 +170,7 @@ Partial Class frmDisegnaCalendarioAttivita
         'dtAl
         '
         Me.dtAl.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtAl.Location = New System.Drawing.Point(620, 164)
+        Me.dtAl.Location = New System.Drawing.Point(610, 164)
         Me.dtAl.Name = "dtAl"
         Me.dtAl.Size = New System.Drawing.Size(110, 20)
         '

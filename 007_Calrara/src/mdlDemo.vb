@@ -93,8 +93,10 @@ Friend Module mdlDemo
 
     Private Sub scriviInDbInstallazioni()
 
-        scriviModulo(EnumInstallazioni.CALRARA)
-        scriviModulo(EnumInstallazioni.IMPRONTE)
+        ' The licence's add-ons are the ids of the installed modules, e.g. "1;3;".
+        For Each strId As String In Split(infoLicenza.strAddons, ";")
+            If IsNumeric(strId) Then scriviModulo(CInt(strId))
+        Next
 
 
     End Sub
@@ -118,6 +120,11 @@ Friend Module mdlDemo
             Case EnumInstallazioni.IMPRONTE
                 strPath = CaricaImpostazione("path", "pImpronta")
                 strApp = "Gestione Impronte"
+                strDB = "dbCalrara.mdb"
+            Case Else
+                ' The modules inside Calrara (ATTIVITA, ALLOGGIATI) are in its program's folder.
+                strPath = Application.ExecutablePath
+                strApp = id.ToString()
                 strDB = "dbCalrara.mdb"
         End Select
 

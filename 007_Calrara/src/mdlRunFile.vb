@@ -32,11 +32,11 @@ Friend Module mdlRunFile
             End If
         End If
 
-        ' With the default UseShellExecute, WorkingDirectory is where the executable is looked
-        ' for. That is why FileName can stay a bare file name.
+        ' The program is named by its full path: not every runtime looks for a bare file name in
+        ' WorkingDirectory.
         Info = New System.Diagnostics.ProcessStartInfo
         Info.WorkingDirectory = FilePath
-        Info.FileName = File
+        Info.FileName = System.IO.Path.Combine(FilePath, File)
         Info.Arguments = Parameters
         Info.WindowStyle = RunStyle
         Prc = System.Diagnostics.Process.Start(Info)

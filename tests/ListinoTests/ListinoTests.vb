@@ -1,0 +1,318 @@
+Imports Mono.Data.Sqlite
+
+' The program keeps its connection, recordsets and tab in shared modules: one test at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The price lists (Listino → Listino prezzi), driven as the user does on a database built from
+''' 007_Calrara/Data/DB/dbCalrara.sql in a settings folder of its own (XDG_CONFIG_HOME), holding
+''' the category Spiaggia with Ombrellone (1) and Lettino (2), the sector Prima fila (1), the
+''' lists Estate (1, in use, with "Ombrellone giornaliero" at 10/15/20 €) and Inverno (2); the tab
+''' is 1. Message boxes get the queued answers (OK when none is left); the next dialog of the
+''' program is handed to Dialogo.
+''' </summary>
+Public Class ListinoTests
+    Implements IDisposable
+
+    Private ReadOnly cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    Private ReadOnly Messaggi As New List(Of String)
+    Private ReadOnly Risposte As New Queue(Of DialogResult)
+    Private Dialogo As Action(Of Form)
+    Private ReadOnly db As SqliteConnection
+    Private ReadOnly f As frmListino
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        Dim radice As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql"))
+            radice = radice.Parent
+        End While
+        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Calrara"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Data", "DB"))
+        IO.File.WriteAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & cartella & vbLf & "Locale=True" & vbLf)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
+        mdlINI.INI.PercorsoIni = ""
+        db = New SqliteConnection("Data Source=" & IO.Path.Combine(cartella, "Data", "DB", "dbCalrara.mdb") & ";Version=3")
+        db.Open()
+        Esegui(IO.File.ReadAllText(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql")))
+        Esegui("insert into tblCategorieArticoli (id,descrizione,nTab) values (1,'Spiaggia',1);" &
+               "insert into tblArticoliPrenotazione (idaccessorio,descrizione,quantita,bNumero,bDisattivato,idcat,nTab) values (1,'Ombrellone',0,1,0,1,1),(2,'Lettino',0,1,0,1,1);" &
+               "insert into tblSettori (idsettore,descrizione,colore,nTab) values (1,'Prima fila','',1);" &
+               "insert into tblListaListini (id,descrizione,dataCreazione,bAttivo,nTab) values (1,'Estate','2024-05-01',1,1),(2,'Inverno','2024-11-01',0,1);" &
+               "insert into tblListino (idrif,descrizione,idarticolo,quantita,ore,idfascia,idformula,giorno,idsettore,prezzo1,prezzo2,prezzo3,nTab) values (1,'Ombrellone giornaliero','-1;','-1;',0,0,0,0,0,'10,00','15,00','20,00',1)")
+        mdlGenericFunction.InizializzaSeparatoreOrario()
+        mdlParametriDaMain.inizializzaParametriXAvvio()
+        mdlPublic.nTabSelezionato = 1
+        f = New frmListino
+        Con(AddressOf f.visualizza)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            frm.Dispose()
+        Next
+        mdlGenericFunction.chiudiConnessione(False)
+        db.Close()
+        IO.Directory.Delete(cartella, True)
+    End Sub
+
+    Private Sub Esegui(ByVal sql As String)
+        Using c As New SqliteCommand(sql, db)
+            c.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Function Valore(ByVal sql As String) As Object
+        Using c As New SqliteCommand(sql, db)
+            Return c.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Runs passo while the modal windows it opens get the queued answers or Dialogo.</summary>
+    Private Sub Con(ByVal passo As Action)
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If Not frm.Modal Then Continue For
+                                       If frm.Text = "Save As" Then
+                                           ' The file dialog saves under the name the program proposes.
+                                           Dim salva As Button = Tutti(frm).OfType(Of Button).First(Function(b) b.Text.Contains("Save"))
+                                           frm.BeginInvoke(New Action(AddressOf salva.PerformClick))
+                                           frm.Text = ""
+                                       ElseIf frm.GetType().Namespace.StartsWith("System.Windows.Forms") Then
+                                           Messaggi.Add(frm.Text)
+                                           frm.DialogResult = If(Risposte.Count > 0, Risposte.Dequeue(), DialogResult.OK)
+                                       ElseIf Dialogo IsNot Nothing Then
+                                           frm.BeginInvoke(Dialogo, frm)
+                                           Dialogo = Nothing
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            passo()
+        End Using
+    End Sub
+
+    Private Shared Function Tutti(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) Tutti(x).Concat({x}))
+    End Function
+
+    Private Shared Sub Clic(ByVal dgv As DataGridView, ByVal testo As String, Optional ByVal colonna As Integer = 1)
+        Dim riga As Integer = dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(colonna).Value) = testo).Index
+        dgv.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(0, riga)})
+    End Sub
+
+    ''' <summary>Marks articles in the category tree as the mouse does, then clicks the last one.</summary>
+    Private Sub Articoli(ByVal ParamArray ids() As String)
+        Dim nodo As TreeNode = Nothing
+        For Each id As String In ids
+            nodo = f.treeCat.Nodes("1").Nodes(id)
+            nodo.Tag = "x"
+        Next
+        f.treeCat.GetType().GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.treeCat, {New TreeNodeMouseClickEventArgs(nodo, MouseButtons.Left, 1, 0, 0)})
+    End Sub
+
+    Private Sub ApriListino(ByVal nome As String)
+        Clic(f.gridListaListini, nome)
+        f._cmdSceltaSpostamento_1.PerformClick()
+    End Sub
+
+    ''' <summary>The rows the booking's price search finds for article id on the days dal to al.</summary>
+    Private Shared Function VociTrovate(ByVal id As String, ByVal dal As Date, ByVal al As Date, Optional ByVal filtri As String = "") As DataRowCollection
+        Dim ds As New DataSet
+        If Not bNotDatasetEof(ds, getQueryListinoArticolo(id, "1", dal, al, filtri), strConn, Nothing) Then Return New DataTable().Rows
+        Return ds.Tables(0).Rows
+    End Function
+
+    <Fact>
+    Public Sub ListiniCreatiRinominatiAttivatiCopiatiEliminati()
+        f._Toolbar1_Button6.PerformClick()
+        f.txtNomeListino.Text = "Primavera"
+        f.chkLstAttivo.Checked = True
+        f.btnRicercaSalvaListino.PerformClick()
+        Assert.Equal(True, Valore("select bAttivo from tblListaListini where id=3 and descrizione='Primavera' and nTab=1"))
+        Assert.Equal(False, Valore("select bAttivo from tblListaListini where id=1"))
+        Assert.Equal("X", f.gridListaListini.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = "Primavera").Cells(3).Value)
+
+        Clic(f.gridListaListini, "Primavera")
+        f._Toolbar1_Button3.PerformClick()
+        Assert.True(f.chkLstAttivo.Checked)
+        f.txtNomeListino.Text = "Inverno"
+        Con(AddressOf f.btnRicercaSalvaListino.PerformClick)
+        Assert.Equal({"NOME GIA' PRESENTE"}, Messaggi)
+        f.txtNomeListino.Text = "Primavera 2"
+        f.btnRicercaSalvaListino.PerformClick()
+        Assert.Equal(1L, Valore("select count(*) from tblListaListini where id=3 and descrizione='Primavera 2'"))
+
+        ' Copied into a new list through frmListinoNuovo, with the price rows.
+        Clic(f.gridListaListini, "Estate")
+        Dialogo = Sub(d)
+                      Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
+                      n._optCopiaIn_1.Checked = True
+                      n.txtNuovoListino.Text = "Estate bis"
+                      n.cmdRicercaConferma.PerformClick()
+                  End Sub
+        Con(AddressOf f.ToolStripButton1.PerformClick)
+        Assert.Equal(1L, Valore("select count(*) from tblListino l join tblListaListini a on a.id=l.idrif where a.descrizione='Estate bis' and l.prezzo3='20,00'"))
+        Assert.Contains(f.gridListaListini.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "Estate bis")
+
+        Clic(f.gridListaListini, "Estate bis")
+        Risposte.Enqueue(DialogResult.Yes)
+        Con(AddressOf f.ToolStripButton2.PerformClick)
+        Assert.Equal(0L, Valore("select count(*) from tblListaListini where descrizione='Estate bis'"))
+        Assert.Equal(1L, Valore("select count(*) from tblListino"))
+    End Sub
+
+    <Fact>
+    Public Sub VoceScrittaTrovataDallaPrenotazionePerGiornoModificataEliminata()
+        ApriListino("Estate")
+        Articoli("2")
+        Assert.Equal("-2;", f.tmpIdArticolo)
+        f.toolNuovo.PerformClick()
+        Assert.Equal(2, f.tabListino.SelectedIndex)
+        f._chkRegole_2.Checked = True
+        f._optG_0.Checked = True
+        f.cmbGiorno.SelectedIndex = 0
+        Con(AddressOf f._cmdSceltaSpostamento_1.PerformClick)
+        Assert.Equal({"DATI NON COMPLETI"}, Messaggi)
+        f._cmbPrezzo_0.Text = "5,00"
+        f._cmdSceltaSpostamento_1.PerformClick()
+        Assert.Equal("Lettino", f.txtArticolo.Text)
+        f._cmdSceltaSpostamento_1.PerformClick()
+        Assert.Equal(1, f.tabListino.SelectedIndex)
+        Assert.Equal(1L, Valore("select count(*) from tblListino where idrif=1 and idarticolo='-2;' and quantita='-1;' and giorno=1 and bgiorno=1 and bformula=0 and idformula=0 and ore=0 and idfascia=0 and idsettore=0 and prezzo1='5,00' and prezzo2='0,00' and nTab=1"))
+
+        ' The booking's search: a Monday finds it, a Tuesday doesn't; the low-season day costs 5.
+        Dim lun As New Date(2024, 6, 3)
+        Assert.Equal(1, VociTrovate("2", lun, lun).Count)
+        Assert.Equal(0, VociTrovate("2", lun.AddDays(1), lun.AddDays(1)).Count)
+        Assert.Equal("5", getPrezzoArticolo(lun, 1, 0, 0, VociTrovate("2", lun, lun)(0)))
+
+        Clic(f.dgvListino, "Lettino", 0)
+        f.toolModifica.PerformClick()
+        Assert.True(f._chkRegole_2.Checked)
+        Assert.Equal(0, f.cmbGiorno.SelectedIndex)
+        f._cmbPrezzo_0.Text = "6,00"
+        f._cmdSceltaSpostamento_1.PerformClick()
+        f._cmdSceltaSpostamento_1.PerformClick()
+        Assert.Equal(1L, Valore("select count(*) from tblListino where idarticolo='-2;' and prezzo1='6,00' and giorno=1"))
+
+        Clic(f.dgvListino, "Lettino", 0)
+        Risposte.Enqueue(DialogResult.Yes)
+        Con(AddressOf f.toolElimina.PerformClick)
+        Assert.Equal(0L, Valore("select count(*) from tblListino where idarticolo='-2;'"))
+    End Sub
+
+    ''' <summary>
+    ''' A package of both articles for a formula (Monday and Wednesday) in a sector: found for either
+    ''' article over a stay with a Monday or a Wednesday and by its sector; not for a single day, another sector
+    ''' or days outside the formula.
+    ''' </summary>
+    <Fact>
+    Public Sub RegoleDiRicercaPacchettoFormulaESettore()
+        Esegui("insert into tblFormule (id,descrizione,lun,mer) values (1,'Lun-Mer',1,1)")
+        ApriListino("Estate")
+        f.chkSelMultipla.Checked = True
+        Articoli("1", "2")
+        f.toolNuovo.PerformClick()
+        f._chkRegole_2.Checked = True
+        f._optG_1.Checked = True
+        f._cmdSceltaAggiorna_2.PerformClick()
+        f.cmbFormule.SelectedIndex = 0
+        f._chkRegole_3.Checked = True
+        f.cmbSettore.SelectedIndex = 0
+        f._chkRegole_4.Checked = True
+        f._cmbPrezzo_0.Text = "30"
+        f._cmdSceltaSpostamento_1.PerformClick()
+        f._cmdSceltaSpostamento_1.PerformClick()
+        Assert.Equal(1L, Valore("select count(*) from tblListino where idarticolo='-2;-1;' and quantita='-1;-1;' and bpacco=1 and bformula=1 and idformula=1 and giorno=0 and bsettore=1 and idsettore=1 and bprezzofisso=1"))
+
+        Dim lun As New Date(2024, 6, 3)
+        Assert.Equal(1, VociTrovate("1", lun, lun.AddDays(1), " AND tblListino.idsettore=1").Cast(Of DataRow).Count(Function(r) r("bprezzofisso")))
+        Assert.Equal(1, VociTrovate("2", lun, lun.AddDays(1)).Cast(Of DataRow).Count(Function(r) r("bprezzofisso")))
+        Assert.Equal(0, VociTrovate("2", lun.AddDays(1), lun.AddDays(1)).Count)
+        Assert.Equal(0, VociTrovate("2", lun, lun.AddDays(1), " AND tblListino.idsettore=2").Count)
+        Assert.Equal(0, VociTrovate("2", lun.AddDays(3), lun.AddDays(4)).Count)
+    End Sub
+
+    ''' <summary>Opens the rules step of a new entry for the Ombrellone of list Estate.</summary>
+    Private Sub NuovaVoce()
+        ApriListino("Estate")
+        Articoli("1")
+        f.toolNuovo.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub FasceFormuleESettoriDaiLoroPulsanti()
+        NuovaVoce()
+        f._chkRegole_1.Checked = True
+        f._chkRegole_2.Checked = True
+        f._optG_1.Checked = True
+        f._chkRegole_3.Checked = True
+        Dialogo = Sub(d)
+                      Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
+                      n.txtFascia.Text = "Mattina"
+                      n._cmbFasciaDa_0.Text = "08" : n._cmbFasciaDa_1.Text = "00"
+                      n._cmbFasciaA_0.Text = "12" : n._cmbFasciaA_1.Text = "30"
+                      n.cmdRicercaConferma.PerformClick()
+                  End Sub
+        Con(AddressOf f._cmdRicercaNuovo_1.PerformClick)
+        Assert.Equal("Mattina 08:00 - 12:30", f.cmbFasciaOraria.Items(0))
+
+        Dialogo = Sub(d)
+                      Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
+                      n.txtCombinazione.Text = "Weekend"
+                      n._chkGiorno_6.Checked = True : n._chkGiorno_7.Checked = True
+                      n.cmdRicercaConferma.PerformClick()
+                  End Sub
+        Con(AddressOf f._cmdRicercaNuovo_2.PerformClick)
+        Assert.Equal({"Weekend"}, f.cmbFormule.Items.Cast(Of String))
+        Assert.Equal(1L, Valore("select count(*) from tblFormule where descrizione='Weekend' and sab=1 and dom=1 and lun=0 and ngiorni=2"))
+
+        Dialogo = Sub(d)
+                      Dim s As frmSettori = DirectCast(d, frmSettori)
+                      s._Toolbar1_Button1.PerformClick()
+                      s.txtSettore.Text = "Pedana"
+                      s.lblColore.BackColor = Color.Blue
+                      s._Toolbar1_Button3.PerformClick()
+                      s.Close()
+                  End Sub
+        Con(AddressOf f._cmdRicercaNuovo_3.PerformClick)
+        Assert.Equal({"Pedana", "Prima fila"}, f.cmbSettore.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub PrezzoUnicoELettereRifiutate()
+        NuovaVoce()
+        Dim tasto = Function(c As Char)
+                        Dim e As New KeyPressEventArgs(c)
+                        f.txtPrezzoUnico.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtPrezzoUnico, {e})
+                        Return e.Handled
+                    End Function
+        Assert.True(tasto("a"c))
+        Assert.False(tasto("7"c))
+        f.txtPrezzoUnico.Text = "7"
+        f.cmdRicercaPrezzoUnico.PerformClick()
+        Assert.Equal({"7,00", "7,00", "7,00"}, {f._cmbPrezzo_0.Text, f._cmbPrezzo_1.Text, f._cmbPrezzo_2.Text})
+    End Sub
+
+    <Fact>
+    Public Sub StampaEdEsportaIlListinoDellArticolo()
+        ApriListino("Estate")
+        Articoli("1")
+        Assert.Equal("Ombrellone giornaliero", f.dgvListino.Item(0, 0).Value)
+        ' The print dialog opens on the list shown (this machine has no printer: it is cancelled).
+        Risposte.Enqueue(DialogResult.Cancel)
+        Con(AddressOf f.btnRicercaStampaListinoArticolo.PerformClick)
+        Assert.Equal({"Print"}, Messaggi)
+
+        Dim prima As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = cartella
+        Try
+            Con(AddressOf f.btnRicercaEsportaListinoArticolo.PerformClick)
+        Finally
+            Environment.CurrentDirectory = prima
+        End Try
+        Assert.NotEmpty(IO.Directory.GetFiles(cartella, "LISTINO Estate*"))
+    End Sub
+End Class
