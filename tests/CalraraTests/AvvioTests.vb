@@ -176,9 +176,9 @@ Public Class AvvioTests
         Dim m As frmMain = Principale()
         Assert.Equal(Privilegi.AMMINISTRATORE, nPrivilegi)
         Assert.True(m.mnuArchivio.Available And m.mnuStrumenti.Available)
-        ' Activities are not among the installed modules: their tab is the "not in licence" panel.
+        ' Activities are among the trial's modules: their tab is the list of enrolments.
         Assert.Equal(3, m.TabControl1.TabPages.Count)
-        Assert.Null(m.TabControl1.TabPages(0).Form)
+        Assert.IsType(Of frmElencoIscrizioni)(m.TabControl1.TabPages(0).Form)
         Assert.IsType(Of frmArchivioPrenotazioni)(m.TabControl1.TabPages(1).Form)
         Assert.IsType(Of frmMappaMain)(m.TabControl1.TabPages(2).Form)
         Assert.Equal(8, m.toolStripDownApplicazioni.DropDownItems.Count)

@@ -221,8 +221,14 @@ Public Class ConfigurazioneTests
         Dim prima = Process.GetProcesses().Select(Function(p) p.Id).ToList()
         Assert.True(mdlRunFile.RunFile("Backup Calrara.exe", dir, ProcessWindowStyle.Normal, ""))
         ' The started program is found by its command line and ended here, by its id.
-        Dim avviati = Process.GetProcesses().Where(Function(p) Not prima.Contains(p.Id) AndAlso IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso
+        ' Its command line names it only once the runtime has loaded it: look for a few seconds.
+        Dim avviati As New List(Of Process)
+        For i As Integer = 1 To 50
+            avviati = Process.GetProcesses().Where(Function(p) Not prima.Contains(p.Id) AndAlso IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso
                                                        IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(IO.Path.Combine(dir, "Backup Calrara.exe"))).ToList()
+            If avviati.Count > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
         Assert.NotEmpty(avviati)
         avviati.ForEach(Sub(p) p.Kill())
     End Sub
