@@ -293,8 +293,6 @@ Friend Class frmDisegnaArticoli
 		selezionato = 0
 		bModificato = False
 
-        Me.Show()
-
 	End Sub
 	Private Sub disegnaGrigliaAccessori()
 

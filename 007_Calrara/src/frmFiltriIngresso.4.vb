@@ -7,4 +7,9 @@ Partial Public Class frmFiltriIngresso
     Private strDescrizioneUtente As String
     Private bModifica As Boolean
 
+    ' No part of the form held the constructor that builds its controls.
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
 End Class

@@ -1,7 +1,5 @@
 Imports ADODB.OleDb
 
-<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("EntriesTests")>
-
 Partial Friend Class frmIngressi
 
     ''' <summary>

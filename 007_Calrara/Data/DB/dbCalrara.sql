@@ -324,3 +324,17 @@ INSERT INTO Documenti (iddocumento, documento) VALUES ('IDENT', 'CARTA DI IDENTI
 INSERT INTO Codici_TipoAlloggiato (idtipo_alloggiato, tipo_alloggiato) VALUES
   ('16', 'OSPITE SINGOLO'), ('17', 'CAPO FAMIGLIA'), ('18', 'CAPO GRUPPO'), ('19', 'FAMILIARE'),
   ('20', 'MEMBRO GRUPPO');
+
+-- The entry rules (idregola = EnumConstFiltriIngresso, funz_controllo its name, pan_parametri the
+-- panel of frmFiltriIngresso holding its parameters) and one positive and one negative message each.
+INSERT INTO tblRegole (idregola, descrizione, funz_controllo, pan_parametri, bSoloMessaggio, bBloccaSeNegativo) VALUES
+  (1, 'Orario apertura', 'ORARIO_ATTIVITA', '', 0, 1), (2, 'Saldo conti', 'SALDO_CONTI', '', 0, 1),
+  (3, 'Saluto ingresso', 'SALUTO_IN', '', 1, 0), (4, 'Saluto uscita', 'SALUTO_OUT', '', 1, 0),
+  (5, 'Comunicazione servizio', 'COM_SERVIZIO', 'panComunicazioneServizio', 1, 0),
+  (6, 'Saldo gestione', 'SALDO_GESTIONE', '', 0, 1), (7, 'Dati profilo', 'DATI_PROFILO', 'panDatiMancanti', 0, 1),
+  (8, 'Scadenza iscrizione', 'ISCRIZ_SCADENZA', 'panScadenza', 0, 1),
+  (9, 'Scadenza certificato', 'CERT_SCADENZA', 'panScadenza', 0, 1),
+  (10, 'Margine orario', 'MARGINE_ORARIO', 'panMargineIngressoUscita', 0, 1),
+  (11, 'Passaggio libero', 'PASS_LIBERO', '', 1, 0);
+INSERT INTO tblRegoleNote (idregola, bPositivo, descrizione, bAttiva, bSoloMessaggio)
+  SELECT idregola, 1, '', 0, bSoloMessaggio FROM tblRegole UNION ALL SELECT idregola, 0, '', 0, bSoloMessaggio FROM tblRegole;
