@@ -293,6 +293,8 @@ Friend Class frmDisegnaArticoli
 		selezionato = 0
 		bModificato = False
 
+        Me.Show()
+
 	End Sub
 	Private Sub disegnaGrigliaAccessori()
 
