@@ -116,8 +116,7 @@ Public Class JetTests
     Public Sub OleDbFillEIdentity()
         Dim conn As New OleDb.OleDbConnection(strConn)
         conn.Open()
-        ' mdlParametriConnessioni.EseguiQueryDataset with bCatturaID
-        Call New OleDb.OleDbCommand("INSERT INTO tblRegole (idregola, descrizione) VALUES (5, 'orario')", conn).ExecuteNonQuery()
+        ' mdlParametriConnessioni.EseguiQueryDataset with bCatturaID (rule 5 is one of the schema's rules)
         Call New OleDb.OleDbCommand("INSERT INTO tblRegoleUtenti (idutente, idregola, bAbilitato) VALUES (1, 5, true)", conn).ExecuteNonQuery()
         Assert.Equal(1, CType(New OleDb.OleDbCommand("SELECT@@IDENTITY", conn).ExecuteScalar, Integer))
         ' ApriDataset with mdlImpronte's rule query: Jet names the doubled column "tblRegole.idregola"
