@@ -85,18 +85,18 @@ Public MustInherit Class Cancello
         End Using
     End Sub
 
+    ''' <summary>Answers the innermost dialog only: the print preview may open an error box over itself.</summary>
     Private Sub RispondiDialoghi(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Modal Then Continue For
-            If f.GetType().Namespace.StartsWith("System.Windows.Forms") OrElse TypeOf f Is PrintPreviewDialog Then
-                Messaggi.Add(f.Text)
-                f.DialogResult = If(Risposte.Count > 0, Risposte.Dequeue(), DialogResult.OK)
-            ElseIf Azioni.ContainsKey(f.GetType()) Then
-                Dim a = Azioni(f.GetType())
-                Azioni.Remove(f.GetType())
-                f.BeginInvoke(Sub() a(f)) ' the tick returns, so later ticks answer the dialogs that a opens
-            End If
-        Next
+        Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal)
+        If f Is Nothing Then Exit Sub
+        If f.GetType().Namespace.StartsWith("System.Windows.Forms") OrElse TypeOf f Is PrintPreviewDialog Then
+            Messaggi.Add(f.Text)
+            f.DialogResult = If(Risposte.Count > 0, Risposte.Dequeue(), DialogResult.OK)
+        ElseIf Azioni.ContainsKey(f.GetType()) Then
+            Dim a = Azioni(f.GetType())
+            Azioni.Remove(f.GetType())
+            f.BeginInvoke(Sub() a(f)) ' the tick returns, so later ticks answer the dialogs that a opens
+        End If
     End Sub
 
 End Class
