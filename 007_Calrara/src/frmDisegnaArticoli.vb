@@ -67,6 +67,8 @@ Friend Class frmDisegnaArticoli
 			End If
 
 			.ResumeLayout()
+			' Mono doesn't repaint a cell when its style's colour changes.
+			.Invalidate()
 			' Resets the tool to Nessuno so a stale selection is not applied to the redrawn map.
 			ClickOggetto(_cmdOggetto_0.Text, _cmdOggetto_0.Tag)
 		End With
@@ -168,8 +170,11 @@ Friend Class frmDisegnaArticoli
                 r2 = .SelectedCells.Item(.SelectedCells.Count - 1).ColumnIndex
             End If
 
-            ' Both loops count upward from the last selected cell's index to the first's. They run
-            ' only when the last cell's row and column are not beyond the first's.
+            ' Windows lists the selected cells from the last one selected, Mono in grid order: the
+            ' ends are put in Windows order, so both loops count upward over the selection's rows
+            ' and columns.
+            Dim t As Short = r1 : r1 = Math.Max(r1, r2) : r2 = Math.Min(t, r2)
+            t = c1 : c1 = Math.Max(c1, c2) : c2 = Math.Min(t, c2)
             For rig = r2 To r1
                 ' Restart mode resets the counter at each outer step. Starting from 1 on a 2 x 3
                 ' horizontal selection gives 1 2 3 / 1 2 3, while continue mode gives 1 2 3 / 4 5

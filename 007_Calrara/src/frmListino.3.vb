@@ -282,7 +282,7 @@ Partial Friend Class frmListino
     End Sub
 
     Private Sub btnRicercaArchivioArticoli_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRicercaArchivioArticoli.Click
-        frmDisegnaArticoli.ShowDialog()
+        frmArticoliPrenotazione.ShowDialog()
         treeCat.CaricaTreeCategorieArticoli(chkSelMultipla.Checked)
         tmpIdArticolo = "" : txtArticoliSelezionati.Text = ""
         caricaVociArticoli()

@@ -44,6 +44,7 @@ Public MustInherit Class Spiaggia
                "insert into tblListino (idrif,descrizione,idarticolo,quantita,ore,idfascia,idformula,giorno,idsettore,prezzo1,prezzo2,prezzo3,nTab) values (1,'Ombrellone giornaliero','-1;','-1;',0,0,0,0,0,'10,00','15,00','20,00',1)")
         mdlGenericFunction.InizializzaSeparatoreOrario()
         mdlParametriDaMain.inizializzaParametriXAvvio()
+        mdlPublic.getImpostazioni()
         mdlPublic.nTabSelezionato = 1
         mdlPublic.strTabSelezionato = "CALRARA"
     End Sub
