@@ -26,6 +26,8 @@ Public Class frmMappaMain
 
     Private Sub frmMappaMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         mdlGrafica.impostaSfondo(Me, "")
+        ' A new map (e.g. after "Cambia utente") has no articles loaded: its first update reloads them.
+        bForzaRidisegnoMappaMain = True
         AddHandler ObjCercaCliente1.btnCerca.Click, AddressOf cmbNominativo_Click
         fraPrenotazioni.BackColor = Color.Transparent
         panOggettiMappa.BackColor = Color.Transparent
@@ -146,7 +148,7 @@ Public Class frmMappaMain
                 Dim rsTmp As New DataSet
                 If bNotDatasetEof(rsTmp, sql, strConn, Nothing) Then
                     For Each rTmp As DataRow In rsTmp.Tables(0).Rows
-                        itmX.SubItems.Item(1).Text = VuotoNumero(itmX.SubItems.Item(1).Text) & rTmp("conteggio").ToString
+                        itmX.SubItems.Item(1).Text = CDbl(VuotoNumero(itmX.SubItems.Item(1).Text)) + CDbl(rTmp("conteggio"))
                     Next
                     rsTmp.Clear()
                 Else
@@ -265,21 +267,21 @@ Public Class frmMappaMain
                             Try
                                 Select Case CInt(r("usaIcona"))
                                     Case 0
-                                        .IconaOccupato(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icooccupato").ToString)
-                                        .IconaLibero(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icolibero").ToString)
+                                        .IconaOccupato(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icooccupato").ToString)))
+                                        .IconaLibero(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icolibero").ToString)))
                                     Case 1
-                                        .IconaOccupato(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icooccupato").ToString)
-                                        .IconaLibero(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icolibero").ToString)
-                                        .IconaOccupatoPagato(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icooccupato_pagato").ToString)
+                                        .IconaOccupato(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icooccupato").ToString)))
+                                        .IconaLibero(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icolibero").ToString)))
+                                        .IconaOccupatoPagato(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icooccupato_pagato").ToString)))
                                     Case 2
-                                        .IconaOccupato(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icooccupato").ToString)
-                                        .IconaLibero(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icolibero").ToString)
-                                        .IconaOccupatoNonPagato(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icooccupato_nonpagato").ToString)
+                                        .IconaOccupato(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icooccupato").ToString)))
+                                        .IconaLibero(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icolibero").ToString)))
+                                        .IconaOccupatoNonPagato(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icooccupato_nonpagato").ToString)))
                                     Case 3
-                                        .IconaOccupato(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icooccupato").ToString)
-                                        .IconaLibero(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icolibero").ToString)
-                                        .IconaOccupatoPagato(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icooccupato_pagato").ToString)
-                                        .IconaOccupatoNonPagato(idArticolo) = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & r("icooccupato_nonpagato").ToString)
+                                        .IconaOccupato(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icooccupato").ToString)))
+                                        .IconaLibero(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icolibero").ToString)))
+                                        .IconaOccupatoPagato(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icooccupato_pagato").ToString)))
+                                        .IconaOccupatoNonPagato(idArticolo) = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & r("icooccupato_nonpagato").ToString)))
                                 End Select
                             Catch ex As Exception
 
@@ -446,7 +448,7 @@ Public Class frmMappaMain
         If strImg <> "" Then
             Try
                 panOggettiMappa.BackgroundImageLayout = ImageLayout.Stretch
-                panOggettiMappa.BackgroundImage = Drawing.Image.FromFile(objConnessioni.pathImgPersonalizzate & strImg)
+                panOggettiMappa.BackgroundImage = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgPersonalizzate & strImg)))
             Catch ex As Exception
 
             End Try

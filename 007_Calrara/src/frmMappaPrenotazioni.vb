@@ -367,6 +367,7 @@ Friend Class frmMappaPrenotazioni
 
     Private Sub disegnaGrigliaXStampa()
         With grid
+            .AllowUserToAddRows = True
 
             .RowCount = 1
             .ColumnCount = 7
@@ -434,6 +435,9 @@ Friend Class frmMappaPrenotazioni
             query = getQueryOccupazioni(dt1, dt2, tmpIdAcc, "", "", ",tblPrenotazioni.cod_cli", False, ordinePer, "", ";")
 
             If Not bRsEOF(query, False) Then
+                ' One real row per occupation: Mono reads a value written into the new-row
+                ' placeholder back empty, which lost the last occupation of the list.
+                .AllowUserToAddRows = False
                 .RowCount = rs.RecordCount
                 Dim riga As Integer = 0
                 Do While Not rs.EOF

@@ -392,9 +392,9 @@ Module mdlEditorFunzioniOggetti
                             ' The free icon is preferred; the occupied icon is used only when the
                             ' free one is empty.
                             If Nullo(rs2.Fields("icolibero")) <> "" Then
-                                .BackgroundImage = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & rs2.Fields("icolibero").Value)
+                                .BackgroundImage = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & rs2.Fields("icolibero").Value)))
                             ElseIf Nullo(rs2.Fields("icooccupato")) <> "" Then
-                                .BackgroundImage = Drawing.Image.FromFile(objConnessioni.pathImgArticoli & rs2.Fields("icooccupato").Value)
+                                .BackgroundImage = Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(objConnessioni.pathImgArticoli & rs2.Fields("icooccupato").Value)))
                             End If
                             htPersonalizzazioneFiglio(i).Add("Codice", rs2.Fields("idaccessorio").Value)
                             htPersonalizzazioneFiglio(i).Add("BackgroundImage", .BackgroundImage)

@@ -1,0 +1,92 @@
+''' <summary>
+''' The beach map (frmMappaMain) on the bookings of the wizard: its icons are files of the
+''' articles' folder, named with the backslash path the program keeps.
+''' </summary>
+Public Class MappaTests
+    Inherits Spiaggia
+
+    Public Sub New()
+        Using b As New Bitmap(1, 1)
+            b.Save(IO.Path.Combine(cartella, "o.png"))
+        End Using
+        Esegui("update tblCartelleCondivise set pathAssoluto='" & cartella & "\' where variabile='pathImgArticoli';" &
+               "update tblArticoliPrenotazione set usaIcona=0, icolibero='o.png', icooccupato='o.png'")
+        mdlParametriDaMain.inizializzaParametriXAvvio()
+    End Sub
+
+    ''' <summary>The map, open as in the main window, showing dal to al (and dalle to alle).</summary>
+    Private Shared Function Mappa(ByVal dal As Date, ByVal al As Date, Optional ByVal dalle As Object = Nothing, Optional ByVal alle As Object = Nothing) As frmMappaMain
+        Dim f As frmMappaMain = Calrara.My.MyProject.Forms.frmMappaMain
+        f.Show()
+        CaricaMappaMain(dal, al, dalle, alle)
+        Return f
+    End Function
+
+    Private Shared Function Posto(ByVal f As frmMappaMain, ByVal n As String) As clsOggettoMappa
+        Return f.panOggettiMappa.Controls.OfType(Of clsOggettoMappa)().Single(Function(o) o.Descrizione = n)
+    End Function
+
+    ''' <summary>Answers the customer search window by typing nome and picking the first row.</summary>
+    Private Shared Sub CercaCliente(ByVal nome As String)
+        For Each r As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name = "frmRicercaCliente" AndAlso x.Visible).ToList()
+            r.Controls.Find("txtRicerca", True)(0).Text = nome
+            Dim g As DataGridView = r.Controls.Find("dgvRicerca", True)(0)
+            If g.RowCount > 0 Then Evento(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+            If Not r.IsDisposed Then r.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MappaDelPeriodoConOccupatiFiltriConteggioERicercaCliente()
+        Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 2))
+        Dim f As frmMappaMain = Mappa(#6/30/2027#, #6/30/2027#)
+        With Posto(f, "2")
+            Assert.Equal("Occupato|Mario Rossi|1", .Stato & "|" & .Cliente & "|" & .CodiceCliente)
+            Assert.Same(.ImmagineOccupato, .Immagine)
+            Assert.NotNull(.Immagine)
+        End With
+        Assert.Equal("Libero", Posto(f, "1").Stato)
+        Assert.Equal("1", f.lstOccupazioni.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Ombrellone").SubItems(1).Text)
+
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub() CercaCliente("Rossi")
+            t.Start()
+            Con(AddressOf f.ObjCercaCliente1.btnCerca.PerformClick)
+        End Using
+        Assert.Equal(Color.LightGray, Posto(f, "2").BackColor)
+        Assert.Equal(Color.Transparent, Posto(f, "1").BackColor)
+
+        ' Only offers: the confirmed booking leaves its place free.
+        f.cmbTipoPrenotazione.SelectedIndex = 1
+        Assert.Equal("Libero", Posto(f, "2").Stato)
+    End Sub
+
+    <Fact>
+    Public Sub PostoAOreOccupatoSoloNelleSueOre()
+        Esegui("insert into tblListino (idlistino,descrizione,idarticolo,quantita,ore,idfascia,idformula,giorno,idsettore,prezzo1,nTab) values (2,'Ombrellone a ore','-1;','-1;',3,0,0,0,0,'5,00',1);" &
+               "insert into tblPrenotazioni (idpren,cod_cli,dal,al,bConfermata,terminata,nTab) values (1,2,'2027-06-30 00:00:00','2027-06-30 00:00:00',1,0,1);" &
+               "insert into tblPrenotazioniArticoli (idpren,idlistino,descrizione,nquant,dalle,alle) values (1,2,'Ombrellone a ore',1,'09:00','12:00');" &
+               "insert into tblPrenotazioniPosti (idpren,idlistino,idarticolo,posto) values (1,2,1,'3');" &
+               "insert into tblPrenotazioniDate values (1,'2027-06-30 00:00:00')")
+        Assert.Equal("Occupato", Posto(Mappa(#6/30/2027#, #6/30/2027#, "10:00", "11:00"), "3").Stato)
+        Assert.Equal("Libero", Posto(Mappa(#6/30/2027#, #6/30/2027#, "13:00", "14:00"), "3").Stato)
+    End Sub
+
+    <Fact>
+    Public Sub OperazioniRapideSulPostoOccupatoESulLibero()
+        Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 2))
+        Dim f As frmMappaMain = Mappa(#6/30/2027#, #6/30/2027#)
+        Evento(Posto(f, "2"), "OnClick", EventArgs.Empty)
+        Assert.False(f.cmdRicercaOpRapida_4.Visible)
+        Con(AddressOf f.cmdRicercaOpRapida_0.PerformClick)
+        Dim p As frmPrenotazione = Calrara.My.MyProject.Forms.frmPrenotazione
+        Assert.Equal("1|Mario Rossi", p.lblCodPren.Text & "|" & p.ObjCercaCliente1.lblNome.Text)
+        Chiudi(p)
+
+        Evento(Posto(f, "1"), "OnClick", EventArgs.Empty)
+        Con(AddressOf f.cmdRicercaOpRapida_4.PerformClick)
+        p = Calrara.My.MyProject.Forms.frmPrenotazione
+        Assert.Equal("-|30/06/2027", p.lblCodPren.Text & "|" & p.dtPren_0.Text)
+    End Sub
+
+End Class
