@@ -10,7 +10,7 @@ Public Class AttivitaTests
                 f._Toolbar1_Button1.PerformClick()
                 f.txtSala.Text = "Sala pesi"
                 f._Toolbar1_Button3.PerformClick()
-                Clic(f.dgvSale, 1)
+                Clic(f.dgvSale, 0, 1)
                 f.txtSala.Text = "Sala corsi"
                 f._Toolbar1_Button3.PerformClick()
             End Sub)
@@ -32,7 +32,7 @@ Public Class AttivitaTests
                 f.txtPrezzo.Text = "15,50"
                 f.txtMaxPartecipanti.Text = "12"
                 f._Toolbar1_Button3.PerformClick()
-                Clic(f.dgvAttivita, 2)
+                Clic(f.dgvAttivita, 0, 2)
                 f.txtAttivita.Text = "Zumba kids"
                 f._Toolbar1_Button3.PerformClick()
             End Sub)
@@ -145,7 +145,7 @@ Public Class AttivitaTests
         Con(AddressOf i.Show)
         Pilota("frmRicercaCliente", Sub() Premi(i.ObjCercaCliente1.btnCerca),
                Sub(r)
-                   Clic(CType(r, frmRicercaCliente).dgvRicerca, 0)
+                   Clic(CType(r, frmRicercaCliente).dgvRicerca, 0, 0)
                    CType(r, frmRicercaCliente).cmdRicercaConferma.PerformClick()
                End Sub)
         Con(Sub() i.toolRegIngresso.PerformClick())

@@ -1,64 +1,18 @@
-Imports Mono.Data.Sqlite
-
-' The program keeps its connection, recordsets and tab in shared modules: one test at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
-''' Each test gets its own settings folder (XDG_CONFIG_HOME is %APPDATA% under Mono) whose
-''' Calrara\config.ini names a database built from 007_Calrara/Data/DB/dbCalrara.sql, with the
-''' ALLOGGIATI module (its guest types, countries, towns and documents come with the schema) and tab 1. Message boxes
-''' and other dialogs, and the trial's notice, get the queued answers (OK when none is left).
+''' The ALLOGGIATI module (its guest types, countries, towns and documents come with the schema) and
+''' tab 1. The trial's notice gets the queued answers too.
 ''' </summary>
 Public MustInherit Class Albergo
-    Implements IDisposable
+    Inherits Resort
 
-    Protected ReadOnly cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-    Protected ReadOnly radice As IO.DirectoryInfo
-    Protected ReadOnly Risposte As New Queue(Of DialogResult)
     Protected ReadOnly oggi As String = Today.ToString("dd/MM/yyyy")
-    Private ReadOnly db As SqliteConnection
 
     Protected Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-        radice = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not IO.File.Exists(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql"))
-            radice = radice.Parent
-        End While
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Calrara"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Data", "DB"))
-        IO.File.WriteAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & cartella & vbLf & "Locale=True" & vbLf)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
-        mdlINI.INI.PercorsoIni = ""
-        db = New SqliteConnection("Data Source=" & IO.Path.Combine(cartella, "Data", "DB", "dbCalrara.mdb") & ";Version=3")
-        db.Open()
-        Esegui(IO.File.ReadAllText(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql")))
         Esegui("insert into tblInstallazioni (id,applicazione) values (1,'CALRARA'),(4,'ALLOGGIATI')")
-        mdlGenericFunction.InizializzaSeparatoreOrario()
-        mdlParametriDaMain.inizializzaParametriXAvvio()
-        mdlPublic.nTabSelezionato = 1
+        Inizializza()
         mdlPublic.inizializzaAlloggiati()
+        Avvisi.Add(GetType(frmMsgDemo))
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Dispose()
-        Next
-        mdlGenericFunction.chiudiConnessione(False)
-        db.Close()
-        IO.Directory.Delete(cartella, True)
-    End Sub
-
-    Protected Sub Esegui(ByVal sql As String)
-        Using c As New SqliteCommand(sql, db)
-            c.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Protected Function Valore(ByVal sql As String) As Object
-        Using c As New SqliteCommand(sql, db)
-            Return c.ExecuteScalar()
-        End Using
-    End Function
 
     ''' <summary>
     ''' Customer 1: Mario Rossi, head of family (card 1, living in Rome), and his daughter Lucia,
@@ -74,28 +28,10 @@ Public MustInherit Class Albergo
         Next
     End Sub
 
-    ''' <summary>Runs passo while dialogs get the queued answers; modal forms it opens of type T get azione first.</summary>
-    Protected Sub Con(ByVal passo As Action)
-        Con(Of Form)(passo, Nothing)
-    End Sub
-
-    Protected Sub Con(Of T As Form)(ByVal passo As Action, ByVal azione As Action(Of T))
-        Using tDialoghi As New Timer With {.Interval = 50}
-            AddHandler tDialoghi.Tick, Sub()
-                                           For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                               If azione IsNot Nothing AndAlso TypeOf f Is T AndAlso f.Visible AndAlso f.Modal Then
-                                                   ' Run from the form's queue, so that the timer goes on answering the boxes it opens.
-                                                   Dim a As Action(Of T) = azione
-                                                   azione = Nothing
-                                                   f.BeginInvoke(a, f)
-                                               ElseIf f.Modal AndAlso (f.GetType().Namespace.StartsWith("System.Windows.Forms") OrElse TypeOf f Is frmMsgDemo) Then
-                                                   f.DialogResult = If(Risposte.Count > 0, Risposte.Dequeue(), DialogResult.OK)
-                                               End If
-                                           Next
-                                       End Sub
-            tDialoghi.Start()
-            passo()
-        End Using
+    ''' <summary>Runs passo while the first modal form of type T that it opens gets azione.</summary>
+    Protected Overloads Sub Con(Of T As Form)(ByVal passo As Action, ByVal azione As Action(Of T))
+        Azioni(GetType(T)) = Sub(f) azione(f)
+        Con(passo)
     End Sub
 
     ''' <summary>Types the name into a file dialog and confirms it, as the user does.</summary>

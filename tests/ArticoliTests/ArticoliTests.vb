@@ -1,92 +1,24 @@
-Imports Mono.Data.Sqlite
-
-' The program keeps its connection, recordsets and tab in shared modules: one test at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
-''' Archivio → Articoli (frmArticoliPrenotazione), driven as the user does on a database built from
-''' 007_Calrara/Data/DB/dbCalrara.sql in a settings folder of its own (XDG_CONFIG_HOME), with the
-''' two icon columns frmMain adds, the category Spiaggia (1) and the icon folder IMG holding
-''' sole.png; the tab is 1. Message boxes get the queued answers (OK when none is left).
+''' Archivio → Articoli (frmArticoliPrenotazione), driven as the user does, with the two icon columns
+''' frmMain adds, the category Spiaggia (1) and the icon folder IMG holding sole.png.
 ''' </summary>
 Public Class ArticoliTests
-    Implements IDisposable
+    Inherits Resort
 
-    Private ReadOnly cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-    Private ReadOnly Messaggi As New List(Of String)
-    Private ReadOnly Risposte As New Queue(Of DialogResult)
-    Private ReadOnly db As SqliteConnection
     Private ReadOnly f As New frmArticoliPrenotazione
 
     Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-        Dim radice As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not IO.File.Exists(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql"))
-            radice = radice.Parent
-        End While
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Calrara"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Data", "DB"))
         IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "IMG"))
-        IO.File.WriteAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & cartella & vbLf & "Locale=True" & vbLf)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
-        mdlINI.INI.PercorsoIni = ""
-        db = New SqliteConnection("Data Source=" & IO.Path.Combine(cartella, "Data", "DB", "dbCalrara.mdb") & ";Version=3")
-        db.Open()
-        Esegui(IO.File.ReadAllText(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql")))
         Esegui("alter table tblArticoliPrenotazione add column icoOccupato_pagato nvarchar(100);" &
                "alter table tblArticoliPrenotazione add column icoOccupato_nonpagato nvarchar(100);" &
                "insert into tblCategorieArticoli (id,descrizione,nTab) values (1,'Spiaggia',1)")
-        mdlGenericFunction.InizializzaSeparatoreOrario()
-        mdlParametriDaMain.inizializzaParametriXAvvio()
-        mdlPublic.nTabSelezionato = 1
+        Inizializza()
         objConnessioni.pathImgArticoli = IO.Path.Combine(cartella, "IMG") & IO.Path.DirectorySeparatorChar
         Using b As New Bitmap(8, 8)
             b.Save(objConnessioni.pathImgArticoli & "sole.png")
             b.Save(IO.Path.Combine(cartella, "ombra.png"))
         End Using
         Con(AddressOf f.Show)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            frm.Dispose()
-        Next
-        mdlGenericFunction.chiudiConnessione(False)
-        db.Close()
-        IO.Directory.Delete(cartella, True)
-    End Sub
-
-    Private Sub Esegui(ByVal sql As String)
-        Using c As New SqliteCommand(sql, db)
-            c.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Function Valore(ByVal sql As String) As Object
-        Using c As New SqliteCommand(sql, db)
-            Return c.ExecuteScalar()
-        End Using
-    End Function
-
-    ''' <summary>Runs passo while the message boxes it opens get the queued answers.</summary>
-    Private Sub Con(ByVal passo As Action)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If frm.Modal AndAlso frm.GetType().Namespace.StartsWith("System.Windows.Forms") Then
-                                           Messaggi.Add(frm.Text)
-                                           frm.DialogResult = If(Risposte.Count > 0, Risposte.Dequeue(), DialogResult.OK)
-                                       End If
-                                   Next
-                               End Sub
-            t.Start()
-            passo()
-        End Using
-    End Sub
-
-    ''' <summary>An event of a control as the user raises it (a click on a picture, leaving a box).</summary>
-    Private Shared Sub Evento(ByVal c As Control, ByVal nome As String)
-        GetType(Control).GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     Private Sub NuovoOmbrellone()

@@ -1,6 +1,14 @@
-''' <summary>The jobs of the forms that frmMain opens for bookings, rentals and settings.</summary>
+''' <summary>
+''' The jobs of the forms that frmMain opens for bookings, rentals and settings, with the customers
+''' Mario Rossi (1) and Anna Bianchi (2).
+''' </summary>
 Public Class FormsTests
-    Inherits Banco
+    Inherits Resort
+
+    Public Sub New()
+        Esegui("insert into tblClienti (cod_cli,nome,cognome) values (1,'Mario','Rossi'),(2,'Anna','Bianchi')")
+        Inizializza()
+    End Sub
 
     <Fact>
     Public Sub SettoriAggiuntaRifiutiEliminazione()
@@ -23,7 +31,7 @@ Public Class FormsTests
         Assert.Equal("1|Prima fila|" & ColorTranslator.ToOle(Color.Red), Valore("select group_concat(idsettore||'|'||descrizione||'|'||colore) from tblSettori where nTab=1"))
         Risposte.Enqueue(DialogResult.Yes)
         Con(Sub()
-                Clic(f.msSettori, 0)
+                Clic(f.msSettori, 0, 0)
                 f._Toolbar1_Button5.PerformClick()
             End Sub)
         Assert.Equal(0L, Valore("select count(*) from tblSettori") + Valore("select count(*) from tblSettoriAccessori"))
@@ -79,13 +87,13 @@ Public Class FormsTests
         Assert.Equal("1|15.0|11|1|NOLEGGIO", Valore("select idpren||'|'||totale||'|'||ntipo||'|'||cod_cli||'|'||strTipo from tblTotali"))
         Assert.Equal("Mario Rossi", f.msNoleggi(2, 0).Value)
         Con(Sub()
-                Clic(f.msNoleggi, 0)
+                Clic(f.msNoleggi, 0, 0)
                 f._Toolbar1_Button4.PerformClick()
             End Sub)
         Assert.Equal(1L, Valore("select saldato<>0 from tblNoleggi"))
         Risposte.Enqueue(DialogResult.Yes)
         Con(Sub()
-                Clic(f.msNoleggi, 0)
+                Clic(f.msNoleggi, 0, 0)
                 f._Toolbar1_Button3.PerformClick()
             End Sub)
         Assert.Equal(0L, Valore("select count(*) from tblNoleggi") + Valore("select count(*) from tblTotali"))
@@ -106,7 +114,7 @@ Public Class FormsTests
         Assert.Equal(0, f.msMovimenti.RowCount)
         f.cmbTipo.SelectedIndex = 1
         f._Toolbar1_Button1.PerformClick()
-        Clic(f.msMovimenti, 0)
+        Clic(f.msMovimenti, 0, 0)
         f._Toolbar1_Button3.PerformClick()
         Assert.Equal(1L, Valore("select bConfermata<>0 from tblPrenotazioni where idpren=1"))
     End Sub
@@ -116,7 +124,7 @@ Public Class FormsTests
         Esegui("insert into tblListaListini (id,descrizione,dataCreazione,bAttivo,nTab) values (1,'Base','2026-01-01',1,1),(2,'Speciale','2026-01-01',0,1),(1,'Altro','2026-01-01',1,2)")
         Dim f As New frmAssociazioneListini
         f.visualizza()
-        Clic(f.msListini, 1)
+        Clic(f.msListini, 0, 1)
         f._Toolbar1_Button1.PerformClick()
         Assert.Equal("2-1,1-2", Valore("select group_concat(id||'-'||nTab) from tblListaListini where bAttivo<>0"))
     End Sub

@@ -1,52 +1,17 @@
-Imports Mono.Data.Sqlite
-
-' The program keeps its connection, user and forms in shared modules: one test at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
-''' The start of the main program. Each test gets its own settings folder (XDG_CONFIG_HOME is
-''' %APPDATA% under Mono) whose Calrara\config.ini names it as the install folder, with a database
-''' built from 007_Calrara/Data/DB/dbCalrara.sql. Message boxes and the demo notice get OK.
+''' The start of the main program, on the settings folder and database of Resort. Message boxes and
+''' the demo notice get OK.
 ''' </summary>
 Public Class AvvioTests
-    Implements IDisposable
+    Inherits Resort
 
-    Private ReadOnly cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-    Private ReadOnly db As SqliteConnection
-
-    Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-        Dim radice As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not IO.File.Exists(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql"))
-            radice = radice.Parent
-        End While
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Calrara"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Data", "DB"))
-        IO.File.WriteAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & cartella & vbLf & "Locale=True" & vbLf)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
-        db = New SqliteConnection("Data Source=" & IO.Path.Combine(cartella, "Data", "DB", "dbCalrara.mdb") & ";Version=3")
-        db.Open()
-        Esegui(IO.File.ReadAllText(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql")))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         mdlPublic.bUscitaPermessa = False
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Dispose()
-        Next
-        mdlGenericFunction.chiudiConnessione(False)
-        db.Close()
-        IO.Directory.Delete(cartella, True)
-    End Sub
-
-    Private Sub Esegui(ByVal sql As String)
-        Using c As New SqliteCommand(sql, db)
-            c.ExecuteNonQuery()
-        End Using
+        MyBase.Dispose()
     End Sub
 
     ''' <summary>Runs passo while the modal windows it opens (message boxes, the demo notice) get OK.</summary>
-    Private Shared Sub Con(ByVal passo As Action)
+    Private Shared Shadows Sub Con(ByVal passo As Action)
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()

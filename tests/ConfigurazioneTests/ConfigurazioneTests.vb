@@ -1,31 +1,18 @@
-Imports Mono.Data.Sqlite
-
-' The program keeps its connection, settings and licence data in shared modules: one test at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
-''' The jobs of frmConfigurazione. Each test gets its own settings folder (XDG_CONFIG_HOME is
-''' %APPDATA% under Mono): Calrara\config.ini names Calrara\ itself as the installation, whose
-''' Data\DB\dbCalrara.mdb is built from 007_Calrara/Data/DB/dbCalrara.sql. The start runs behind
-''' the licence check (a new trial), and Amministratore is logged in. Message boxes get the queued
-''' answers (OK when none is left) and their captions are kept.
+''' The jobs of frmConfigurazione, installed in the settings folder Calrara\ itself. The start runs
+''' behind the licence check (a new trial), and Amministratore is logged in. Every dialog (the form
+''' under test is not one) gets the queued answers.
 ''' </summary>
 Public Class ConfigurazioneTests
-    Implements IDisposable
+    Inherits Resort
 
-    Private ReadOnly cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-    Private ReadOnly installazione As String = IO.Path.Combine(cartella, "Calrara")
-    Private ReadOnly Messaggi As New List(Of String)
-    Private ReadOnly Risposte As New Queue(Of DialogResult)
     Private ReadOnly f As frmConfigurazione
 
     Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
-        CreaDatabase(installazione)
+        MyBase.New("Calrara")
         IO.Directory.CreateDirectory(IO.Path.Combine(installazione, "Data", "IMG"))
-        IO.File.WriteAllText(IO.Path.Combine(installazione, "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & installazione & vbLf & "Locale=True" & vbLf)
         mdlGenericFunction.InizializzaSeparatoreOrario()
+        Avvisi.Add(GetType(Form)) ' the trial's notice too
         ' The lock as myInitLock sets it up, but for the program's folder, which the test host isn't.
         mdlControlliLicenza.mySwLockI = New MySwLock.MySwLockInterface
         mdlControlliLicenza.mySwLockI.setProduct("Calrara", "1.0", "chiave")
@@ -46,54 +33,6 @@ Public Class ConfigurazioneTests
         Messaggi.Clear()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            frm.Dispose()
-        Next
-        mdlGenericFunction.chiudiConnessione(False)
-        SqliteConnection.ClearAllPools()
-        IO.Directory.Delete(cartella, True)
-    End Sub
-
-    Private Shared Sub CreaDatabase(ByVal inst As String)
-        Dim radice As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not IO.File.Exists(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql"))
-            radice = radice.Parent
-        End While
-        IO.Directory.CreateDirectory(IO.Path.Combine(inst, "Data", "DB"))
-        Using db As New SqliteConnection("Data Source=" & IO.Path.Combine(inst, "Data", "DB", "dbCalrara.mdb") & ";Version=3")
-            db.Open()
-            Using c As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql")), db)
-                c.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    Private Function Valore(ByVal sql As String) As Object
-        Using db As New SqliteConnection("Data Source=" & IO.Path.Combine(installazione, "Data", "DB", "dbCalrara.mdb") & ";Version=3")
-            db.Open()
-            Using c As New SqliteCommand(sql, db)
-                Return c.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    ''' <summary>Runs passo while the dialogs it opens (but the form under test) get the queued answers.</summary>
-    Private Sub Con(ByVal passo As Action)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If frm.Modal AndAlso Not TypeOf frm Is frmConfigurazione Then
-                                           Messaggi.Add(frm.Text)
-                                           frm.DialogResult = If(Risposte.Count > 0, Risposte.Dequeue(), DialogResult.OK)
-                                       End If
-                                   Next
-                               End Sub
-            t.Start()
-            passo()
-        End Using
-    End Sub
-
     Private Function Chiama(ByVal metodo As String, ParamArray argomenti() As Object) As Object
         Return GetType(frmConfigurazione).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, argomenti)
     End Function
@@ -109,7 +48,7 @@ Public Class ConfigurazioneTests
         Assert.Equal({"ERRORE PERCORSO DATABASE", "ERRORE PERCORSO DATABASE"}, Messaggi)
         Assert.Equal("", f.txtPathDatabaseRete.Text)
 
-        CreaDatabase(rete)
+        CreaDatabase(rete).Close()
         f.rdDatabaseReteNoChange.Checked = True
         f.txtPathDatabaseRete.Text = rete
         Con(Sub() f.cmdSceltaSalva.PerformClick())
@@ -202,7 +141,7 @@ Public Class ConfigurazioneTests
                 f.lblOraAlle.Text = "19:00"
                 f.picSfondoMappa.Tag = sfondo
                 ' The user's click (Mono's PerformClick doesn't reach ItemClicked).
-                GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ToolStrip1, {New ToolStripItemClickedEventArgs(f.ToolStripButton2)})
+                Evento(f.ToolStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(f.ToolStripButton2))
                 f.cmbGestioni.SelectedIndex = 0
                 f.cmbGestioni.SelectedIndex = 1
             End Sub)

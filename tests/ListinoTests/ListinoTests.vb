@@ -1,105 +1,30 @@
-Imports Mono.Data.Sqlite
-
-' The program keeps its connection, recordsets and tab in shared modules: one test at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
-''' The price lists (Listino → Listino prezzi), driven as the user does on a database built from
-''' 007_Calrara/Data/DB/dbCalrara.sql in a settings folder of its own (XDG_CONFIG_HOME), holding
-''' the category Spiaggia with Ombrellone (1) and Lettino (2), the sector Prima fila (1), the
-''' lists Estate (1, in use, with "Ombrellone giornaliero" at 10/15/20 €) and Inverno (2); the tab
-''' is 1. Message boxes get the queued answers (OK when none is left); the next dialog of the
-''' program is handed to Dialogo.
+''' The price lists (Listino → Listino prezzi), driven as the user does, with the category Spiaggia
+''' holding Ombrellone (1) and Lettino (2), the sector Prima fila (1), the lists Estate (1, in use, with
+''' "Ombrellone giornaliero" at 10/15/20 €) and Inverno (2).
 ''' </summary>
 Public Class ListinoTests
-    Implements IDisposable
+    Inherits Resort
 
-    Private ReadOnly cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-    Private ReadOnly Messaggi As New List(Of String)
-    Private ReadOnly Risposte As New Queue(Of DialogResult)
-    Private Dialogo As Action(Of Form)
-    Private ReadOnly db As SqliteConnection
     Private ReadOnly f As frmListino
 
     Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-        Dim radice As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not IO.File.Exists(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql"))
-            radice = radice.Parent
-        End While
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Calrara"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Data", "DB"))
-        IO.File.WriteAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & cartella & vbLf & "Locale=True" & vbLf)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
-        mdlINI.INI.PercorsoIni = ""
-        db = New SqliteConnection("Data Source=" & IO.Path.Combine(cartella, "Data", "DB", "dbCalrara.mdb") & ";Version=3")
-        db.Open()
-        Esegui(IO.File.ReadAllText(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "dbCalrara.sql")))
         Esegui("insert into tblCategorieArticoli (id,descrizione,nTab) values (1,'Spiaggia',1);" &
                "insert into tblArticoliPrenotazione (idaccessorio,descrizione,quantita,bNumero,bDisattivato,idcat,nTab) values (1,'Ombrellone',0,1,0,1,1),(2,'Lettino',0,1,0,1,1);" &
                "insert into tblSettori (idsettore,descrizione,colore,nTab) values (1,'Prima fila','',1);" &
                "insert into tblListaListini (id,descrizione,dataCreazione,bAttivo,nTab) values (1,'Estate','2024-05-01',1,1),(2,'Inverno','2024-11-01',0,1);" &
                "insert into tblListino (idrif,descrizione,idarticolo,quantita,ore,idfascia,idformula,giorno,idsettore,prezzo1,prezzo2,prezzo3,nTab) values (1,'Ombrellone giornaliero','-1;','-1;',0,0,0,0,0,'10,00','15,00','20,00',1)")
-        mdlGenericFunction.InizializzaSeparatoreOrario()
-        mdlParametriDaMain.inizializzaParametriXAvvio()
-        mdlPublic.nTabSelezionato = 1
+        Inizializza()
         f = New frmListino
         Con(AddressOf f.visualizza)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            frm.Dispose()
-        Next
-        mdlGenericFunction.chiudiConnessione(False)
-        db.Close()
-        IO.Directory.Delete(cartella, True)
-    End Sub
-
-    Private Sub Esegui(ByVal sql As String)
-        Using c As New SqliteCommand(sql, db)
-            c.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Function Valore(ByVal sql As String) As Object
-        Using c As New SqliteCommand(sql, db)
-            Return c.ExecuteScalar()
-        End Using
-    End Function
-
-    ''' <summary>Runs passo while the modal windows it opens get the queued answers or Dialogo.</summary>
-    Private Sub Con(ByVal passo As Action)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If Not frm.Modal Then Continue For
-                                       If frm.Text = "Save As" Then
-                                           ' The file dialog saves under the name the program proposes.
-                                           Dim salva As Button = Tutti(frm).OfType(Of Button).First(Function(b) b.Text.Contains("Save"))
-                                           frm.BeginInvoke(New Action(AddressOf salva.PerformClick))
-                                           frm.Text = ""
-                                       ElseIf frm.GetType().Namespace.StartsWith("System.Windows.Forms") Then
-                                           Messaggi.Add(frm.Text)
-                                           frm.DialogResult = If(Risposte.Count > 0, Risposte.Dequeue(), DialogResult.OK)
-                                       ElseIf Dialogo IsNot Nothing Then
-                                           frm.BeginInvoke(Dialogo, frm)
-                                           Dialogo = Nothing
-                                       End If
-                                   Next
-                               End Sub
-            t.Start()
-            passo()
-        End Using
     End Sub
 
     Private Shared Function Tutti(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) Tutti(x).Concat({x}))
     End Function
 
-    Private Shared Sub Clic(ByVal dgv As DataGridView, ByVal testo As String, Optional ByVal colonna As Integer = 1)
-        Dim riga As Integer = dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(colonna).Value) = testo).Index
-        dgv.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(0, riga)})
+    Private Overloads Shared Sub Clic(ByVal dgv As DataGridView, ByVal testo As String, Optional ByVal colonna As Integer = 1)
+        Clic(dgv, 0, dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(colonna).Value) = testo).Index)
     End Sub
 
     ''' <summary>Marks articles in the category tree as the mouse does, then clicks the last one.</summary>
@@ -109,7 +34,7 @@ Public Class ListinoTests
             nodo = f.treeCat.Nodes("1").Nodes(id)
             nodo.Tag = "x"
         Next
-        f.treeCat.GetType().GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.treeCat, {New TreeNodeMouseClickEventArgs(nodo, MouseButtons.Left, 1, 0, 0)})
+        Evento(f.treeCat, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(nodo, MouseButtons.Left, 1, 0, 0))
     End Sub
 
     Private Sub ApriListino(ByVal nome As String)
@@ -146,7 +71,7 @@ Public Class ListinoTests
 
         ' Copied into a new list through frmListinoNuovo, with the price rows.
         Clic(f.gridListaListini, "Estate")
-        Dialogo = Sub(d)
+        Azioni(GetType(frmListinoNuovo)) = Sub(d)
                       Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
                       n._optCopiaIn_1.Checked = True
                       n.txtNuovoListino.Text = "Estate bis"
@@ -249,7 +174,7 @@ Public Class ListinoTests
         f._chkRegole_2.Checked = True
         f._optG_1.Checked = True
         f._chkRegole_3.Checked = True
-        Dialogo = Sub(d)
+        Azioni(GetType(frmListinoNuovo)) = Sub(d)
                       Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
                       n.txtFascia.Text = "Mattina"
                       n._cmbFasciaDa_0.Text = "08" : n._cmbFasciaDa_1.Text = "00"
@@ -259,7 +184,7 @@ Public Class ListinoTests
         Con(AddressOf f._cmdRicercaNuovo_1.PerformClick)
         Assert.Equal("Mattina 08:00 - 12:30", f.cmbFasciaOraria.Items(0))
 
-        Dialogo = Sub(d)
+        Azioni(GetType(frmListinoNuovo)) = Sub(d)
                       Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
                       n.txtCombinazione.Text = "Weekend"
                       n._chkGiorno_6.Checked = True : n._chkGiorno_7.Checked = True
@@ -269,7 +194,7 @@ Public Class ListinoTests
         Assert.Equal({"Weekend"}, f.cmbFormule.Items.Cast(Of String))
         Assert.Equal(1L, Valore("select count(*) from tblFormule where descrizione='Weekend' and sab=1 and dom=1 and lun=0 and ngiorni=2"))
 
-        Dialogo = Sub(d)
+        Azioni(GetType(frmSettori)) = Sub(d)
                       Dim s As frmSettori = DirectCast(d, frmSettori)
                       s._Toolbar1_Button1.PerformClick()
                       s.txtSettore.Text = "Pedana"
@@ -286,7 +211,7 @@ Public Class ListinoTests
         NuovaVoce()
         Dim tasto = Function(c As Char)
                         Dim e As New KeyPressEventArgs(c)
-                        f.txtPrezzoUnico.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtPrezzoUnico, {e})
+                        Evento(f.txtPrezzoUnico, "OnKeyPress", e)
                         Return e.Handled
                     End Function
         Assert.True(tasto("a"c))
@@ -309,6 +234,8 @@ Public Class ListinoTests
         Dim prima As String = Environment.CurrentDirectory
         Environment.CurrentDirectory = cartella
         Try
+            ' The file dialog saves under the name the program proposes.
+            Azioni(GetType(Form)) = Sub(d) Tutti(d).OfType(Of Button).First(Function(b) b.Text.Contains("Save")).PerformClick()
             Con(AddressOf f.btnRicercaEsportaListinoArticolo.PerformClick)
         Finally
             Environment.CurrentDirectory = prima
