@@ -82,6 +82,22 @@ Public Class MappaTests
         Dim p As frmPrenotazione = Calrara.My.MyProject.Forms.frmPrenotazione
         Assert.Equal("1|Mario Rossi", p.lblCodPren.Text & "|" & p.ObjCercaCliente1.lblNome.Text)
         Chiudi(p)
+        ' Pagamento: a deposit of 20 € on the booking in the customer's account (GEST_MOV), then its receipt.
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   Dim a As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Name = "frmAcconti" AndAlso x.Visible)
+                                   If a Is Nothing Then Exit Sub
+                                   t.Stop()
+                                   a.Controls.Find("txtVersato", True)(0).Text = "20,00"
+                                   CType(a.Controls.Find("_cmdSceltaConferma_0", True)(0), Button).PerformClick()
+                                   If Not a.IsDisposed Then a.Close()
+                               End Sub
+            t.Start()
+            Con(AddressOf f.cmdRicercaOpRapida_1.PerformClick)
+        End Using
+        Assert.Equal(20.0, Valore("select sum(acconto) from tblAcconti where idpren=1"))
+        Con(AddressOf f.cmdRicercaOpRapida_2.PerformClick)
+        Assert.Equal(1L, Valore("select count(*) from tblProgressiviStampe where idpren=1"))
 
         Evento(Posto(f, "1"), "OnClick", EventArgs.Empty)
         Con(AddressOf f.cmdRicercaOpRapida_4.PerformClick)
