@@ -4,6 +4,7 @@ Public Class Connection
     Public Property ConnectionTimeout As Integer = 15
     Public Property Mode As ConnectModeEnum = ConnectModeEnum.adModeUnknown
     Friend Db As SqliteConnection
+    Friend ReadOnly Aperti As New List(Of Recordset)
 
     Public ReadOnly Property State As ObjectStateEnum
         Get
@@ -16,7 +17,11 @@ Public Class Connection
         Db = Jet.OpenDb(Me.ConnectionString)
     End Sub
 
+    ''' <summary>As in ADO, closing the connection also closes the recordsets open on it.</summary>
     Public Sub Close()
+        For Each r In Aperti.ToArray
+            r.Close()
+        Next
         If Db IsNot Nothing Then Db.Close()
         Db = Nothing
     End Sub

@@ -7,6 +7,7 @@ Public Class Recordset
     Private _pos As Integer
     Private _table As String
     Private _db As SqliteConnection
+    Private _cn As Connection
     Private _editing As Boolean
     Private _adding As Boolean
     Private _dirty As New HashSet(Of Integer)
@@ -54,9 +55,12 @@ Public Class Recordset
         _rowids = res.RowIds
         _fields = New Fields(Me, res.Names, res.DeclTypes)
         _pos = 0
+        _cn?.Aperti.Remove(Me)
+        _cn = cn : cn.Aperti.Add(Me)
     End Sub
 
     Public Sub Close()
+        If _cn IsNot Nothing Then _cn.Aperti.Remove(Me) : _cn = Nothing
         _editing = False : _adding = False : _dirty.Clear()
         _fields = Nothing
         _rows = New List(Of Object())

@@ -12,6 +12,7 @@ Public MustInherit Class Palestra
                "insert into tblSale (id,descrizione,nTab) values (1,'Sala A',1);" &
                "insert into tblAttivita (id,descrizione,prezzo,nmax,nTab) values (1,'Yoga',30,10,1),(2,'Pilates',20,0,1)")
         Inizializza()
+        mdlPublic.strIDUtenteLoggato = "1" ' Amministratore, as after the log-in
     End Sub
 
     ''' <summary>Calls apri, which opens the modal form named nome of another part; passo runs on it, then it is closed.</summary>

@@ -40,6 +40,16 @@ Public Class RegoleTests
     End Sub
 
     <Fact>
+    Public Sub SchedaClienteDopoLeRegoleDellUtente()
+        ' The rules form leaves the shared rs on its last rule and closes the connection, which closes rs as in ADO: the card must not read its counters from it.
+        Regola(8)
+        Esegui("update tblClienti set dataiscrizione=date('now') where cod_cli=1")
+        Azioni(GetType(frmFiltriIngresso)) = Sub(d) CType(d, frmFiltriIngresso).cmdRicercaAnnulla.PerformClick()
+        Con(Sub() Calrara.My.MyProject.Forms.frmFiltriIngresso.visualizza("1", "Amministratore"))
+        Assert.Equal(1S, mdlImpronte.getCountMessaggiSchedaCliente("1"))
+    End Sub
+
+    <Fact>
     Public Sub ScadenzeDiCertificatoEIscrizione()
         Regola(9)
         mdlINI.SalvaImpostazione("CERT_SCADENZA", "g_scadenza_giornaliera", "1")
