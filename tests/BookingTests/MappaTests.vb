@@ -46,6 +46,7 @@ Public Class MappaTests
             Assert.NotNull(.Immagine)
         End With
         Assert.Equal("Libero", Posto(f, "1").Stato)
+        Assert.Equal("0|0,1|1,0|0", Valore("select group_concat(s) from (select occupato||'|'||idpren as s from tblSituazioneAccessori order by colonna)"))
         Assert.Equal("1", f.lstOccupazioni.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Ombrellone").SubItems(1).Text)
 
         Using t As New Timer With {.Interval = 50}

@@ -15,19 +15,6 @@ Public Class PrenotazioneTests
     End Sub
 
     <Fact>
-    Public Sub LaMappaMostraOccupatoIlPostoPrenotato()
-        Using b As New Bitmap(1, 1)
-            b.Save(IO.Path.Combine(cartella, "o.png"))
-        End Using
-        Esegui("update tblCartelleCondivise set pathAssoluto='" & cartella & "/' where variabile='pathImgArticoli';" &
-               "update tblArticoliPrenotazione set usaIcona=0, icolibero='o.png', icooccupato='o.png'")
-        mdlParametriDaMain.inizializzaParametriXAvvio()
-        Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 2))
-        CaricaMappaMain(#6/30/2027#, #6/30/2027#)
-        Assert.Equal("0|0,1|1,0|0", Valore("select group_concat(s) from (select occupato||'|'||idpren as s from tblSituazioneAccessori order by colonna)"))
-    End Sub
-
-    <Fact>
     Public Sub RiaperturaConScontoPercentualeEEliminazione()
         Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 1))
         Dim f As frmPrenotazione = Calrara.My.MyProject.Forms.frmPrenotazione
