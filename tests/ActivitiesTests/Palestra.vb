@@ -15,19 +15,4 @@ Public MustInherit Class Palestra
         mdlPublic.strIDUtenteLoggato = "1" ' Amministratore, as after the log-in
     End Sub
 
-    ''' <summary>Calls apri, which opens the modal form named nome of another part; passo runs on it, then it is closed.</summary>
-    Protected Sub Pilota(ByVal nome As String, ByVal apri As Action, ByVal passo As Action(Of Form))
-        Using tPasso As New Timer With {.Interval = 50}
-            AddHandler tPasso.Tick, Sub()
-                                        Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = nome AndAlso x.Visible)
-                                        If f Is Nothing Then Exit Sub
-                                        tPasso.Stop()
-                                        passo(f)
-                                        f.Close()
-                                    End Sub
-            tPasso.Start()
-            Con(apri)
-        End Using
-    End Sub
-
 End Class

@@ -26,16 +26,6 @@ Public Class MappaTests
         Return f.panOggettiMappa.Controls.OfType(Of clsOggettoMappa)().Single(Function(o) o.Descrizione = n)
     End Function
 
-    ''' <summary>Answers the customer search window by typing nome and picking the first row.</summary>
-    Private Shared Sub CercaCliente(ByVal nome As String)
-        For Each r As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name = "frmRicercaCliente" AndAlso x.Visible).ToList()
-            r.Controls.Find("txtRicerca", True)(0).Text = nome
-            Dim g As DataGridView = r.Controls.Find("dgvRicerca", True)(0)
-            If g.RowCount > 0 Then Evento(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-            If Not r.IsDisposed Then r.Close()
-        Next
-    End Sub
-
     <Fact>
     Public Sub MappaDelPeriodoConOccupatiFiltriConteggioERicercaCliente()
         Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 2))
@@ -49,11 +39,12 @@ Public Class MappaTests
         Assert.Equal("0|0,1|1,0|0", Valore("select group_concat(s) from (select occupato||'|'||idpren as s from tblSituazioneAccessori order by colonna)"))
         Assert.Equal("1", f.lstOccupazioni.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Ombrellone").SubItems(1).Text)
 
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub() CercaCliente("Rossi")
-            t.Start()
-            Con(AddressOf f.ObjCercaCliente1.btnCerca.PerformClick)
-        End Using
+        ' The customer search window: "Rossi" typed, the first row picked.
+        Pilota("frmRicercaCliente", AddressOf f.ObjCercaCliente1.btnCerca.PerformClick,
+               Sub(r)
+                   r.Controls.Find("txtRicerca", True)(0).Text = "Rossi"
+                   Evento(r.Controls.Find("dgvRicerca", True)(0), "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+               End Sub)
         Assert.Equal(Color.LightGray, Posto(f, "2").BackColor)
         Assert.Equal(Color.Transparent, Posto(f, "1").BackColor)
 
@@ -84,18 +75,11 @@ Public Class MappaTests
         Assert.Equal("1|Mario Rossi", p.lblCodPren.Text & "|" & p.ObjCercaCliente1.lblNome.Text)
         Chiudi(p)
         ' Pagamento: a deposit of 20 € on the booking in the customer's account (GEST_MOV), then its receipt.
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   Dim a As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Name = "frmAcconti" AndAlso x.Visible)
-                                   If a Is Nothing Then Exit Sub
-                                   t.Stop()
-                                   a.Controls.Find("txtVersato", True)(0).Text = "20,00"
-                                   CType(a.Controls.Find("_cmdSceltaConferma_0", True)(0), Button).PerformClick()
-                                   If Not a.IsDisposed Then a.Close()
-                               End Sub
-            t.Start()
-            Con(AddressOf f.cmdRicercaOpRapida_1.PerformClick)
-        End Using
+        Pilota("frmAcconti", AddressOf f.cmdRicercaOpRapida_1.PerformClick,
+               Sub(a)
+                   a.Controls.Find("txtVersato", True)(0).Text = "20,00"
+                   CType(a.Controls.Find("_cmdSceltaConferma_0", True)(0), Button).PerformClick()
+               End Sub)
         Assert.Equal(20.0, Valore("select sum(acconto) from tblAcconti where idpren=1"))
         Con(AddressOf f.cmdRicercaOpRapida_2.PerformClick)
         Assert.Equal(1L, Valore("select count(*) from tblProgressiviStampe where idpren=1"))

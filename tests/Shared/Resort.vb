@@ -100,6 +100,21 @@ Public MustInherit Class Resort
         End If
     End Sub
 
+    ''' <summary>Calls apri, which opens the form named nome (of another part, modal or not); passo runs on it, then it is closed.</summary>
+    Protected Sub Pilota(ByVal nome As String, ByVal apri As Action, ByVal passo As Action(Of Form))
+        Using tPasso As New Timer With {.Interval = 50}
+            AddHandler tPasso.Tick, Sub()
+                                        Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Name = nome AndAlso x.Visible)
+                                        If f Is Nothing Then Exit Sub
+                                        tPasso.Stop()
+                                        passo(f)
+                                        If Not f.IsDisposed Then f.Close()
+                                    End Sub
+            tPasso.Start()
+            Con(apri)
+        End Using
+    End Sub
+
     ''' <summary>An event of a control as the user raises it, through its On… method.</summary>
     Protected Shared Sub Evento(ByVal c As Control, ByVal metodo As String, Optional ByVal e As EventArgs = Nothing)
         c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
