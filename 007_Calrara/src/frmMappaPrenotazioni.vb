@@ -367,7 +367,7 @@ Friend Class frmMappaPrenotazioni
 
     Private Sub disegnaGrigliaXStampa()
         With grid
-            .AllowUserToAddRows = True
+            .AllowUserToAddRows = True ' back after an occupied list: the free list adds its rows before the placeholder
 
             .RowCount = 1
             .ColumnCount = 7
