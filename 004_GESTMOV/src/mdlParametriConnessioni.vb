@@ -147,6 +147,30 @@ Module mdlParametriConnessioni
     Public Sub UltimoIDInserito(ByVal id As Integer)
         ultimoID = id
     End Sub
+    ''' <summary>
+    ''' Runs strQuery on strConn with @p0, @p1… bound in order to valori. A SELECT returns its rows;
+    ''' any other statement returns an empty table, and an INSERT INTO keeps its new id for UltimoIDInserito.
+    ''' </summary>
+    Public Function EseguiQueryParametri(ByVal strQuery As String, ByVal ParamArray valori() As Object) As DataTable
+        Dim oDbConnection As New OleDbConnection(strConn)
+        Dim ds As New DataSet
+        oDbConnection.Open()
+        Try
+            Dim oDbCommand As New OleDbCommand(strQuery, oDbConnection)
+            For i As Integer = 0 To valori.Length - 1
+                oDbCommand.Parameters.AddWithValue("@p" & i, valori(i))
+            Next
+            If strQuery.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then
+                Call New OleDbDataAdapter(oDbCommand).Fill(ds)
+                Return ds.Tables(0)
+            End If
+            oDbCommand.ExecuteNonQuery()
+            If strQuery.Contains("INSERT INTO") Then UltimoIDInserito(CType(New OleDbCommand("SELECT@@IDENTITY", oDbConnection).ExecuteScalar, Integer))
+            Return New DataTable
+        Finally
+            oDbConnection.Close()
+        End Try
+    End Function
 
     Public Sub GestisciEccezione(ByVal e As Exception)
 

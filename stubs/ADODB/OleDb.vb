@@ -47,14 +47,14 @@ Namespace OleDb
 
     Public Class OleDbCommand
         Public Property CommandText As String
-        Private ReadOnly Connection As OleDbConnection
+        Friend ReadOnly Connection As OleDbConnection
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             CommandText = cmdText : Me.Connection = connection
         End Sub
 
-        Private Function Args() As Dictionary(Of String, Object)
+        Friend Function Args() As Dictionary(Of String, Object)
             Dim d As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
             For Each p In Parameters
                 d(p.ParameterName.TrimStart("@"c)) = p.Value
@@ -109,13 +109,18 @@ Namespace OleDb
     Public Class OleDbDataAdapter
         Private ReadOnly _sql As String
         Private ReadOnly _cn As OleDbConnection
+        Private ReadOnly _cmd As OleDbCommand
 
         Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As OleDbConnection)
             _sql = selectCommandText : _cn = selectConnection
         End Sub
 
+        Public Sub New(ByVal selectCommand As OleDbCommand)
+            _cmd = selectCommand : _sql = selectCommand.CommandText : _cn = selectCommand.Connection
+        End Sub
+
         Public Function Fill(ByVal ds As DataSet) As Integer
-            Dim t = Jet.Query(_cn.Db, _sql, False).ToDataTable()
+            Dim t = Jet.Query(_cn.Db, _sql, False, If(_cmd Is Nothing, Nothing, _cmd.Args())).ToDataTable()
             If ds.Tables.Contains(t.TableName) Then ds.Tables(t.TableName).Merge(t) Else ds.Tables.Add(t)
             Return t.Rows.Count
         End Function
