@@ -1,5 +1,3 @@
-Imports ADODB.OleDb
-
 ''' <summary>
 ''' The enrolments of the current nTab whose period overlaps dtDal..dtAl; with activities checked,
 ''' only those holding one of them. frmMain keeps this form open as a tab without its close button
@@ -15,35 +13,22 @@ Friend Class frmElencoIscrizioni
     Public Sub visualizza()
         dtDal.Value = Today
         dtAl.Value = Today
-        CaricaLstAttivita()
         carica()
     End Sub
 
-    ''' <summary>The activities of the current nTab; each item's Tag holds its id.</summary>
+    ''' <summary>The activities of the current nTab; each item's Tag holds its id. The ticked ids stay ticked.</summary>
     Public Sub CaricaLstAttivita()
-        VisualizzaElenco(lstAttivita, "Select id,descrizione from tblAttivita where nTab=" & nTabSelezionato & " order by descrizione", "descrizione", "", "", "id")
-    End Sub
-
-    ''' <summary>Runs sql with @p0, @p1… bound in order to valori; leggi gets each row, or nothing is read.</summary>
-    Private Sub Esegui(sql As String, leggi As Action(Of OleDbDataReader), ParamArray valori() As Object)
-        Dim cnx As New OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            Dim cmd As New OleDbCommand(sql, cnx)
-            For i As Integer = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            If leggi Is Nothing Then
-                cmd.ExecuteNonQuery()
-            Else
-                Dim r As OleDbDataReader = cmd.ExecuteReader()
-                While r.Read()
-                    leggi(r)
-                End While
-            End If
-        Finally
-            cnx.Close()
-        End Try
+        Dim spuntati As String = ";"
+        For Each it As ListViewItem In lstAttivita.CheckedItems
+            spuntati &= it.Tag & ";"
+        Next
+        lstAttivita.Items.Clear()
+        For Each r As DataRow In EseguiQueryParametri("Select id,descrizione from tblAttivita where nTab=@p0 order by descrizione", nTabSelezionato).Rows
+            With lstAttivita.Items.Add(r("descrizione").ToString)
+                .Tag = r("id").ToString
+                .Checked = spuntati.Contains(";" & .Tag & ";")
+            End With
+        Next
     End Sub
 
     Private Sub disegnaGriglia()
@@ -79,7 +64,9 @@ Friend Class frmElencoIscrizioni
         Return String.Join(" - ", nomi)
     End Function
 
+    ''' <summary>Cerca: the activities are read again first, so those added since are named and offered.</summary>
     Public Sub carica()
+        CaricaLstAttivita()
         disegnaGriglia()
         Dim valori As New List(Of Object) From {nTabSelezionato, dtAl.Value.Date, dtDal.Value.Date}
         Dim sql As String = "SELECT tblIscrizioni.*, tblClienti.cognome + ' ' + tblClienti.nome AS nominativo FROM tblIscrizioni INNER JOIN tblClienti ON tblIscrizioni.cod_cli = tblClienti.cod_cli WHERE tblIscrizioni.nTab=@p0 AND dal<=@p1 AND al>=@p2"
@@ -89,10 +76,10 @@ Friend Class frmElencoIscrizioni
             valori.Add("-" & it.Tag & ";")
         Next
         If filtro <> "" Then sql &= " AND (" & filtro & ")"
-        Esegui(sql & " ORDER BY dataiscrizione DESC, dal DESC", Sub(r)
-                                                                   msIscrizioni.Rows.Add(r("id"), r("cod_cli"), r("nominativo"), getFormatoData(r("dataiscrizione")), getFormatoData(r("dal")), getFormatoData(r("al")),
-                                                                                         descriviAttivita(r("idattivita").ToString), FormattaInEuro(r("totale").ToString), IIf(r("saldato") Is DBNull.Value OrElse Not CBool(r("saldato")), "NO", "SI"))
-                                                               End Sub, valori.ToArray())
+        For Each r As DataRow In EseguiQueryParametri(sql & " ORDER BY dataiscrizione DESC, dal DESC", valori.ToArray()).Rows
+            msIscrizioni.Rows.Add(r("id"), r("cod_cli"), r("nominativo"), getFormatoData(r("dataiscrizione")), getFormatoData(r("dal")), getFormatoData(r("al")),
+                                  descriviAttivita(r("idattivita").ToString), FormattaInEuro(r("totale").ToString), IIf(r("saldato") Is DBNull.Value OrElse Not CBool(r("saldato")), "NO", "SI"))
+        Next
         msIscrizioni.ClearSelection()
     End Sub
 
@@ -136,9 +123,9 @@ Friend Class frmElencoIscrizioni
         If msIscrizioni.CurrentRow Is Nothing Then Exit Sub
         Dim id As Integer = msIscrizioni.CurrentRow.Cells(0).Value
         If MessageBox.Show("Eliminare l'iscrizione di '" & msIscrizioni.CurrentRow.Cells(2).Value & "'?", "ATTENZIONE!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
-        Esegui("DELETE FROM tblIscrizioni WHERE id=@p0 AND nTab=@p1", Nothing, id, nTabSelezionato)
-        Esegui("DELETE FROM tblTotali WHERE idpren=@p0 AND ntipo=@p1 AND nTab=@p2", Nothing, id, tipoMovimenti.ISCRIZIONE_ATTIVITA, nTabSelezionato)
-        Esegui("DELETE FROM tblIngressiGiornalieri WHERE idpren=@p0 AND tipopren=@p1", Nothing, id, tipoMovimenti.ISCRIZIONE_ATTIVITA)
+        EseguiQueryParametri("DELETE FROM tblIscrizioni WHERE id=@p0 AND nTab=@p1", id, nTabSelezionato)
+        EseguiQueryParametri("DELETE FROM tblTotali WHERE idpren=@p0 AND ntipo=@p1 AND nTab=@p2", id, tipoMovimenti.ISCRIZIONE_ATTIVITA, nTabSelezionato)
+        EseguiQueryParametri("DELETE FROM tblIngressiGiornalieri WHERE idpren=@p0 AND tipopren=@p1", id, tipoMovimenti.ISCRIZIONE_ATTIVITA)
         carica()
     End Sub
 

@@ -1,11 +1,9 @@
-Imports ADODB.OleDb
-
 Partial Friend Class frmIngressi
 
     ''' <summary>
     ''' Toolbar "ingresso"/"salva". A new entry of the customer in strCodice is refused while one
-    ''' of his bookings is blocked or the room is full; otherwise it goes into tblIngressi (its id
-    ''' read back with SELECT@@IDENTITY), its price into tblTotali as an INGRESSO, the daily list
+    ''' of his bookings is blocked, a blocking entry rule refuses him or the room is full; otherwise
+    ''' it goes into tblIngressi, its price into tblTotali as an INGRESSO, the daily list
     ''' marks him entered, and his bookings/enrolments with limited entries are offered for the
     ''' decrement. A loaded entry gets its date, times, price and note saved.
     ''' </summary>
@@ -18,8 +16,8 @@ Partial Friend Class frmIngressi
         Dim oraIn As Date = Date.FromOADate(0) + ConvertiDataOra(txtOraIngresso.Text).TimeOfDay
 
         If Not bNew Then
-            EseguiIngresso("UPDATE tblIngressi SET data=@p0, oraIn=@p1, prezzo=@p2, [note]=@p3 WHERE idingresso=@p4 AND nTab=@p5", False,
-                           dtDataIngresso.Value.Date, oraIn, prezzo, txtNote.Text, CInt(tmpidingresso), nTabSelezionato)
+            EseguiQueryParametri("UPDATE tblIngressi SET data=@p0, oraIn=@p1, prezzo=@p2, [note]=@p3 WHERE idingresso=@p4 AND nTab=@p5",
+                                 dtDataIngresso.Value.Date, oraIn, prezzo, txtNote.Text, CInt(tmpidingresso), nTabSelezionato)
             AggiungiATotali(CInt(tmpidingresso), txtPrezzoIngresso.Text, CShort(tipoMovimenti.INGRESSO), CInt(strCodice), vtStrMovimenti(0, tipoMovimenti.INGRESSO))
             If txtOraUscita.Text <> "" Then salvaUscita(tmpidingresso, txtOraUscita.Text, strCodice, dtDataIngresso.Value)
             MessageBox.Show("Ingresso salvato", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -28,8 +26,7 @@ Partial Friend Class frmIngressi
         End If
 
         Dim bBloccato As Boolean = False
-        ControllaFiltriIngresso(bBloccato, strCodice, getIdImprontaFromCliente(strCodice))
-        If bBloccato Then
+        If Not ControllaFiltriIngresso(bBloccato, strCodice, getIdImprontaFromCliente(strCodice)) OrElse bBloccato Then
             MessageBox.Show(Replace(strMotiviBloccoIngresso, ";", vbCrLf), "INGRESSO BLOCCATO", MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Exit Sub
         End If
@@ -40,8 +37,9 @@ Partial Friend Class frmIngressi
             Exit Sub
         End If
 
-        tmpidingresso = CStr(EseguiIngresso("INSERT INTO tblIngressi (cod_cli,data,oraIn,prezzo,saldato,[note],nTab,bImpronta,bTessera,idingressofisico,terminata,idsala) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11)", True,
-                                            CInt(strCodice), dtDataIngresso.Value.Date, oraIn, prezzo, prezzo = 0, txtNote.Text, nTabSelezionato, False, False, CInt(strIDUtenteLoggato), False, nSala))
+        EseguiQueryParametri("INSERT INTO tblIngressi (cod_cli,data,oraIn,prezzo,saldato,[note],nTab,bImpronta,bTessera,idingressofisico,terminata,idsala) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11)",
+                             CInt(strCodice), dtDataIngresso.Value.Date, oraIn, prezzo, prezzo = 0, txtNote.Text, nTabSelezionato, False, False, CInt(strIDUtenteLoggato), False, nSala)
+        tmpidingresso = CStr(UltimoIDInserito())
         AggiungiATotali(CInt(tmpidingresso), txtPrezzoIngresso.Text, CShort(tipoMovimenti.INGRESSO), CInt(strCodice), vtStrMovimenti(0, tipoMovimenti.INGRESSO))
         AggiungiEntratiAiGiornalieri(String.Empty, strCodice)
         bNew = False
@@ -53,22 +51,5 @@ Partial Friend Class frmIngressi
         CaricaIngressiArchivio()
         ControllaIngressiLimitati(strCodice)
     End Sub
-
-    ''' <summary>Runs sql with @p0, @p1… bound in order to valori; with bID returns the SELECT@@IDENTITY of the insert.</summary>
-    Private Function EseguiIngresso(ByVal sql As String, ByVal bID As Boolean, ByVal ParamArray valori() As Object) As Integer
-        Dim cnx As New OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            Dim cmd As New OleDbCommand(sql, cnx)
-            For i As Integer = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            cmd.ExecuteNonQuery()
-            If bID Then Return CInt(New OleDbCommand("SELECT@@IDENTITY", cnx).ExecuteScalar())
-            Return 0
-        Finally
-            cnx.Close()
-        End Try
-    End Function
 
 End Class

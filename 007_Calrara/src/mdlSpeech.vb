@@ -29,11 +29,13 @@ Module mdlSpeech
             End If
         End If
 
-        ' Outcomes: 1 gives "domani", 3 gives "tra 3 giorni", 0 gives "oggi". A negative value
-        ' replaces the whole note, so the certificate tag is then gone and skipped.
+        ' Outcomes: 1 gives "domani", 3 gives "tra 3 giorni", 0 gives "oggi", no expiry date drops the
+        ' tag. A negative value replaces the whole note, so the certificate tag is then gone and skipped.
         If InStr(nota, TAG_SCADENZA_ISCRIZIONE, CompareMethod.Text) Then
             If bIsNumeric Then
-                Dim nDay As Short = getScadenzaIscrizione(strNome, "ISCRIZ_SCADENZA")
+                Dim strDay As String = getScadenzaIscrizione(strNome, "ISCRIZ_SCADENZA")
+                If strDay = "" Then nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "")
+                Dim nDay As Short = Val(strDay)
 
                 If nDay > 0 Then
                     Select Case nDay
@@ -57,7 +59,9 @@ Module mdlSpeech
 
         If InStr(nota, TAG_SCADENZA_CERTIFICATO, CompareMethod.Text) Then
             If bIsNumeric Then
-                Dim nDay As Short = getScadenzaIscrizione(strNome, "CERT_SCADENZA")
+                Dim strDay As String = getScadenzaIscrizione(strNome, "CERT_SCADENZA")
+                If strDay = "" Then nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "")
+                Dim nDay As Short = Val(strDay)
 
                 If nDay > 0 Then
                     Select Case nDay

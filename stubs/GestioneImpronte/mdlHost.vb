@@ -10,7 +10,8 @@
 ''' A finger read becomes an INGRESSO/USCITA notification (after the reader's direction) whose
 ''' risultato is '1' when the gate lets it through: exits always, entries when today's
 ''' tblIngressiGiornalieri holds an unblocked row for that fingerprint within its hours
-''' (tblFiltriIngresso's margins around dalle/alle).
+''' (tblFiltriIngresso's margins around dalle/alle). Once Calrara has answered such a notification
+''' (bResponso), the host marks it done (bElaborato), as Calrara marks the answered requests of its own.
 ''' Start: Gestione Impronte.exe [path of dbCalrara.mdb]; without it the path comes from config.ini.
 ''' </summary>
 Public Module mdlHost
@@ -68,7 +69,7 @@ Public Module mdlHost
             Esegui("INSERT INTO tblImpostazioni (idfim,nomeFIM,direzione_in,porta_com,bAperto) VALUES (@p0,@p1,@p2,@p3,@p4)", "FIM01", "Lettore ingresso", True, "COM1", True)
         End If
         Esegui("UPDATE tblImpostazioni SET bAperto=@p0", True)
-        If Leggi(1, "SELECT idhost FROM tblHost WHERE idhost=@p0", NOME_HOST).Count = 0 Then
+        If Esegui("SELECT idhost FROM tblHost WHERE idhost=@p0", NOME_HOST).Count = 0 Then
             Esegui("INSERT INTO tblHost (idhost,ultimoIDnotifica) VALUES (@p0,@p1)", NOME_HOST, 0)
         End If
     End Sub
@@ -76,17 +77,18 @@ Public Module mdlHost
     ''' <summary>The readers (idfim) with their direction: True for entry.</summary>
     Public Function Lettori() As Dictionary(Of String, Boolean)
         Dim d As New Dictionary(Of String, Boolean)(StringComparer.OrdinalIgnoreCase)
-        For Each r In Leggi(2, "SELECT idfim,direzione_in FROM tblImpostazioni")
+        For Each r As DataRow In Esegui("SELECT idfim,direzione_in FROM tblImpostazioni")
             d(CStr(r(0))) = CBool(r(1))
         Next
         Return d
     End Function
 
-    ''' <summary>Answers every unread request of another source addressed to one of the readers.</summary>
+    ''' <summary>Answers every unread request of another source addressed to one of the readers; marks done its own notifications that Calrara answered.</summary>
     Public Sub RispondiRichieste()
+        Esegui("UPDATE tblNotifiche SET bElaborato=@p0 WHERE fonte=@p1 AND bResponso=@p0", True, NOME_HOST)
         Dim lett = Lettori()
         Dim ultimo As Integer = 0
-        For Each r In Leggi(4, "SELECT idnotifica,operazione,dato,destinazione FROM tblNotifiche WHERE fonte<>@p0 AND bLetto=@p1 AND bResponso=@p1 ORDER BY idnotifica", NOME_HOST, False)
+        For Each r As DataRow In Esegui("SELECT idnotifica,operazione,dato,destinazione FROM tblNotifiche WHERE fonte<>@p0 AND bLetto=@p1 AND bResponso=@p1 ORDER BY idnotifica", NOME_HOST, False)
             If Not lett.ContainsKey(CStr(r(3))) Then Continue For
             Dim risultato As String
             Select Case CInt(r(1))
@@ -145,56 +147,38 @@ Public Module mdlHost
     ''' <summary>Today's permission of the fingerprint: an unblocked daily row whose hours, widened by the margins, hold the current time.</summary>
     Private Function Permesso(ByVal id As String) As Boolean
         Dim margineIn As Integer = 0, margineOut As Integer = 0
-        For Each m In Leggi(2, "SELECT margine_in,margine_out FROM tblFiltriIngresso")
+        For Each m As DataRow In Esegui("SELECT margine_in,margine_out FROM tblFiltriIngresso")
             margineIn = CInt(Val(m(0).ToString)) : margineOut = CInt(Val(m(1).ToString))
         Next
         Dim adesso As TimeSpan = Now.TimeOfDay
-        For Each r In Leggi(2, "SELECT dalle,alle FROM tblIngressiGiornalieri WHERE idimpronta=@p0 AND bBloccato=@p1 AND data=@p2", id, False, Date.Today)
-            If Orario(r(0)).Add(TimeSpan.FromMinutes(-margineIn)) <= adesso AndAlso (IsDBNull(r(1)) OrElse adesso <= Orario(r(1)).Add(TimeSpan.FromMinutes(margineOut))) Then Return True
+        For Each r As DataRow In Esegui("SELECT dalle,alle FROM tblIngressiGiornalieri WHERE idimpronta=@p0 AND bBloccato=@p1 AND data=@p2", id, False, Date.Today)
+            If Orario(r(0)).Add(TimeSpan.FromMinutes(-margineIn)) <= adesso AndAlso (r(1).ToString = "" OrElse adesso <= Orario(r(1)).Add(TimeSpan.FromMinutes(margineOut))) Then Return True
         Next
         Return False
     End Function
 
+    ''' <summary>An empty or missing time (Calrara's open hours) is no time.</summary>
     Private Function Orario(ByVal v As Object) As TimeSpan
-        If IsDBNull(v) Then Return TimeSpan.Zero
+        If v.ToString = "" Then Return TimeSpan.Zero
         If TypeOf v Is Date Then Return CDate(v).TimeOfDay
         Return CDate(CStr(v).Replace(".", ":")).TimeOfDay
     End Function
 
-    Private Sub Esegui(ByVal sql As String, ByVal ParamArray valori() As Object)
+    ''' <summary>Runs sql with @p0, @p1… bound in order to valori; a SELECT returns its rows.</summary>
+    Private Function Esegui(ByVal sql As String, ByVal ParamArray valori() As Object) As DataRowCollection
         Dim cnx As New OleDbConnection(strConn)
         cnx.Open()
         Try
-            Comando(sql, cnx, valori).ExecuteNonQuery()
+            Dim cmd As New OleDbCommand(sql, cnx)
+            For i As Integer = 0 To valori.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valori(i))
+            Next
+            If Not sql.StartsWith("SELECT") Then cmd.ExecuteNonQuery() : Return Nothing
+            Dim ds As New DataSet
+            Call New OleDbDataAdapter(cmd).Fill(ds)
+            Return ds.Tables(0).Rows
         Finally
             cnx.Close()
         End Try
-    End Sub
-
-    Private Function Leggi(ByVal nCampi As Integer, ByVal sql As String, ByVal ParamArray valori() As Object) As List(Of Object())
-        Dim righe As New List(Of Object())
-        Dim cnx As New OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            Dim r As OleDbDataReader = Comando(sql, cnx, valori).ExecuteReader()
-            While r.Read()
-                Dim riga(nCampi - 1) As Object
-                For i As Integer = 0 To riga.Length - 1
-                    riga(i) = r(i)
-                Next
-                righe.Add(riga)
-            End While
-        Finally
-            cnx.Close()
-        End Try
-        Return righe
-    End Function
-
-    Private Function Comando(ByVal sql As String, ByVal cnx As OleDbConnection, ByVal valori() As Object) As OleDbCommand
-        Dim cmd As New OleDbCommand(sql, cnx)
-        For i As Integer = 0 To valori.Length - 1
-            cmd.Parameters.AddWithValue("@p" & i, valori(i))
-        Next
-        Return cmd
     End Function
 End Module

@@ -224,16 +224,19 @@ Public Class AttivitaTests
                 l.Show()
                 l.visualizza()
                 righe.Add(String.Join(",", l.msIscrizioni.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value)))
+                ' An activity added since the list opened is named and offered at the next Cerca.
+                Esegui("insert into tblAttivita (id,descrizione,nTab) values (3,'Zumba',1); update tblIscrizioni set idattivita='-1;-3;' where id=1")
                 l.dtDal.Value = Today.AddYears(-2)
                 l._Toolbar1_Button1.PerformClick()
                 righe.Add(String.Join(",", l.msIscrizioni.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value)))
+                righe.Add(l.msIscrizioni(6, 0).Value & "," & l.lstAttivita.Items.Count)
                 l.lstAttivita.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Pilates").Checked = True
                 l._Toolbar1_Button1.PerformClick()
                 righe.Add(String.Join(",", l.msIscrizioni.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value)))
                 l.msIscrizioni.CurrentCell = l.msIscrizioni(2, 0)
                 l._Toolbar1_Button4.PerformClick()
             End Sub)
-        Assert.Equal({"1", "1,2", "2"}, righe)
+        Assert.Equal({"1", "1,2", "Yoga - Zumba,3", "2"}, righe)
         Assert.Equal("1|1|0", Valore("select (select group_concat(id) from tblIscrizioni)||'|'||(select group_concat(idpren) from tblTotali)||'|'||(select count(*) from tblIngressiGiornalieri)"))
         Assert.Equal(0, l.msIscrizioni.RowCount)
     End Sub

@@ -55,6 +55,13 @@ Public Class IngressiTests
         f.dgvIngressiGiornaliero.Item(0, 0).Value = True
         Con(Sub() f.cmdSceltaSbloccaSelezionati.PerformClick())
         Assert.Equal("0|", Valore("select bBloccata||'|'||noteBlocco from tblPrenotazioni"))
+        ' A blocking rule refuses him at the desk too, as at the gate.
+        Regola(7)
+        mdlINI.SalvaImpostazione("DATI_PROFILO", "campi", "Telefono")
+        f = Cassa()
+        Con(Sub() f.toolRegIngresso.PerformClick())
+        Assert.Equal(2, Messaggi.Where(Function(m) m = "INGRESSO BLOCCATO").Count)
+        Assert.Equal(0L, Valore("select count(*) from tblIngressi"))
     End Sub
 
     <Fact>
@@ -102,9 +109,14 @@ Public Class IngressiTests
         GestioneImpronte.mdlHost.RispondiRichieste()
         Assert.Equal("0001", Valore("select risultato from tblNotifiche where operazione=1"))
         mdlImpronte.AggiornaIngressi()
+        ' Open hours may reach the daily list as empty text: no time, as Calrara reads them.
+        Esegui("update tblIngressiGiornalieri set dalle='', alle=''")
         Assert.True(GestioneImpronte.mdlHost.LetturaImpronta("0001", ""))
         mdlImpronte.ControllaNotificheImpronte()
         Assert.Equal("1|0001", Valore("select cod_cli||'|'||nID from tblIngressi"))
+        ' The host marks the reading done once Calrara has answered it: the map shows it as the last one.
+        GestioneImpronte.mdlHost.RispondiRichieste()
+        Assert.EndsWith("Ingresso - MARIO ROSSI - Operazione autorizzata", mdlImpronte.getUltimaNotifica(0))
         Assert.Equal(2L, Valore("select nIngressiRimanenti from tblPrenotazioni"))
         ' Anna has no booking: the gate stays shut and nothing is recorded.
         Esegui("update tblClienti set idtemplate='0002' where cod_cli=2")

@@ -53,6 +53,10 @@ Public Class RegoleTests
     Public Sub ScadenzeDiCertificatoEIscrizione()
         Regola(9)
         mdlINI.SalvaImpostazione("CERT_SCADENZA", "g_scadenza_giornaliera", "1")
+        ' With no certificate he passes, and the positive message's expiry tag goes without a date.
+        Esegui("update tblRegoleNote set descrizione='Certificato in scadenza [scadenza certificato]', bAttiva=1 where idregola=9 and bPositivo=1")
+        Assert.True(Passa())
+        Assert.Equal("Certificato in scadenza ", Valore("select comunicazione from tblComunicazioniCliente"))
         Esegui("insert into tblCertificati (cod_cli,scadenza_certificato) values (1,date('now','-1 day'))")
         Assert.False(Passa())
         Assert.Contains("Certificato scaduto", mdlImpronte.strMotiviBloccoIngresso)
