@@ -33,17 +33,18 @@ Public Class frmCheck
     Private Sub aggiornaLista()
         chkSelTutti.Checked = False
 
-        If bCheckIn Then
-            ' The check columns stay empty: one row for each card of the customer.
-            lstAlloggiati.Items.Clear()
-            If idCliente <> "" Then
-                CaricaRecordsetInListView("Select idcliente,tipo_alloggiato,'' as data_in,'' as data_out,nome,cognome,sesso,data_nascita,id from tblAlloggiatiSchedeAlloggiati where idcliente=" & CLng(idCliente) & " order by id", lstAlloggiati, True, "id")
-            End If
-        Else
-            CaricaLstAlloggiati(lstAlloggiati, "", "data_in<>'' and (data_out='' or data_out is null)" & If(idCliente <> "", " and idcliente=" & CLng(idCliente), ""), "")
-        End If
+        ' Check IN: one row for each card of the customer, the check columns empty. Check OUT: the open
+        ' stays, of the customer when there is one.
+        lstAlloggiati.Items.Clear()
+        For Each r As DataRow In EseguiQueryParametri(If(bCheckIn, "Select idcliente,tipo_alloggiato,'' as data_in,'' as data_out,nome,cognome,sesso,data_nascita,id from tblAlloggiatiSchedeAlloggiati where idcliente=@p0 order by id",
+                "Select idcliente,tipo_alloggiato,data_in,data_out,nome,cognome,sesso,data_nascita,tblAlloggiatiSchedeAlloggiati.id from tblAlloggiatiSchedeAlloggiati INNER JOIN tblAlloggiatiCheck on tblAlloggiatiSchedeAlloggiati.id = tblAlloggiatiCheck.id where data_in<>'' and (data_out='' or data_out is null) and (@p0=0 or idcliente=@p0) order by idcliente,tblAlloggiatiSchedeAlloggiati.id,data_in"), Val(idCliente)).Rows
+            lstAlloggiati.Items.Add(New ListViewItem(Array.ConvertAll(r.ItemArray, Function(v) v.ToString))).Tag = r("id").ToString
+        Next
 
-        lblCliente.Text = If(idCliente <> "", getCampoDaRs("tblAlloggiatiSchedeAlloggiati", "bcapo=true and idcliente=" & CLng(idCliente), "nome,cognome", True), "")
+        lblCliente.Text = ""
+        For Each r As DataRow In EseguiQueryParametri("Select TOP 1 nome & ' ' & cognome from tblAlloggiatiSchedeAlloggiati where bcapo=true and idcliente=@p0", Val(idCliente)).Rows
+            lblCliente.Text = r(0).ToString
+        Next
         lstAlloggiati.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
     End Sub
 
@@ -106,13 +107,7 @@ Public Class frmCheck
             Next
         Else
             For Each lst As ListViewItem In lstAlloggiati.CheckedItems
-                apriConnessione("Select * from tblAlloggiatiCheck where id=" & CLng(lst.Tag) & " and data_in='" & getStringaXSql(lst.SubItems(2).Text) & "' and (data_out='' or data_out is null)", False)
-                While Not rs.EOF
-                    rs.Fields("data_out").Value = strData
-                    rs.Fields("ora_out").Value = strOra
-                    rs.Update()
-                    rs.MoveNext()
-                End While
+                EseguiQueryParametri("UPDATE tblAlloggiatiCheck SET data_out=@p0, ora_out=@p1 WHERE id=@p2 AND data_in=@p3 AND (data_out='' OR data_out IS NULL)", strData, strOra, CLng(lst.Tag), lst.SubItems(2).Text)
             Next
         End If
         chiudiConnessione(False)

@@ -37,47 +37,40 @@ Public Class frmCreaFile
     Private Function getAlloggiato(ByVal id As String, ByVal strData As String) As objAlloggiato
         Dim obj As New objAlloggiato
 
-        apriConnessione("Select * from tblAlloggiatiSchedeAlloggiati where id=" & CLng(id), False)
+        Dim r As DataRow = EseguiQueryParametri("Select * from tblAlloggiatiSchedeAlloggiati where id=@p0", CLng(id)).Rows(0)
         With obj
             .id = id
-            .idcliente = Nullo(rs.Fields("idcliente"))
-            .tipo_alloggiato = getTipoAlloggiato(Nullo(rs.Fields("tipo_alloggiato")))
+            .idcliente = r("idcliente").ToString
+            .tipo_alloggiato = getTipoAlloggiato(r("tipo_alloggiato").ToString)
             .data_arrivo = strData
-            .cognome = Nullo(rs.Fields("cognome"))
-            .nome = Nullo(rs.Fields("nome"))
-            .sesso = Nullo(rs.Fields("sesso"))
-            .data_nascita = getFormatoData(rs.Fields("data_nascita").Value)
-            .comune_nascita = getComune(Nullo(rs.Fields("comune_nascita")))
-            .provincia_nascita = Nullo(rs.Fields("prov_nascita"))
-            .stato_nascita = getStato(Nullo(rs.Fields("stato_nascita")))
-            .cittadinanza = getStato(Nullo(rs.Fields("cittadinanza")))
-            .comune_residenza = getComune(Nullo(rs.Fields("comune_residenza")))
-            .provincia_residenza = Nullo(rs.Fields("prov_residenza"))
-            .stato_residenza = getStato(Nullo(rs.Fields("stato_residenza")))
-            .indirizzo = Nullo(rs.Fields("indirizzo"))
-            .tipo_documento = getDocumento(Nullo(rs.Fields("tipo_doc")))
-            .numero_documento = Nullo(rs.Fields("numero_doc"))
-            .provincia_rilascio_documento = Nullo(rs.Fields("prov_rilascio_doc"))
+            .cognome = r("cognome").ToString
+            .nome = r("nome").ToString
+            .sesso = r("sesso").ToString
+            .data_nascita = getFormatoData(r("data_nascita"))
+            .comune_nascita = getComune(r("comune_nascita").ToString)
+            .provincia_nascita = r("prov_nascita").ToString
+            .stato_nascita = getStato(r("stato_nascita").ToString)
+            .cittadinanza = getStato(r("cittadinanza").ToString)
+            .comune_residenza = getComune(r("comune_residenza").ToString)
+            .provincia_residenza = r("prov_residenza").ToString
+            .stato_residenza = getStato(r("stato_residenza").ToString)
+            .indirizzo = r("indirizzo").ToString
+            .tipo_documento = getDocumento(r("tipo_doc").ToString)
+            .numero_documento = r("numero_doc").ToString
+            .provincia_rilascio_documento = r("prov_rilascio_doc").ToString
             ' The guest card asks a province only for an Italian place of issue; a foreign one is a country.
             If .provincia_rilascio_documento <> "" Then
-                .luogo_rilascio_documento = getComune(Nullo(rs.Fields("luogo_rilascio_doc")))
+                .luogo_rilascio_documento = getComune(r("luogo_rilascio_doc").ToString)
             Else
-                .luogo_rilascio_documento = getStato(Nullo(rs.Fields("luogo_rilascio_doc")))
+                .luogo_rilascio_documento = getStato(r("luogo_rilascio_doc").ToString)
             End If
         End With
-        chiudiConnessione(False)
 
         Return obj
     End Function
 
     Private Sub segnaUsato(ByVal id As String, ByVal strData As String)
-        apriConnessione("Select * from tblAlloggiatiCheck where id=" & CLng(id) & " and data_in='" & getStringaXSql(strData) & "'", False)
-        While Not rs.EOF
-            rs.Fields("bUsato_in").Value = True
-            rs.Update()
-            rs.MoveNext()
-        End While
-        chiudiConnessione(False)
+        EseguiQueryParametri("UPDATE tblAlloggiatiCheck SET bUsato_in=@p0 WHERE id=@p1 AND data_in=@p2", True, CLng(id), strData)
     End Sub
 
     Private Sub cmdChiudi_Click(sender As Object, e As EventArgs) Handles cmdChiudi.Click

@@ -1,5 +1,3 @@
-Imports ADODB.OleDb
-
 ''' <summary>
 ''' Lays out the week of activities of each room: a row of tblCalendarioValidita gives a room
 ''' (idsala) one calendar of frmCalendarioAttivita from dal to al, both included, which is what
@@ -14,31 +12,12 @@ Friend Class frmDisegnaCalendarioAttivita
         disegnaSettimana("")
         dtDal.Value = Today
         dtAl.Value = Today
-        VisualizzaInCombo(cmbCalendario, "Select * from tblCalendari where nTab=" & nTabSelezionato & " order by descrizione", "descrizione")
-        VisualizzaInCombo(cmbSale, "Select * from tblSale where nTab=" & nTabSelezionato & " order by descrizione", "descrizione")
-        If cmbSale.Items.Count > 0 Then cmbSale.SelectedIndex = 0
-    End Sub
-
-    ''' <summary>Runs sql with @p0, @p1… bound in order to valori; leggi gets each row, or nothing is read.</summary>
-    Private Sub Esegui(sql As String, leggi As Action(Of OleDbDataReader), ParamArray valori() As Object)
-        Dim cnx As New OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            Dim cmd As New OleDbCommand(sql, cnx)
-            For i As Integer = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
+        For Each cmb As clsMyCombo In {cmbCalendario, cmbSale}
+            For Each r As DataRow In EseguiQueryParametri("Select id,descrizione from " & If(cmb Is cmbSale, "tblSale", "tblCalendari") & " where nTab=@p0 order by descrizione", nTabSelezionato).Rows
+                cmb.ItemData(cmb.Items.Add(r("descrizione").ToString)) = r("id").ToString
             Next
-            If leggi Is Nothing Then
-                cmd.ExecuteNonQuery()
-            Else
-                Dim r As OleDbDataReader = cmd.ExecuteReader()
-                While r.Read()
-                    leggi(r)
-                End While
-            End If
-        Finally
-            cnx.Close()
-        End Try
+        Next
+        If cmbSale.Items.Count > 0 Then cmbSale.SelectedIndex = 0
     End Sub
 
     Private Function getIdSala() As String
@@ -50,8 +29,9 @@ Friend Class frmDisegnaCalendarioAttivita
     Private Sub caricaValidita()
         dgvValidita.Rows.Clear()
         If getIdSala() = "" Then Exit Sub
-        Esegui("SELECT tblCalendarioValidita.idcalendario, tblCalendari.descrizione, dal, al FROM tblCalendarioValidita INNER JOIN tblCalendari ON tblCalendari.id = tblCalendarioValidita.idcalendario WHERE idsala=@p0 AND tblCalendarioValidita.nTab=@p1 ORDER BY dal",
-               Sub(r) dgvValidita.Rows.Add(r("idcalendario"), r("descrizione"), CDate(r("dal")).ToShortDateString, CDate(r("al")).ToShortDateString), CInt(getIdSala()), nTabSelezionato)
+        For Each r As DataRow In EseguiQueryParametri("SELECT tblCalendarioValidita.idcalendario, tblCalendari.descrizione, dal, al FROM tblCalendarioValidita INNER JOIN tblCalendari ON tblCalendari.id = tblCalendarioValidita.idcalendario WHERE idsala=@p0 AND tblCalendarioValidita.nTab=@p1 ORDER BY dal", CInt(getIdSala()), nTabSelezionato).Rows
+            dgvValidita.Rows.Add(r("idcalendario"), r("descrizione"), CDate(r("dal")).ToShortDateString, CDate(r("al")).ToShortDateString)
+        Next
         dgvValidita.ClearSelection()
     End Sub
 
@@ -70,14 +50,13 @@ Friend Class frmDisegnaCalendarioAttivita
             ImpostaPermessiUtenteGriglia(msSettimana, False, False, False, True, False, False, True)
             If idCalendario <> "" Then
                 Dim righe(6) As Integer
-                Esegui("SELECT giorno, daora, aora, tblAttivita.descrizione FROM tblCalendarioAttivita INNER JOIN tblAttivita ON tblAttivita.id = tblCalendarioAttivita.idattivita WHERE idcalendario=@p0 AND tblCalendarioAttivita.nTab=@p1 ORDER BY daora",
-                       Sub(r)
-                           Dim g As Integer = CInt(r("giorno")) - 1
-                           If g < 0 OrElse g > 6 Then Exit Sub
-                           If righe(g) = .RowCount Then .Rows.Add()
-                           .Item(g, righe(g)).Value = r("daora").ToString & " - " & r("aora").ToString & vbNewLine & r("descrizione").ToString
-                           righe(g) += 1
-                       End Sub, CInt(idCalendario), nTabSelezionato)
+                For Each r As DataRow In EseguiQueryParametri("SELECT giorno, daora, aora, tblAttivita.descrizione FROM tblCalendarioAttivita INNER JOIN tblAttivita ON tblAttivita.id = tblCalendarioAttivita.idattivita WHERE idcalendario=@p0 AND tblCalendarioAttivita.nTab=@p1 ORDER BY daora", CInt(idCalendario), nTabSelezionato).Rows
+                    Dim g As Integer = CInt(r("giorno")) - 1
+                    If g < 0 OrElse g > 6 Then Continue For
+                    If righe(g) = .RowCount Then .Rows.Add()
+                    .Item(g, righe(g)).Value = r("daora").ToString & " - " & r("aora").ToString & vbNewLine & r("descrizione").ToString
+                    righe(g) += 1
+                Next
             End If
             .ClearSelection()
             .ResumeLayout()
@@ -137,8 +116,8 @@ Friend Class frmDisegnaCalendarioAttivita
         If dgvValidita.CurrentRow Is Nothing Then Exit Sub
         With dgvValidita.CurrentRow
             If MsgBox("Eliminare il calendario '" & .Cells(1).Value & "' dal " & .Cells(2).Value & " al " & .Cells(3).Value & " per la sala selezionata?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-            Esegui("DELETE FROM tblCalendarioValidita WHERE idcalendario=@p0 AND idsala=@p1 AND dal=@p2 AND al=@p3 AND nTab=@p4", Nothing,
-                   CInt(.Cells(0).Value), CInt(getIdSala()), CDate(.Cells(2).Value), CDate(.Cells(3).Value), nTabSelezionato)
+            EseguiQueryParametri("DELETE FROM tblCalendarioValidita WHERE idcalendario=@p0 AND idsala=@p1 AND dal=@p2 AND al=@p3 AND nTab=@p4",
+                                 CInt(.Cells(0).Value), CInt(getIdSala()), CDate(.Cells(2).Value), CDate(.Cells(3).Value), nTabSelezionato)
         End With
         caricaValidita()
     End Sub

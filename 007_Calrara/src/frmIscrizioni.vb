@@ -19,9 +19,11 @@ Friend Class frmIscrizioni
     End Sub
 
     Private Sub caricaAttivita()
-        VisualizzaElenco(lstAttivita, "Select id,descrizione,prezzo from tblAttivita where nTab=" & nTabSelezionato & " order by descrizione", "descrizione", "prezzo", "", "id")
-        For Each it As ListViewItem In lstAttivita.Items
-            it.SubItems(1).Text = FormattaInEuro(it.SubItems(1).Text)
+        For Each r As DataRow In EseguiQueryParametri("Select id,descrizione,prezzo from tblAttivita where nTab=@p0 order by descrizione", nTabSelezionato).Rows
+            With lstAttivita.Items.Add(r("descrizione").ToString)
+                .Tag = r("id").ToString
+                .SubItems.Add(FormattaInEuro(r("prezzo").ToString))
+            End With
         Next
     End Sub
 
@@ -29,9 +31,9 @@ Friend Class frmIscrizioni
     Public Sub visualizza(id As Integer)
         Me.Show()
         nuovo()
-        Dim ds As New DataSet
-        If Not bNotDatasetEof(ds, "Select * from tblIscrizioni where id=" & id & " and nTab=" & nTabSelezionato, strConn) Then Exit Sub
-        With ds.Tables(0).Rows(0)
+        Dim righe As DataRowCollection = EseguiQueryParametri("Select * from tblIscrizioni where id=@p0 and nTab=@p1", id, nTabSelezionato).Rows
+        If righe.Count = 0 Then Exit Sub
+        With righe(0)
             idIscrizione = id
             ObjCercaCliente1.lblNome.Tag = .Item("cod_cli").ToString
             ObjCercaCliente1.lblNome.Text = getNominativoCliente(.Item("cod_cli"))
@@ -115,35 +117,18 @@ Friend Class frmIscrizioni
         Dim nIngressi As Integer = CInt(Val(txtIngressi.Text))
         Dim idCliente As Integer = CInt(ObjCercaCliente1.lblNome.Tag)
 
-        Dim bNuova As Boolean = (idIscrizione = 0)
-        If bNuova Then
-            apriConnessione("Select * from tblIscrizioni")
-            rs.AddNew()
-            rs.Fields("dataiscrizione").Value = Today
-            rs.Fields("saldato").Value = False
-            rs.Fields("terminata").Value = False
-        ElseIf bRsEOF("Select * from tblIscrizioni where id=" & idIscrizione & " and nTab=" & nTabSelezionato) Then
+        If idIscrizione <> 0 AndAlso EseguiQueryParametri("Select id from tblIscrizioni where id=@p0 and nTab=@p1", idIscrizione, nTabSelezionato).Rows.Count = 0 Then
             MsgBox("Iscrizione non esistente! ", MsgBoxStyle.Critical, "Salvataggio annullato")
             nuovo()
             Exit Sub
         End If
-        ' The entries left restart from the new number only when the number changes.
-        If bNuova OrElse Nullo(rs.Fields("nIngressi")) <> CStr(nIngressi) Then rs.Fields("nIngressiRimanenti").Value = nIngressi
-        rs.Fields("cod_cli").Value = idCliente
-        rs.Fields("dal").Value = dtDal.Value.Date
-        rs.Fields("al").Value = dtAl.Value.Date
-        rs.Fields("totale").Value = CDbl(lblTotale.Text)
-        rs.Fields("idattivita").Value = strAttivita
-        rs.Fields("quota").Value = getQuota()
-        rs.Fields("nIngressi").Value = nIngressi
-        rs.Fields("nAzzeramento").Value = cmbAzzeramento.SelectedIndex
-        rs.Fields("nTab").Value = nTabSelezionato
-        rs.Update()
-        If bNuova Then
-            rs.MoveLast()
-            idIscrizione = rs.Fields("id").Value
+        If idIscrizione = 0 Then
+            EseguiQueryParametri("INSERT INTO tblIscrizioni (dataiscrizione,saldato,terminata) VALUES (@p0,@p1,@p1)", Today, False)
+            idIscrizione = UltimoIDInserito()
         End If
-        chiudiConnessione()
+        ' The entries left restart from the new number only when the number changes (a new enrolment has none yet).
+        EseguiQueryParametri("UPDATE tblIscrizioni SET nIngressiRimanenti=IIf(nIngressi=@p0,nIngressiRimanenti,@p0), nIngressi=@p0, cod_cli=@p1, dal=@p2, al=@p3, totale=@p4, idattivita=@p5, quota=@p6, nAzzeramento=@p7, nTab=@p8 WHERE id=@p9",
+                             nIngressi, idCliente, dtDal.Value.Date, dtAl.Value.Date, CDbl(lblTotale.Text), strAttivita, getQuota(), cmbAzzeramento.SelectedIndex, nTabSelezionato, idIscrizione)
 
         AggiungiATotali(idIscrizione, lblTotale.Text, tipoMovimenti.ISCRIZIONE_ATTIVITA, idCliente, vtStrMovimenti(0, tipoMovimenti.ISCRIZIONE_ATTIVITA))
 

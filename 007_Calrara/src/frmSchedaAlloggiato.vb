@@ -42,7 +42,7 @@ Public Class frmSchedaAlloggiato
             ' whose guest this is.
             Dim idRsCapo As Integer = getCampoDaRs("tblAlloggiatiSchedeAlloggiati", "bcapo=true and idcliente=" & idCliente, "id", Nothing, Nothing)
 
-            lblCapo.Text = getCampoDaRs("tblAlloggiatiSchedeAlloggiati", "id=" & idRsCapo, "nome,cognome", True, Nothing)
+            lblCapo.Text = EseguiQueryParametri("Select nome & ' ' & cognome from tblAlloggiatiSchedeAlloggiati where id=@p0", idRsCapo).Rows(0)(0).ToString
             If idUnico <> 0 Then
                 CaricaDatiCliente()
             End If
