@@ -26,7 +26,12 @@ Public Class frmBackup
             MessageBox.Show("Backup eseguito correttamente.", "ESITO BACKUP", MessageBoxButtons.OK, MessageBoxIcon.Information)
             If Not String.IsNullOrEmpty(pathBackup) Then
                 If MessageBox.Show("Aprire la cartella con il backup appena creato?", "BACKUP", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                    Process.Start(pathBackup)
+                    ' The folder opens in the Windows shell; where there is none the error is reported.
+                    Try
+                        Process.Start(pathBackup)
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message, "ERRORE APERTURA CARTELLA", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End Try
                 End If
             End If
         End If

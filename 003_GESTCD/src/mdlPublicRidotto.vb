@@ -476,7 +476,7 @@ Module mdlRichiamoDll
     ''' </summary>
     Public Sub getStampaRicevuta(strTitolo As String, ByVal id As Long, ByVal tipoStampa As Short, nTab As Short, strTab As String)
         Try
-            Dim c As New ST_RIC.cls_StRic(Nothing)
+            Dim c As New ST_RIC.cls_StRic
             c.StampaReport(strTitolo, id, tipoStampa, nTab, strTab)
         Catch ex As Exception
             VisualizzaMessaggioErrore(ex.Message)
@@ -485,7 +485,7 @@ Module mdlRichiamoDll
 
     Public Sub getEsportazioneExcel(ByVal rsExport As ADODB.Recordset, ByVal strTitolo As String, Optional ByVal strCampi As Object = Nothing)
         Try
-            Dim c As New ST_RIC.cls_StRic(Nothing)
+            Dim c As New ST_RIC.cls_StRic
             c.EsportaExcel(rsExport, strTitolo, strCampi)
         Catch ex As Exception
             VisualizzaMessaggioErrore(ex.Message)

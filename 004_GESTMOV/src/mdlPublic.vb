@@ -1,6 +1,6 @@
-Imports GEST_MOV.mdlGenericFunction
-Imports GEST_MOV.mdlParametriDaMain
-Imports GEST_MOV.mdlStruttureEnumerazioni
+Imports GEST_CD.mdlGenericFunction
+Imports GEST_CD.mdlParametriDaMain
+Imports GEST_CD.mdlStruttureEnumerazioni
 Imports GEST_CD.mdlINI
 Imports GEST_CD.mdlINI.INI
 

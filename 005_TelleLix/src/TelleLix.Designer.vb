@@ -247,7 +247,7 @@ Partial Class TelleLix
         '
         'sfdImage
         '
-        Me.sfdImage.Filter = "Immagine Bitmap (*.bmp)|*bmp"
+        Me.sfdImage.Filter = "Immagine Bitmap (*.bmp)|*.bmp"
         Me.sfdImage.Title = "Scegli il percorso in cui salvare l'immagine"
         '
         'panOpzioni

@@ -93,9 +93,11 @@ Friend Module mdlDemo
 
     Private Sub scriviInDbInstallazioni()
 
-        ' The licence's add-ons are the ids of the installed modules, e.g. "1;3;".
+        scriviModulo(EnumInstallazioni.CALRARA)
+        scriviModulo(EnumInstallazioni.IMPRONTE)
+        ' The licence's other add-ons (ids, e.g. "1;3;") are the modules inside Calrara.
         For Each strId As String In Split(infoLicenza.strAddons, ";")
-            If IsNumeric(strId) Then scriviModulo(CInt(strId))
+            If IsNumeric(strId) AndAlso CInt(strId) > EnumInstallazioni.IMPRONTE Then scriviModulo(CInt(strId))
         Next
 
 

@@ -3,7 +3,7 @@ Imports Backup_Calrara
 ''' <summary>
 ''' frmBackup on a settings folder of its own (XDG_CONFIG_HOME is %APPDATA% under Mono) whose
 ''' Calrara\Data\DB holds dbCalrara.mdb. The folder dialogs choose the queued folders; message boxes
-''' answer OK and their captions are kept.
+''' answer OK (Sì to opening the backup folder) and their captions are kept.
 ''' </summary>
 Public Class BackupRipristinoTests
     Implements IDisposable
@@ -40,7 +40,7 @@ Public Class BackupRipristinoTests
                                        Else
                                            messaggi.Add(frm.Text)
                                        End If
-                                       frm.DialogResult = DialogResult.OK
+                                       frm.DialogResult = If(frm.Text = "BACKUP", DialogResult.Yes, DialogResult.OK)
                                    Next
                                End Sub
             t.Start()
@@ -52,14 +52,16 @@ Public Class BackupRipristinoTests
     Public Sub BackupPoiRipristinoRestituisceLoStessoDatabase()
         Dim backup As String = IO.Path.Combine(cartella, "Backup")
         IO.Directory.CreateDirectory(backup)
-        Dim percorso As String = ""
         cartelle.Enqueue(backup)
-        Con(Sub() Assert.True(f.BackupDatabase(percorso)))
-        ' One gzip archive per database, in the day's folder.
-        Assert.Equal({"dbCalrara.zip"}, IO.Directory.GetFiles(IO.Directory.GetDirectories(backup).Single()).Select(Function(x) IO.Path.GetFileName(x)))
+        Con(Sub() f.btnBackup.PerformClick())
+        ' One gzip archive per database, in the day's folder; opening that folder (Sì) needs Windows.
+        Dim percorso As String = IO.Directory.GetDirectories(backup).Single()
+        Assert.Equal({"dbCalrara.zip"}, IO.Directory.GetFiles(percorso).Select(Function(x) IO.Path.GetFileName(x)))
+        Assert.Equal({"ESITO BACKUP", "BACKUP", "ERRORE APERTURA CARTELLA"}, messaggi)
 
         IO.File.WriteAllText(db, "modificato")
         cartelle.Enqueue(percorso)
+        messaggi.Clear()
         Con(Sub() Assert.True(f.RipristinoDatabase()))
         Assert.Empty(messaggi)
         Assert.Equal(dati, IO.File.ReadAllBytes(db))

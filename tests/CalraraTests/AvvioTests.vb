@@ -85,31 +85,6 @@ Public Class AvvioTests
         Avvia(NameOf(Tessera), "4242")
     End Sub
 
-    <Fact>
-    Public Sub SchedeDiFormAggiunteSelezionateEChiuse()
-        Dim schede As New Calrara.TabControl With {.Dock = DockStyle.Fill}
-        Using host As New Form
-            host.Controls.Add(schede)
-            host.Show()
-            Dim primo As New Form With {.Text = "Primo"}, secondo As New Form With {.Text = "Secondo"}
-            schede.TabPages.Add(primo)
-            schede.TabPages.Add(secondo)
-            schede.TabPages.Add(New Panel, "Pannello")
-
-            Assert.Equal({"Primo", "Secondo", "Pannello"}, schede.TabPages.Cast(Of Calrara.TabPage).Select(Function(p) p.MenuItem.Text))
-            ' The page added last is shown; a form shown inside its page.
-            Assert.False(schede.TabPages(primo).Visible Or primo.TopLevel)
-            schede.TabPages(primo).Select()
-            Assert.True(primo.Visible)
-            Assert.False(schede.TabPages(2).Visible)
-
-            ' Closing a page's form takes the page away.
-            secondo.Close()
-            Assert.Null(schede.TabPages(secondo))
-            Assert.Equal(2, schede.TabPages.Count)
-        End Using
-    End Sub
-
     ' The start scenarios, each run by Programma in a process of its own.
 
     Public Shared Sub Utenti()

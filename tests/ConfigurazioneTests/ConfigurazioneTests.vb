@@ -10,7 +10,6 @@ Public Class ConfigurazioneTests
 
     Public Sub New()
         MyBase.New("Calrara")
-        IO.Directory.CreateDirectory(IO.Path.Combine(installazione, "Data", "IMG"))
         mdlGenericFunction.InizializzaSeparatoreOrario()
         Avvisi.Add(GetType(Form)) ' the trial's notice too
         ' The lock as myInitLock sets it up, but for the program's folder, which the test host isn't.
@@ -126,15 +125,13 @@ Public Class ConfigurazioneTests
         Dim addons As String = mdlControlliLicenza.infoLicenza.strAddons
         Assert.True(Valore("select group_concat(id||';','') from tblInstallazioni").ToString().Split(";"c).All(Function(id) addons.Contains(id & ";")))
         Assert.True(addons.Contains("3;") = mdlParametriDaMain.objInstallazioni.ATTIVITA AndAlso addons.Contains("4;") = mdlParametriDaMain.objInstallazioni.ALLOGGIATI)
-        Assert.True(mdlParametriDaMain.objInstallazioni.ATTIVITA Or mdlParametriDaMain.objInstallazioni.ALLOGGIATI)
+        Assert.True(mdlParametriDaMain.objInstallazioni.CALRARA And (mdlParametriDaMain.objInstallazioni.ATTIVITA Or mdlParametriDaMain.objInstallazioni.ALLOGGIATI))
 
         Assert.Equal(2, f.cmbGestioni.Items.Count)
         Dim sfondo As String = IO.Path.Combine(cartella, "mare.png")
         Using bmp As New Bitmap(4, 4)
             bmp.Save(sfondo)
-            bmp.Save(IO.Path.Combine(installazione, "Data", "IMG", "base.png"))
         End Using
-        Valore("update tblApplicazioni set sfondo='base.png'")
         Con(Sub()
                 f.cmbGestioni.SelectedIndex = 1
                 f.lblOraDalle.Text = "08:30"

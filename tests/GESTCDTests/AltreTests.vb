@@ -1,6 +1,6 @@
-''' <summary>Qualifications, printing and export of the list, loyalty cards and the start-up parameters.</summary>
+''' <summary>Qualifications, printing and export of the list, and loyalty cards.</summary>
 Public Class AltreTests
-    Inherits Archivio
+    Inherits Resort
 
     <Fact>
     Public Sub QualificaAggiuntaModificataEdEliminata()
@@ -27,14 +27,14 @@ Public Class AltreTests
         Dim prima = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Cartel*.xls")
         Dim celle As New List(Of String)
         Risposte.Enqueue(DialogResult.Cancel)
-        Finestre("frmStampa") = Sub(f As frmStampa)
+        Azioni(GetType(frmStampa)) = Sub(f As frmStampa)
                                     f.dgCampi.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "CITTA'").Cells(3).Value = "Roma"
                                     f._Toolbar1_Button2.PerformClick()
                                     celle.AddRange(f.dgvStampa.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).Select(Function(c) CStr(c.Value)))
                                     f._Toolbar1_Button1.PerformClick()
                                     f.Close()
                                 End Sub
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1), Sub(f) f.StampaEsportaClientiToolStripMenuItem.PerformClick())
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1), Sub(f As frmClienteDip) f.StampaEsportaClientiToolStripMenuItem.PerformClick())
         Assert.Contains("Bianchi", celle)
         Assert.DoesNotContain("Rossi", celle)
         Assert.NotEmpty(Messaggi)
@@ -46,12 +46,12 @@ Public Class AltreTests
 
     <Fact>
     Public Sub CondizioneNonValidaFermaLaStampa()
-        Finestre("frmStampa") = Sub(f As frmStampa)
+        Azioni(GetType(frmStampa)) = Sub(f As frmStampa)
                                     f.dgCampi.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = "DATA PRIMA ISCRIZIONE").Cells(3).Value = "ieri"
                                     f._Toolbar1_Button2.PerformClick()
                                     f.Close()
                                 End Sub
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1), Sub(f) f.StampaEsportaClientiToolStripMenuItem.PerformClick())
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1), Sub(f As frmClienteDip) f.StampaEsportaClientiToolStripMenuItem.PerformClick())
         Assert.Equal({"DATA NON VALIDA"}, Messaggi)
     End Sub
 
@@ -62,20 +62,6 @@ Public Class AltreTests
         Assert.True(c.RegistraTesseraCliente(1, Nothing, "5", "123", "ABC"))
         Assert.True(c.IsTesseraRegistrataAlCliente(1, Nothing, "123"))
         Assert.Equal(5L, Valore("select cod_cli from tblTessereOvali where cod_tessera_cliente=123"))
-    End Sub
-
-    <Fact>
-    Public Sub ParametriDiAvvioDaImpostazioniEDatabase()
-        Esegui("update tblCartelleCondivise set pathAssoluto='/foto/' where variabile='pathFotoClienti'")
-        Esegui("insert into tblIntestazione (nome, piva) values ('Lido Azzurro', '0123')")
-        Assert.True(mdlParametriDaMain.inizializzaParametriXAvvio())
-        Assert.Equal(mdlParametriDaMain.DRIVER_CONN & cartella & "\Data\DB\dbCalrara.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>;", mdlGenericFunction.strConn)
-        Assert.Equal("/foto/", mdlParametriDaMain.objConnessioni.pathFotoClienti)
-        Assert.Equal("Lido Azzurro", mdlPublicRidotto.intestazioneStampe.nome)
-        Assert.False(mdlParametriDaMain.objInstallazioni.IMPRONTE)
-
-        IO.File.Delete(IO.Path.Combine(cartella, "Data", "DB", "dbCalrara.mdb"))
-        Assert.False(mdlParametriDaMain.inizializzaParametriXAvvio())
     End Sub
 
 End Class

@@ -1,6 +1,11 @@
 ''' <summary>The customer and employee card (frmClienteDip) opened through cls_CD, as Calrara opens it.</summary>
 Public Class SchedaTests
-    Inherits Archivio
+    Inherits Resort
+
+    Public Overrides Sub Dispose()
+        mdlImpronte.ApriConnessioneNotifiche(False)
+        MyBase.Dispose()
+    End Sub
 
     Private Sub ClientiDiProva()
         Esegui("insert into tblClienti (nome,cognome,citta,cancellato,dataiscrizione,data_prima_iscrizione) select column1,column2,column3,0,'2024-01-15 00:00:00','2024-01-15 00:00:00' from (values ('Anna','Bianchi','Roma'),('Luca','Rossi','Roma'),('Mario','Rossini','Napoli'))")
@@ -9,8 +14,8 @@ Public Class SchedaTests
     <Fact>
     Public Sub NuovoClienteEDipendenteSalvatiConIlLoroCodice()
         Dim codice As String = ""
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1),
-            Sub(f)
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
+            Sub(f As frmClienteDip)
                 f._Toolbar1_Button1.PerformClick()
                 f.cmbNome.Text = "Mario"
                 f.cmbCognome.Text = "Rossi"
@@ -21,8 +26,8 @@ Public Class SchedaTests
         Assert.Equal(CStr(Valore("select cod_cli from tblClienti where nome='Mario'")), codice)
 
         Esegui("insert into tblQualifica values (1,'Bagnino')")
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(2),
-            Sub(f)
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(2),
+            Sub(f As frmClienteDip)
                 f._Toolbar1_Button1.PerformClick()
                 f.cmbNome.Text = "Gino"
                 f.cmbQualifica.SelectedIndex = f.cmbQualifica.FindString("Bagnino")
@@ -33,8 +38,8 @@ Public Class SchedaTests
 
     <Fact>
     Public Sub SenzaNomeLaSchedaNonVieneSalvata()
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1),
-            Sub(f)
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
+            Sub(f As frmClienteDip)
                 f._Toolbar1_Button1.PerformClick()
                 f.cmbCognome.Text = "Rossi"
                 f._Toolbar1_Button3.PerformClick()
@@ -47,8 +52,9 @@ Public Class SchedaTests
     Public Sub RicercaScorreESelezionaUnCliente()
         ClientiDiProva()
         Dim trovati As String = "", codici As New List(Of String)
-        Dim id = Pilota(Of frmClienteDip)(Function() New cls_CD().Ricerca(1, True),
-            Sub(f)
+        Dim id As Object = Nothing
+        Pilota("frmClienteDip", Sub() id = New cls_CD().Ricerca(1, True),
+            Sub(f As frmClienteDip)
                 f.txtRicerca.Text = "Ross"
                 f.btnAggiornaLista.PerformClick()
                 trovati = f.lblTotClienti.Text
@@ -69,8 +75,8 @@ Public Class SchedaTests
         Dim stati As New List(Of Long)
         Risposte.Enqueue(DialogResult.Yes) : Risposte.Enqueue(DialogResult.OK)
         Risposte.Enqueue(DialogResult.Yes) : Risposte.Enqueue(DialogResult.OK)
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1, Nothing, "2"),
-            Sub(f)
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1, Nothing, "2"),
+            Sub(f As frmClienteDip)
                 f._Toolbar1_Button5.PerformClick()
                 stati.Add(Valore("select cancellato from tblClienti where cod_cli=2"))
                 f._Toolbar1_Button5.PerformClick()
@@ -84,8 +90,8 @@ Public Class SchedaTests
     Public Sub CertificatoMedicoAggiuntoCambiatoEdEliminato()
         ClientiDiProva()
         Dim date_cert As New List(Of Date)
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1),
-            Sub(f)
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
+            Sub(f As frmClienteDip)
                 For Each d As Date In {#3/10/2025#, #4/20/2025#}
                     f.dtDataCert.Value = d
                     f.dtDataCert.Checked = True
@@ -105,8 +111,8 @@ Public Class SchedaTests
         Dim colonne As New List(Of String)
         Risposte.Enqueue(DialogResult.OK) : Risposte.Enqueue(DialogResult.OK) : Risposte.Enqueue(DialogResult.OK)
         Risposte.Enqueue(DialogResult.Yes)
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1),
-            Sub(f)
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
+            Sub(f As frmClienteDip)
                 f.TabControl1.SelectedTab = f.TabPage5
                 f.txtNuovoCampoPersonale.Text = "Taglia maglia"
                 f.ToolStripButton14.PerformClick()
@@ -137,8 +143,8 @@ Public Class SchedaTests
         Using bmp As New Drawing.Bitmap(8, 8, Drawing.Imaging.PixelFormat.Format24bppRgb)
             bmp.Save(IO.Path.Combine(cam, "Immagine.bmp"), Drawing.Imaging.ImageFormat.Bmp)
         End Using
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1),
-            Sub(f)
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
+            Sub(f As frmClienteDip)
                 f.timerNotifiche.Start()
                 Attendi(Function() Not IO.File.Exists(IO.Path.Combine(cam, "Immagine.bmp")))
                 f.ToolStripButton11.PerformClick()
@@ -155,12 +161,12 @@ Public Class SchedaTests
         ClientiDiProva()
         Esegui("insert into tblInstallazioni (id, applicazione) values (2, 'Gestione Impronte')")
         Esegui("insert into tblImpostazioni values ('F1','Lettore 1',1,'COM1',1)")
-        Finestre("frmLettori") = Sub(l)
-                                     l.GetType().GetMethod("msLettori_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(l, {Nothing, New DataGridViewCellEventArgs(0, 0)})
-                                     CType(l, frmLettori).cmdRicercaConferma.PerformClick()
-                                 End Sub
-        Pilota(Of frmClienteDip)(Function() New cls_CD().Mostra(1),
-            Sub(f)
+        Azioni(GetType(frmLettori)) = Sub(l As frmLettori)
+                                          Clic(l.msLettori, 0, 0)
+                                          l.cmdRicercaConferma.PerformClick()
+                                      End Sub
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
+            Sub(f As frmClienteDip)
                 f.TabControl1.SelectedTab = f.TabPage2
                 GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ToolStrip1, {New ToolStripItemClickedEventArgs(f.ToolStripButton1)})
                 ' The fingerprint host answers the registration request with the new template id.

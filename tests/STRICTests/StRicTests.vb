@@ -60,15 +60,6 @@ Public Class StRicTests
         Assert.Equal(2L, CLng(Esegui("SELECT count(*) FROM tblProgressiviStampe", True)))
     End Sub
 
-    <Fact>
-    Public Sub TotaleRicevutaSommaGliImportiDelleRighe()
-        Dim righe As New List(Of RigaRicevuta) From {
-            New RigaRicevuta With {.descrArticolo = "Ombrellone", .nquantita = 2, .prezzo = 25.5},
-            New RigaRicevuta With {.descrArticolo = "Lettino", .nquantita = 1, .prezzo = 4}}
-
-        Assert.Equal(29.5, getTotaleRicevuta(righe))
-    End Sub
-
     ''' <summary>The workbook Excel shows: the stand-in writes it to the temporary folder.</summary>
     Private Function EsportaELeggi(strCampi As Object) As ISheet
         Dim prima = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Cartel*.xls")

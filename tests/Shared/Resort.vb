@@ -4,9 +4,10 @@ Imports Mono.Data.Sqlite
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' What the tests of the main program share. Each test runs on its own settings folder cartella
-''' (XDG_CONFIG_HOME, %APPDATA% under Mono) whose Calrara\config.ini names the install folder (cartella,
-''' or the sub-folder the test names) with a database built from 007_Calrara/Data/DB/dbCalrara.sql;
+''' What the tests of the main program, GEST_CD and GEST_MOV share. Each test runs on its own settings
+''' folder cartella (XDG_CONFIG_HOME, %APPDATA% under Mono) whose Calrara\ holds the placeholder background
+''' and config.ini, which names the program (pCalrara) and the install folder (cartella, or the sub-folder
+''' the test names) with a database built from 007_Calrara/Data/DB/dbCalrara.sql;
 ''' the test adds its rows, then Inizializza sets up the program's state. Con runs a step while a timer
 ''' answers the innermost modal dialog: a queued action for its type (Azioni) runs once on it, else a
 ''' message box, a print preview or another type of Avvisi gets the queued answer (OK when none is
@@ -31,8 +32,11 @@ Public MustInherit Class Resort
         End While
         installazione = IO.Path.Combine(cartella, sottocartella)
         db = CreaDatabase(installazione)
-        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Calrara"))
-        IO.File.WriteAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & installazione & vbLf & "Locale=True" & vbLf)
+        ' As the README's start command: the placeholder background, and the program's own path.
+        IO.Directory.CreateDirectory(IO.Path.Combine(cartella, "Calrara", "Data", "IMG"))
+        IO.File.Copy(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "IMG", "sfondo.png"), IO.Path.Combine(cartella, "Calrara", "Data", "IMG", "sfondo.png"))
+        IO.File.WriteAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"), "[DATABASE]" & vbLf & "Installazione=" & installazione & vbLf & "Locale=True" & vbLf &
+                             "[path]" & vbLf & "pCalrara=" & IO.Path.Combine(radice.FullName, "bin", "Calrara.exe") & vbLf)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", cartella)
         mdlINI.INI.PercorsoIni = ""
     End Sub
@@ -49,7 +53,9 @@ Public MustInherit Class Resort
 
     ''' <summary>The program's state as at its start on tab 1 (CALRARA), from the settings and the database.</summary>
     Protected Sub Inizializza()
+#If Not GEST Then ' GEST_CD and GEST_MOV have no time separator of their own
         mdlGenericFunction.InizializzaSeparatoreOrario()
+#End If
         mdlParametriDaMain.inizializzaParametriXAvvio()
         mdlPublic.nTabSelezionato = 1
         mdlPublic.strTabSelezionato = "CALRARA"
@@ -75,6 +81,15 @@ Public MustInherit Class Resort
             Return c.ExecuteScalar()
         End Using
     End Function
+
+    ''' <summary>Pumps messages until fatto holds, for at most five seconds.</summary>
+    Protected Sub Attendi(ByVal fatto As Func(Of Boolean))
+        Dim limite As Date = Now.AddSeconds(5)
+        While Not fatto() AndAlso Now < limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
 
     ''' <summary>Runs passo while the dialogs it opens get the queued actions and answers.</summary>
     Protected Sub Con(ByVal passo As Action)

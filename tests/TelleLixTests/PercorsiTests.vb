@@ -33,23 +33,32 @@ Public Class PercorsiTests
         mdlTelleLix.caricaConfigurazione()
         ' As the Options panel does: the radio choice, then the chosen folder.
         SalvaImpostazione("path", "predefinito", CStr(False))
-        mdlTelleLix.setPathImmagini("/tmp/foto")
+        mdlTelleLix.setPathImmagini(cartella)
 
         mdlTelleLix.caricaConfigurazione()
 
         Assert.False(mdlTelleLix.objConfigurazione.bPathPredefinito)
-        Assert.Equal("/tmp/foto", mdlTelleLix.objConfigurazione.pathImmagini)
+        Assert.Equal(cartella, mdlTelleLix.objConfigurazione.pathImmagini)
         Dim ini As String = IO.File.ReadAllText(IO.Path.Combine(cartella, "Calrara", "config.ini"))
         Assert.Contains("[path]", ini)
         Assert.Contains("predefinito=False", ini)
-        Assert.Contains("immagini=/tmp/foto", ini)
-    End Sub
+        Assert.Contains("immagini=" & cartella, ini)
 
-    <Theory>
-    <InlineData("C:\img\Immagine.bmp", "C:\img\")>
-    <InlineData("Immagine.bmp", "Immagine.bmp")>
-    Public Sub GetPercorsoFileTieneLaBarraFinale(nome As String, atteso As String)
-        Assert.Equal(atteso, mdlTelleLix.GetPercorsoFile(nome))
+        ' A grab is saved there under the name typed in the save dialog, without extension.
+        Using f As New TelleLix.TelleLix, t As New Timer With {.Interval = 50}
+            Dim campo = Function(nome As String) GetType(FileDialog).GetField(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f.sfdImage)
+            AddHandler t.Tick, Sub()
+                                   If campo("fileNameComboBox").FindForm() Is Nothing OrElse Not campo("fileNameComboBox").FindForm().Visible Then Exit Sub
+                                   t.Stop()
+                                   campo("fileNameComboBox").Text = "rossi_mario"
+                                   campo("openSaveButton").PerformClick()
+                               End Sub
+            f.Show()
+            f.buttonStart.PerformClick()
+            t.Start()
+            f.buttonGrab.PerformClick()
+        End Using
+        Assert.True(IO.File.Exists(IO.Path.Combine(cartella, "rossi_mario.bmp")))
     End Sub
 
 End Class

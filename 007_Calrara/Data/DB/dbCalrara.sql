@@ -298,10 +298,12 @@ CREATE VIEW queryPresenze AS
 INSERT INTO tblUtenti (id, x1, x2, x3, x4, x5, x6) VALUES (1, 'Amministratore', '', 1, 1, 1, 'Amministratore');
 
 -- The application tabs: id = nTab = 1..8, in the order of frmMain's imgLstApp icons. The licence
--- decides which ones are installed (bInstallato is set at the first start).
-INSERT INTO tblApplicazioni (id, applicazione, nTab) VALUES
-  (1, 'Gestione 1', 1), (2, 'Gestione 2', 2), (3, 'Gestione 3', 3), (4, 'Gestione 4', 4),
-  (5, 'Gestione 5', 5), (6, 'Gestione 6', 6), (7, 'Gestione 7', 7), (8, 'Gestione 8', 8);
+-- decides which ones are installed (bInstallato is set at the first start). The background is
+-- Data/IMG/sfondo.png, a blank placeholder shipped with the program, in the pictures folder.
+INSERT INTO tblApplicazioni (id, applicazione, nTab, sfondo) VALUES
+  (1, 'Gestione 1', 1, 'sfondo.png'), (2, 'Gestione 2', 2, 'sfondo.png'), (3, 'Gestione 3', 3, 'sfondo.png'),
+  (4, 'Gestione 4', 4, 'sfondo.png'), (5, 'Gestione 5', 5, 'sfondo.png'), (6, 'Gestione 6', 6, 'sfondo.png'),
+  (7, 'Gestione 7', 7, 'sfondo.png'), (8, 'Gestione 8', 8, 'sfondo.png');
 
 -- Amministratore may use every application.
 INSERT INTO tblAbilitazioniUtenti (idutente, idapplicazione) VALUES
