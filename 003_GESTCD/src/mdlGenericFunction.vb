@@ -241,6 +241,23 @@ Module mdlGenericFunction
 
     End Sub
     ''' <summary>
+    ''' Runs the statement strQuery on strConn with @p0, @p1… bound in order to valori, as GEST_MOV's
+    ''' EseguiQueryParametri does.
+    ''' </summary>
+    Public Sub EseguiQueryParametri(ByVal strQuery As String, ByVal ParamArray valori() As Object)
+        Dim oDbConnection As New ADODB.OleDb.OleDbConnection(strConn)
+        oDbConnection.Open()
+        Try
+            Dim oDbCommand As New ADODB.OleDb.OleDbCommand(strQuery, oDbConnection)
+            For i As Integer = 0 To valori.Length - 1
+                oDbCommand.Parameters.AddWithValue("@p" & i, valori(i))
+            Next
+            oDbCommand.ExecuteNonQuery()
+        Finally
+            oDbConnection.Close()
+        End Try
+    End Sub
+    ''' <summary>
     ''' When the query returns rows, the recordset and cn are left open and the caller must call
     ''' chiudiConnessione. When it returns none, everything is already closed.
     ''' </summary>

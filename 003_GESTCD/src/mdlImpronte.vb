@@ -30,15 +30,7 @@ Module mdlImpronte
     End Sub
 
     Public Sub InviaRichiestaNotifica(ByVal tipo As tipoNotifica, Optional ByVal dato As String = "", Optional ByVal destinazione As String = "")
-        Dim strSql As String
-
-        strSql = "INSERT INTO tblNotifiche (fonte,operazione,data,ora,dato,destinazione) " _
-        & "VALUES ('" & mioNome & "', " _
-        & tipo & ", " _
-        & "'" & FormatDateTime(Now, DateFormat.ShortDate) & "'," _
-        & "'" & FormatDateTime(Now, DateFormat.LongTime) & "','" & getStringaXSql(dato) & "','" & getStringaXSql(destinazione) & "')"
-
-        eseguiQuery(strSql)
-
+        EseguiQueryParametri("INSERT INTO tblNotifiche (fonte,operazione,data,ora,dato,destinazione) VALUES (@p0,@p1,@p2,@p3,@p4,@p5)",
+                             mioNome, CInt(tipo), FormatDateTime(Now, DateFormat.ShortDate), FormatDateTime(Now, DateFormat.LongTime), dato, destinazione)
     End Sub
 End Module

@@ -35,12 +35,12 @@ Friend Class frmCrediti
         strConn = objConnessioni.strConnGenerale
         CaricaLstInstallazioni(dgvConti, cod_cli, Nothing, Nothing, True)
         For Each r As DataGridViewRow In dgvConti.Rows
-            r.Cells(5).Value = FormattaInEuro(getCampoDaRs("tblAcconti", "cod_cli=" & cod_cli & " AND idpren=0 AND nTab=" & nTabDaRiga(r), "SUM(acconto)"))
+            r.Cells(5).Value = FormattaInEuro(EseguiQueryParametri("SELECT SUM(acconto) FROM tblAcconti WHERE cod_cli=@p0 AND idpren=0 AND nTab=@p1", cod_cli, nTabDaRiga(r)).Rows(0)(0).ToString)
         Next
     End Sub
 
     Private Function nTabDaRiga(ByVal r As DataGridViewRow) As Short
-        Return CShort(getCampoDaRs("tblApplicazioni", "id=" & r.Cells(0).Tag, "nTab"))
+        Return CShort(EseguiQueryParametri("SELECT nTab FROM tblApplicazioni WHERE id=@p0", r.Cells(0).Tag).Rows(0)(0))
     End Function
 
     Private Sub btnConferma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConferma.Click
