@@ -227,7 +227,7 @@ Partial Friend Class frmArticoliPrenotazione
             If cmbCategoria.SelectedIndex < 0 Then Return
             id = CInt(Val(cmbCategoria.ItemData(cmbCategoria.SelectedIndex)))
         End If
-        frmListinoNuovo.visualizza(frmListinoNuovo.tipoApertureForm.CATEGORIA_ARTICOLI, id)
+        Call New frmListinoNuovo().visualizza(frmListinoNuovo.tipoApertureForm.CATEGORIA_ARTICOLI, id)
         cmdSceltaAggiorna_Click(sender, e)
     End Sub
 

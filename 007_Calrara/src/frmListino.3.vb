@@ -130,7 +130,7 @@ Partial Friend Class frmListino
                 chkLstAttivo.Checked = CBool(ValoreSql("SELECT bAttivo FROM tblListaListini WHERE id=@p0 AND nTab=@p1", strListinoSelezionatoID, nTabSelezionato))
                 mostraPanListino(True)
             Case "copia"
-                If frmListinoNuovo.visualizza(frmListinoNuovo.tipoApertureForm.COPIA_LISTINO, strListinoSelezionatoID) Then caricaListini()
+                If New frmListinoNuovo().visualizza(frmListinoNuovo.tipoApertureForm.COPIA_LISTINO, strListinoSelezionatoID) Then caricaListini()
             Case "elimina"
                 If MessageBox.Show("Eliminare il listino '" & strListinoSelezionato & "' e tutte le sue voci?", "ATTENZIONE!!!", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
                     eliminaListino(strListinoSelezionatoID)
@@ -259,6 +259,7 @@ Partial Friend Class frmListino
         chekka(chkFiltro0, imgFiltro0) : chekka(chkFiltro1, imgFiltro1) : chekka(chkFiltro2, imgFiltro2) : chekka(chkFiltro3, imgFiltro3)
         chekka(optG0, imgG0) : chekka(optG1, imgG1)
         _cmbFiltro_2.Visible = optG0.Checked : _cmbFiltro_3.Visible = optG1.Checked
+        _cmbFiltro_0.Enabled = chkFiltro0.Checked : _cmbFiltro_1.Enabled = chkFiltro1.Checked : _cmbFiltro_2.Enabled = chkFiltro2.Checked : _cmbFiltro_3.Enabled = chkFiltro2.Checked : _cmbFiltro_4.Enabled = chkFiltro3.Checked
         If Not bCaricamento Then caricaVociArticoli()
     End Sub
 
@@ -364,19 +365,12 @@ Partial Friend Class frmListino
     Private Sub cmdRicercaNuovoModifica_Click(ByVal sender As Object, ByVal e As EventArgs) Handles _cmdRicercaNuovo_1.Click, _cmdRicercaNuovo_2.Click, _cmdRicercaNuovo_3.Click,
         _cmdRicercaModifica_1.Click, _cmdRicercaModifica_2.Click, _cmdRicercaModifica_3.Click
         Dim bModifica As Boolean = CStr(sender.Name).StartsWith("_cmdRicercaModifica")
-        Select Case Microsoft.VisualBasic.Right(sender.Name, 1)
-            Case "1"
-                Dim id As Integer = IIf(bModifica, idCombo(cmbFasciaOraria), 0)
-                If bModifica And id = 0 Then Return
-                frmListinoNuovo.visualizza(frmListinoNuovo.tipoApertureForm.FASCIA, id)
-            Case "2"
-                Dim id As Integer = IIf(bModifica, idCombo(cmbFormule), 0)
-                If bModifica And id = 0 Then Return
-                frmListinoNuovo.visualizza(frmListinoNuovo.tipoApertureForm.FORMULA, id)
-            Case "3"
-                ' Sectors are kept in their own form, which creates, edits and deletes them.
-                frmSettori.ShowDialog()
-        End Select
+        Dim n As Integer = CInt(Microsoft.VisualBasic.Right(sender.Name, 1))
+        Dim id As Integer = IIf(bModifica, idCombo({cmbFasciaOraria, cmbFormule, cmbSettore}(n - 1)), 0)
+        If bModifica And id = 0 Then Return
+        If n < 3 Then Call New frmListinoNuovo().visualizza(n, id) ' a new form each time: Mono keeps the last page of a reused one in view
+        ' Sectors are kept in their own form, which creates, edits and deletes them.
+        If n = 3 Then frmSettori.idScelto = id : frmSettori.ShowDialog()
         cmdSceltaAggiorna_Click(Controls.Find("_cmdSceltaAggiorna_" & Microsoft.VisualBasic.Right(sender.Name, 1), True)(0), e)
     End Sub
 

@@ -137,7 +137,7 @@ Partial Friend Class frmListinoNuovo
             _cmbFasciaA_1.Text = Mid(StrMsg, Len(StrMsg) - 1)
             ' The box always shows the magnitude. The sign is carried by the _optSFascia pair:
             ' zero or negative selects option 0, positive selects option 1.
-            txtTariffaFascia.Text = Math.Abs(rs.Fields("sconto").Value)
+            txtTariffaFascia.Text = Math.Abs(CDbl(rs.Fields("sconto").Value))
             If rs.Fields("bperc").Value Then
                 _optPFascia_0.Checked = True
             Else
@@ -181,7 +181,7 @@ Partial Friend Class frmListinoNuovo
         If idApertura <> 0 Then
             apriConnessione("Select * from " & strTbl & " where id=" & idApertura, False)
             txtCombinazione.Text = rs.Fields("descrizione").Value
-            txtTariffaComb.Text = Math.Abs(rs.Fields("sconto").Value)
+            txtTariffaComb.Text = Math.Abs(CDbl(rs.Fields("sconto").Value))
             For i = 1 To 7
                 ' Weekday flags are read by column position, not by name. Fields 2 to 8 of the
                 ' SELECT * row map to checkboxes _chkGiorno_1 to _chkGiorno_7, so reordering

@@ -1,6 +1,7 @@
 Friend Class frmSettori
     Inherits System.Windows.Forms.Form
     Dim bNew As Boolean
+    Friend idScelto As Integer ' the sector the price list's Modifica opens the form on
 
     Private Sub frmSettori_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         For Each btn As ToolStripItem In Toolbar1.Items
@@ -8,6 +9,10 @@ Friend Class frmSettori
         Next
         Call impostaSfondo(Me)
         Call caricaSettori()
+        For Each r As DataGridViewRow In msSettori.Rows
+            If CInt(r.Cells(0).Value) = idScelto Then msSettori_CellClick(msSettori, New DataGridViewCellEventArgs(0, r.Index))
+        Next
+        idScelto = 0
     End Sub
 
     Friend Sub caricaSettori()

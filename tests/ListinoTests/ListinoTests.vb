@@ -151,6 +151,13 @@ Public Class ListinoTests
         f._cmdSceltaSpostamento_1.PerformClick()
         f._cmdSceltaSpostamento_1.PerformClick()
         Assert.Equal(1L, Valore("select count(*) from tblListino where idarticolo='-2;-1;' and quantita='-1;-1;' and bpacco=1 and bformula=1 and idformula=1 and giorno=0 and bsettore=1 and idsettore=1 and bprezzofisso=1"))
+        ' The search panel's sector filter narrows the grid of both articles to the package.
+        Assert.Equal(2, f.dgvListino.RowCount)
+        f.chkRicerca.Checked = True
+        f.chkFiltro3.Checked = True
+        Assert.True(f._cmbFiltro_4.Enabled)
+        f._cmbFiltro_4.SelectedIndex = 0
+        Assert.Equal(1, f.dgvListino.RowCount)
 
         Dim lun As New Date(2024, 6, 3)
         Assert.Equal(1, VociTrovate("1", lun, lun.AddDays(1), " AND tblListino.idsettore=1").Cast(Of DataRow).Count(Function(r) r("bprezzofisso")))
@@ -183,6 +190,15 @@ Public Class ListinoTests
                   End Sub
         Con(AddressOf f._cmdRicercaNuovo_1.PerformClick)
         Assert.Equal("Mattina 08:00 - 12:30", f.cmbFasciaOraria.Items(0))
+        ' Modifica opens the chosen band (its rate, text in the table, once ended the program) and saves it.
+        f.cmbFasciaOraria.SelectedIndex = 0
+        Azioni(GetType(frmListinoNuovo)) = Sub(d)
+                      Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
+                      n._cmbFasciaA_0.Text = "13" : n._cmbFasciaA_1.Text = "00"
+                      n.cmdRicercaConferma.PerformClick()
+                  End Sub
+        Con(AddressOf f._cmdRicercaModifica_1.PerformClick)
+        Assert.Equal({"Mattina 08:00 - 13:00"}, f.cmbFasciaOraria.Items.Cast(Of String))
 
         Azioni(GetType(frmListinoNuovo)) = Sub(d)
                       Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
@@ -193,6 +209,18 @@ Public Class ListinoTests
         Con(AddressOf f._cmdRicercaNuovo_2.PerformClick)
         Assert.Equal({"Weekend"}, f.cmbFormule.Items.Cast(Of String))
         Assert.Equal(1L, Valore("select count(*) from tblFormule where descrizione='Weekend' and sab=1 and dom=1 and lun=0 and ngiorni=2"))
+        f.cmbFormule.SelectedIndex = 0
+        Dim pagina1 As Boolean = True ' Mono showed the band's page over it on a reused form
+        Azioni(GetType(frmListinoNuovo)) = Sub(d)
+                      Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
+                      pagina1 = n._tabNuovo_TabPage1.Visible
+                      n._chkGiorno_5.Checked = True
+                      n.cmdRicercaConferma.PerformClick()
+                  End Sub
+        Con(AddressOf f._cmdRicercaModifica_2.PerformClick)
+        Assert.False(pagina1)
+        Assert.Equal(1L, Valore("select count(*) from tblFormule where ven=1 and sab=1 and ngiorni=3"))
+        Assert.Equal(1L, Valore("select count(*) from tblFormule"))
 
         Azioni(GetType(frmSettori)) = Sub(d)
                       Dim s As frmSettori = DirectCast(d, frmSettori)
@@ -204,6 +232,15 @@ Public Class ListinoTests
                   End Sub
         Con(AddressOf f._cmdRicercaNuovo_3.PerformClick)
         Assert.Equal({"Pedana", "Prima fila"}, f.cmbSettore.Items.Cast(Of String))
+        f.cmbSettore.SelectedIndex = 1
+        Azioni(GetType(frmSettori)) = Sub(d)
+                      Dim s As frmSettori = DirectCast(d, frmSettori)
+                      s.txtSettore.Text = "Prima fila mare"
+                      s._Toolbar1_Button3.PerformClick()
+                      s.Close()
+                  End Sub
+        Con(AddressOf f._cmdRicercaModifica_3.PerformClick)
+        Assert.Equal({"Pedana", "Prima fila mare"}, f.cmbSettore.Items.Cast(Of String))
     End Sub
 
     <Fact>
