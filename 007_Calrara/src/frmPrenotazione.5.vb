@@ -220,7 +220,7 @@ Partial Friend Class frmPrenotazione
 
         caricaDatiPrenotazione()
         bForzaRidisegnoMappaMain = True
-        For Each f As Form In Application.OpenForms
+        For Each f As Form In New ArrayList(Application.OpenForms) ' a copy: the map's refresh opens and closes frmAttesa
             If TypeOf f Is frmMappaMain Then CType(f, frmMappaMain).aggiornaSituazione(True)
         Next
     End Sub

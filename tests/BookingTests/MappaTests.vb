@@ -28,8 +28,9 @@ Public Class MappaTests
 
     <Fact>
     Public Sub MappaDelPeriodoConOccupatiFiltriConteggioERicercaCliente()
-        Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 2))
+        ' The booking saved with the map open refreshes it (its loop over the open forms once ended the program).
         Dim f As frmMappaMain = Mappa(#6/30/2027#, #6/30/2027#)
+        Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 2))
         With Posto(f, "2")
             Assert.Equal("Occupato|Mario Rossi|1", .Stato & "|" & .Cliente & "|" & .CodiceCliente)
             Assert.Same(.ImmagineOccupato, .Immagine)

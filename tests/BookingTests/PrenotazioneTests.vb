@@ -12,6 +12,7 @@ Public Class PrenotazioneTests
         Assert.Equal(4L, Valore("select count(*) from tblPrenotazioniDate where idpren=1"))
         Assert.Equal("50.0|10|PRENOTAZIONE", Valore("select totale||'|'||ntipo||'|'||strTipo from tblTotali where idpren=1"))
         Assert.Equal("1", f.lblCodPren.Text)
+        Assert.True(f.panButtonDettagli.Enabled)
     End Sub
 
     <Fact>
