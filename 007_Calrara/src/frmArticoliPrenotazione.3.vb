@@ -72,41 +72,38 @@ Partial Friend Class frmArticoliPrenotazione
 
     Private Sub caricaCategorie()
         ' The combo keeps the first column as item data.
-        VisualizzaInCombo(cmbCategoria, "Select id, descrizione from tblCategorieArticoli where nTab=" & nTabSelezionato & " order by descrizione", "descrizione")
+        frmPrenotazione.CaricaComboDaQuery(cmbCategoria, "Select id, descrizione from tblCategorieArticoli where nTab=@p0 order by descrizione", nTabSelezionato)
     End Sub
 
     ''' <summary>
     ''' Loads article id of the current tab; False when there is none.
     ''' </summary>
     Private Function getArticolo(ByVal id As Integer) As Boolean
-        If bRsEOF("Select * from tblArticoliPrenotazione where idaccessorio=" & id & " and nTab=" & nTabSelezionato) Then Return False
+        Dim t As DataTable = EseguiQueryParametri("Select * from tblArticoliPrenotazione where idaccessorio=@p0 and nTab=@p1", id, nTabSelezionato)
+        If t.Rows.Count = 0 Then Return False
+        Dim r As DataRow = t.Rows(0)
         pulisci()
-        txtcodice.Text = CStr(rs("idaccessorio").Value)
-        cmbAccessorio.Text = Nullo(rs("descrizione"))
-        If Nullo(rs("colore")) <> "" Then lblColoreAccessorio.BackColor = ColorTranslator.FromOle(CInt(rs("colore").Value))
+        txtcodice.Text = CStr(r("idaccessorio"))
+        cmbAccessorio.Text = r("descrizione") & ""
+        If r("colore") & "" <> "" Then lblColoreAccessorio.BackColor = ColorTranslator.FromOle(CInt(r("colore")))
         For i As Integer = 0 To cmbCategoria.Items.Count - 1
-            If cmbCategoria.ItemData(i) = Nullo(rs("idcat")) Then cmbCategoria.SelectedIndex = i
+            If cmbCategoria.ItemData(i) = r("idcat") & "" Then cmbCategoria.SelectedIndex = i
         Next
-        If Vero(rs("bNumero")) Then _optNumero_0.Checked = True Else _optNumero_1.Checked = True
-        txtQuantita.Text = VuotoNumero(Nullo(rs("quantita")))
+        If CBool(NotNull(r("bNumero"), False)) Then _optNumero_0.Checked = True Else _optNumero_1.Checked = True
+        txtQuantita.Text = VuotoNumero(r("quantita") & "")
         chkDisponibilita.CheckState = IIf(_optNumero_1.Checked And txtQuantita.Text <> "0", CheckState.Checked, CheckState.Unchecked)
-        txtMaxOccupanti.Text = Nullo(rs("max_occupanti"))
+        txtMaxOccupanti.Text = r("max_occupanti") & ""
         ' usaIcona: -1 not drawn on the map, else 1 adds the paid icon and 2 the unpaid one, as
         ' frmMappaMain reads it.
-        Dim usa As Integer = CInt(IIf(Nullo(rs("usaIcona")) = "", -1, Nullo(rs("usaIcona"))))
+        Dim usa As Integer = CInt(IIf(r("usaIcona") & "" = "", -1, r("usaIcona") & ""))
         chkUtilizzaIcona.CheckState = IIf(usa >= 0, CheckState.Checked, CheckState.Unchecked)
         For i As Integer = 0 To 3
-            impostaIcona(i, Nullo(rs(colonneIcone(i))))
-            CType(fraIcone.Controls.Find("_imgAttuale_" & i, True)(0), PictureBox).Image = caricaIcona(Nullo(rs(colonneIcone(i))))
+            impostaIcona(i, r(colonneIcone(i)) & "")
+            CType(fraIcone.Controls.Find("_imgAttuale_" & i, True)(0), PictureBox).Image = caricaIcona(r(colonneIcone(i)) & "")
         Next
         chkUsaIconaOccupatoPagato.Checked = usa >= 0 And (usa And 1) = 1
         chkUsaIconaOccupatoNonPagato.Checked = usa >= 0 And (usa And 2) = 2
-        chiudiConnessione()
         Return True
-    End Function
-
-    Private Shared Function Vero(ByVal campo As ADODB.Field) As Boolean
-        Return Not IsDBNull(campo.Value) AndAlso CBool(campo.Value)
     End Function
 
     ''' <summary>
@@ -128,31 +125,21 @@ Partial Friend Class frmArticoliPrenotazione
             Return False
         End If
         If bNew Or txtcodice.Text = "" Then
-            apriConnessione("Select * from tblArticoliPrenotazione where nTab=" & nTabSelezionato)
-            rs.AddNew()
-            rs("quantita").Value = 0
-            rs("bDisattivato").Value = False
-        ElseIf bRsEOF("Select * from tblArticoliPrenotazione where idaccessorio=" & CInt(txtcodice.Text) & " and nTab=" & nTabSelezionato) Then
+            EseguiQueryParametri("INSERT INTO tblArticoliPrenotazione (quantita, bDisattivato, nTab) VALUES (0, false, @p0)", nTabSelezionato)
+            txtcodice.Text = UltimoIDInserito()
+        ElseIf EseguiQueryParametri("Select idaccessorio from tblArticoliPrenotazione where idaccessorio=@p0 and nTab=@p1", CInt(txtcodice.Text), nTabSelezionato).Rows.Count = 0 Then
             MessageBox.Show("Articolo non esistente! ", "Salvataggio annullato", MessageBoxButtons.OK, MessageBoxIcon.Error)
             annulla()
             Return False
         End If
-        rs("descrizione").Value = Trim(cmbAccessorio.Text)
-        rs("colore").Value = CStr(ColorTranslator.ToOle(lblColoreAccessorio.BackColor))
-        rs("idcat").Value = CInt(IIf(cmbCategoria.SelectedIndex < 0, 0, Val(cmbCategoria.ItemData(cmbCategoria.SelectedIndex))))
-        rs("bNumero").Value = _optNumero_0.Checked
+        Dim id As Integer = CInt(txtcodice.Text)
         ' A numbered article's quantity is counted by the map editor; 0 means no limit.
-        If _optNumero_1.Checked Then rs("quantita").Value = CInt(IIf(chkDisponibilita.Checked, Val(txtQuantita.Text), 0))
-        rs("max_occupanti").Value = CInt(txtMaxOccupanti.Text)
-        rs("usaIcona").Value = IIf(chkUtilizzaIcona.Checked, IIf(chkUsaIconaOccupatoPagato.Checked And pathOccupato_2 <> "", 1, 0) + IIf(chkUsaIconaOccupatoNonPagato.Checked And pathOccupato_3 <> "", 2, 0), -1)
-        For i As Integer = 0 To 3
-            rs(colonneIcone(i)).Value = IIf(checkIcona(i).Checked, pathIcona(i), "")
-        Next
-        rs("nTab").Value = nTabSelezionato
-        rs.Update()
-        rs.MoveLast()
-        Dim id As Integer = CInt(rs("idaccessorio").Value)
-        chiudiConnessione()
+        EseguiQueryParametri("UPDATE tblArticoliPrenotazione SET descrizione=@p0, colore=@p1, idcat=@p2, bNumero=@p3, quantita=IIf(@p3, quantita, @p4), max_occupanti=@p5, usaIcona=@p6, " &
+                             "icolibero=@p7, icooccupato=@p8, icoOccupato_pagato=@p9, icoOccupato_nonpagato=@p10 WHERE idaccessorio=@p11",
+                             Trim(cmbAccessorio.Text), CStr(ColorTranslator.ToOle(lblColoreAccessorio.BackColor)), CInt(IIf(cmbCategoria.SelectedIndex < 0, 0, Val(cmbCategoria.ItemData(cmbCategoria.SelectedIndex)))),
+                             _optNumero_0.Checked, CInt(IIf(chkDisponibilita.Checked, Val(txtQuantita.Text), 0)), CInt(txtMaxOccupanti.Text),
+                             IIf(chkUtilizzaIcona.Checked, IIf(chkUsaIconaOccupatoPagato.Checked And pathOccupato_2 <> "", 1, 0) + IIf(chkUsaIconaOccupatoNonPagato.Checked And pathOccupato_3 <> "", 2, 0), -1),
+                             IIf(checkIcona(0).Checked, pathIcona(0), ""), IIf(checkIcona(1).Checked, pathIcona(1), ""), IIf(checkIcona(2).Checked, pathIcona(2), ""), IIf(checkIcona(3).Checked, pathIcona(3), ""), id)
         annulla()
         getArticolo(id)
         Return True
@@ -167,17 +154,8 @@ Partial Friend Class frmArticoliPrenotazione
         Else
             sql = "Select min(idaccessorio) from tblArticoliPrenotazione where nTab=@p0 and idaccessorio>@p1"
         End If
-        Dim cnx As New ADODB.OleDb.OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            Dim cmd As New ADODB.OleDb.OleDbCommand(sql, cnx)
-            cmd.Parameters.AddWithValue("@p0", nTabSelezionato)
-            cmd.Parameters.AddWithValue("@p1", id)
-            Dim v As Object = cmd.ExecuteScalar()
-            If v IsNot Nothing AndAlso Not IsDBNull(v) Then id = CInt(v) Else id = 0
-        Finally
-            cnx.Close()
-        End Try
+        Dim v As Object = EseguiQueryParametri(sql, nTabSelezionato, id).Rows(0)(0)
+        If Not IsDBNull(v) Then id = CInt(v) Else id = 0
         If id <> 0 Then getArticolo(id)
     End Sub
 
@@ -328,23 +306,14 @@ Partial Friend Class frmArticoliPrenotazione
         If i < 0 Then Return
 
         Dim usate As New SortedDictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        Dim cnx As New ADODB.OleDb.OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            Dim cmd As New ADODB.OleDb.OleDbCommand("Select descrizione, icolibero, icooccupato, icoOccupato_pagato, icoOccupato_nonpagato from tblArticoliPrenotazione where nTab=@p0 order by descrizione", cnx)
-            cmd.Parameters.AddWithValue("@p0", nTabSelezionato)
-            Dim rd As ADODB.OleDb.OleDbDataReader = cmd.ExecuteReader()
-            Do While rd.Read()
-                For c As Integer = 1 To 4
-                    Dim nome As String = rd(c) & ""
-                    If nome = "" Then Continue For
-                    If Not usate.ContainsKey(nome) Then usate(nome) = ""
-                    If Not (vbCrLf & usate(nome)).Contains(vbCrLf & rd(0) & vbCrLf) Then usate(nome) &= rd(0) & vbCrLf
-                Next
-            Loop
-        Finally
-            cnx.Close()
-        End Try
+        For Each rd As DataRow In EseguiQueryParametri("Select descrizione, icolibero, icooccupato, icoOccupato_pagato, icoOccupato_nonpagato from tblArticoliPrenotazione where nTab=@p0 order by descrizione", nTabSelezionato).Rows
+            For c As Integer = 1 To 4
+                Dim nome As String = rd(c) & ""
+                If nome = "" Then Continue For
+                If Not usate.ContainsKey(nome) Then usate(nome) = ""
+                If Not (vbCrLf & usate(nome)).Contains(vbCrLf & rd(0) & vbCrLf) Then usate(nome) &= rd(0) & vbCrLf
+            Next
+        Next
         For Each nome As String In usate.Keys
             Dim img As Image = caricaIcona(nome)
             If img IsNot Nothing Then imgFileAnteprima.Images.Add(nome, img)

@@ -29,8 +29,7 @@ Friend Class frmAssociazioneListini
     ''' Only one list of the tab is in use at a time.
     ''' </summary>
     Friend Sub impostaListinoInUso(ByVal id As Integer)
-        eseguiQuery("UPDATE tblListaListini SET bAttivo=false WHERE nTab=" & nTabSelezionato)
-        eseguiQuery("UPDATE tblListaListini SET bAttivo=true WHERE id=" & id & " and nTab=" & nTabSelezionato)
+        EseguiQueryParametri("UPDATE tblListaListini SET bAttivo=(id=@p0) WHERE nTab=@p1", id, nTabSelezionato)
         caricaListini()
     End Sub
 

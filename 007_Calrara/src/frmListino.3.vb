@@ -127,7 +127,7 @@ Partial Friend Class frmListino
             Case "modifica"
                 bNew = False
                 txtNomeListino.Text = strListinoSelezionato
-                chkLstAttivo.Checked = CBool(ValoreSql("SELECT bAttivo FROM tblListaListini WHERE id=@p0 AND nTab=@p1", strListinoSelezionatoID, nTabSelezionato))
+                chkLstAttivo.Checked = CBool(EseguiQueryParametri("SELECT bAttivo FROM tblListaListini WHERE id=@p0 AND nTab=@p1", strListinoSelezionatoID, nTabSelezionato).Rows(0)(0))
                 mostraPanListino(True)
             Case "copia"
                 If New frmListinoNuovo().visualizza(frmListinoNuovo.tipoApertureForm.COPIA_LISTINO, strListinoSelezionatoID) Then caricaListini()
@@ -182,28 +182,18 @@ Partial Friend Class frmListino
             MessageBox.Show("Inserire il nome del listino!", "NOME LISTINO NON INSERITO", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If
-        Dim idEsistente As Object = ValoreSql("SELECT id FROM tblListaListini WHERE descrizione=@p0 AND nTab=@p1", nome, nTabSelezionato)
-        If Not IsNothing(idEsistente) AndAlso (bNew OrElse CInt(idEsistente) <> strListinoSelezionatoID) Then
+        Dim t As DataTable = EseguiQueryParametri("SELECT id FROM tblListaListini WHERE descrizione=@p0 AND nTab=@p1", nome, nTabSelezionato)
+        If t.Rows.Count > 0 AndAlso (bNew OrElse CInt(t.Rows(0)(0)) <> strListinoSelezionatoID) Then
             MessageBox.Show("Esiste già un listino con lo stesso nome! Cambiarlo e riprovare!", "NOME GIA' PRESENTE", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If
-        If bAttivo Then EseguiSql("UPDATE tblListaListini SET bAttivo=false WHERE nTab=@p0", nTabSelezionato)
+        If bAttivo Then EseguiQueryParametri("UPDATE tblListaListini SET bAttivo=false WHERE nTab=@p0", nTabSelezionato)
         If bNew Then
-            Dim maxId As Object = ValoreSql("SELECT max(id) FROM tblListaListini WHERE nTab=@p0", nTabSelezionato)
-            Dim id As Integer = IIf(IsNothing(maxId) OrElse IsDBNull(maxId), 0, maxId) + 1
-            apriConnessione("Select * from tblListaListini", False)
-            rs.AddNew()
-            rs.Fields("id").Value = id
-            rs.Fields("dataCreazione").Value = getFormatoData(Now, Nothing)
-            rs.Fields("nTab").Value = nTabSelezionato
-            strListinoSelezionatoID = id
-        Else
-            apriConnessione("Select * from tblListaListini where id=" & CInt(strListinoSelezionatoID) & " and nTab=" & nTabSelezionato, False)
+            Dim maxId As Object = EseguiQueryParametri("SELECT max(id) FROM tblListaListini WHERE nTab=@p0", nTabSelezionato).Rows(0)(0)
+            strListinoSelezionatoID = IIf(IsDBNull(maxId), 0, maxId) + 1
+            EseguiQueryParametri("INSERT INTO tblListaListini (id, dataCreazione, nTab) VALUES (@p0, @p1, @p2)", strListinoSelezionatoID, Now.Date, nTabSelezionato)
         End If
-        rs.Fields("descrizione").Value = nome
-        rs.Fields("bAttivo").Value = bAttivo
-        rs.Update()
-        chiudiConnessione(False)
+        EseguiQueryParametri("UPDATE tblListaListini SET descrizione=@p0, bAttivo=@p1 WHERE id=@p2 AND nTab=@p3", nome, bAttivo, strListinoSelezionatoID, nTabSelezionato)
         Return True
     End Function
 
@@ -211,8 +201,8 @@ Partial Friend Class frmListino
     ''' Deletes a list with all of its price rows.
     ''' </summary>
     Friend Sub eliminaListino(ByVal id As Integer)
-        EseguiSql("DELETE FROM tblListino WHERE idrif=@p0 AND nTab=@p1", id, nTabSelezionato)
-        EseguiSql("DELETE FROM tblListaListini WHERE id=@p0 AND nTab=@p1", id, nTabSelezionato)
+        EseguiQueryParametri("DELETE FROM tblListino WHERE idrif=@p0 AND nTab=@p1", id, nTabSelezionato)
+        EseguiQueryParametri("DELETE FROM tblListaListini WHERE id=@p0 AND nTab=@p1", id, nTabSelezionato)
     End Sub
 #End Region
 
@@ -311,7 +301,7 @@ Partial Friend Class frmListino
             Case "elimina"
                 If idVoceListino = 0 Then Return
                 If MessageBox.Show("Eliminare la voce di listino '" & txtVoceListinoSelezionata.Text & "'?", "ATTENZIONE!!!", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
-                    EseguiSql("DELETE FROM tblListino WHERE idlistino=@p0", idVoceListino)
+                    EseguiQueryParametri("DELETE FROM tblListino WHERE idlistino=@p0", idVoceListino)
                     caricaVociArticoli()
                 End If
         End Select
@@ -339,8 +329,8 @@ Partial Friend Class frmListino
     End Sub
 
     Private Sub caricaSettori()
-        VisualizzaInCombo(cmbSettore, "SELECT idsettore, descrizione FROM tblSettori WHERE nTab=" & nTabSelezionato & " ORDER BY descrizione", "descrizione")
-        VisualizzaInCombo(_cmbFiltro_4, "SELECT idsettore, descrizione FROM tblSettori WHERE nTab=" & nTabSelezionato & " ORDER BY descrizione", "descrizione")
+        frmPrenotazione.CaricaComboDaQuery(cmbSettore, "SELECT idsettore, descrizione FROM tblSettori WHERE nTab=@p0 ORDER BY descrizione", nTabSelezionato)
+        frmPrenotazione.CaricaComboDaQuery(_cmbFiltro_4, "SELECT idsettore, descrizione FROM tblSettori WHERE nTab=@p0 ORDER BY descrizione", nTabSelezionato)
     End Sub
 
     Private Function idCombo(ByVal cmb As fgen.clsMyCombo) As Integer
@@ -416,26 +406,25 @@ Partial Friend Class frmListino
     End Sub
 
     Private Sub caricaVoce(ByVal id As Integer)
-        apriConnessione("Select * from tblListino where idlistino=" & id, False)
+        Dim r As DataRow = EseguiQueryParametri("SELECT * FROM tblListino WHERE idlistino=@p0", id).Rows(0)
         idVoceListino = id
-        _chkRegole_0.Checked = rs.Fields("bore").Value
-        _chkRegole_1.Checked = rs.Fields("bfascia").Value
-        _chkRegole_2.Checked = rs.Fields("bgiorno").Value Or rs.Fields("bformula").Value
-        _chkRegole_3.Checked = rs.Fields("bsettore").Value
-        _chkRegole_4.Checked = rs.Fields("bprezzofisso").Value
-        _optG_1.Checked = rs.Fields("bformula").Value : _optG_0.Checked = Not _optG_1.Checked
-        cmbOre.SelectedIndex = cmbOre.Items.IndexOf(CStr(rs.Fields("ore").Value))
-        cmbGiorno.SelectedIndex = CInt(rs.Fields("giorno").Value) - 1
-        cmbFasciaOraria.SelectedIndex = cmbFasciaOraria.getIndexFromItemData(CStr(rs.Fields("idfascia").Value))
-        cmbFormule.SelectedIndex = cmbFormule.getIndexFromItemData(CStr(rs.Fields("idformula").Value))
-        cmbSettore.SelectedIndex = cmbSettore.getIndexFromItemData(CStr(rs.Fields("idsettore").Value))
-        _cmbPrezzo_0.Text = FormattaInEuro(rs.Fields("prezzo1").Value)
-        _cmbPrezzo_1.Text = FormattaInEuro(rs.Fields("prezzo2").Value)
-        _cmbPrezzo_2.Text = FormattaInEuro(rs.Fields("prezzo3").Value)
-        txtArticolo.Text = rs.Fields("descrizione").Value & ""
-        tmpStringaId = rs.Fields("idarticolo").Value & ""
-        Dim q As String = rs.Fields("quantita").Value & ""
-        chiudiConnessione(False)
+        _chkRegole_0.Checked = r("bore")
+        _chkRegole_1.Checked = r("bfascia")
+        _chkRegole_2.Checked = r("bgiorno") Or r("bformula")
+        _chkRegole_3.Checked = r("bsettore")
+        _chkRegole_4.Checked = r("bprezzofisso")
+        _optG_1.Checked = r("bformula") : _optG_0.Checked = Not _optG_1.Checked
+        cmbOre.SelectedIndex = cmbOre.Items.IndexOf(CStr(r("ore")))
+        cmbGiorno.SelectedIndex = CInt(r("giorno")) - 1
+        cmbFasciaOraria.SelectedIndex = cmbFasciaOraria.getIndexFromItemData(CStr(r("idfascia")))
+        cmbFormule.SelectedIndex = cmbFormule.getIndexFromItemData(CStr(r("idformula")))
+        cmbSettore.SelectedIndex = cmbSettore.getIndexFromItemData(CStr(r("idsettore")))
+        _cmbPrezzo_0.Text = FormattaInEuro(r("prezzo1"))
+        _cmbPrezzo_1.Text = FormattaInEuro(r("prezzo2"))
+        _cmbPrezzo_2.Text = FormattaInEuro(r("prezzo3"))
+        txtArticolo.Text = r("descrizione") & ""
+        tmpStringaId = r("idarticolo") & ""
+        Dim q As String = r("quantita") & ""
         caricaQuantita(tmpStringaId, q)
     End Sub
 
@@ -475,7 +464,8 @@ Partial Friend Class frmListino
                 If ids(i) <> "" Then
                     Dim id As Integer = CInt(Val(Mid(ids(i), 2)))
                     Dim q As String = If(i <= UBound(qs) AndAlso qs(i) <> "", Mid(qs(i), 2), "1")
-                    .Rows.Add(id, getCampoDaRs("tblArticoliPrenotazione", "idaccessorio=" & id, "descrizione", Nothing, Nothing), q)
+                    Dim t As DataTable = EseguiQueryParametri("SELECT descrizione FROM tblArticoliPrenotazione WHERE idaccessorio=@p0", id)
+                    .Rows.Add(id, If(t.Rows.Count > 0, t.Rows(0)(0), ""), q)
                 End If
             Next
         End With
@@ -528,69 +518,17 @@ Partial Friend Class frmListino
             nPezzi += CInt(Val(r.Cells(2).Value & ""))
         Next
         If idVoceListino = 0 Then
-            apriConnessione("Select * from tblListino", False)
-            rs.AddNew()
-        Else
-            apriConnessione("Select * from tblListino where idlistino=" & idVoceListino, False)
+            EseguiQueryParametri("INSERT INTO tblListino (nTab) VALUES (@p0)", nTabSelezionato)
+            idVoceListino = UltimoIDInserito()
         End If
-        rs.Fields("idrif").Value = strListinoSelezionatoID
-        rs.Fields("descrizione").Value = txtArticolo.Text
-        rs.Fields("idarticolo").Value = tmpStringaId
-        rs.Fields("quantita").Value = strQuantita
-        rs.Fields("bore").Value = _chkRegole_0.Checked
-        rs.Fields("ore").Value = IIf(_chkRegole_0.Checked, CInt(Val(cmbOre.Text)), 0)
-        rs.Fields("bfascia").Value = _chkRegole_1.Checked
-        rs.Fields("idfascia").Value = IIf(_chkRegole_1.Checked, idCombo(cmbFasciaOraria), 0)
-        rs.Fields("bgiorno").Value = _chkRegole_2.Checked And _optG_0.Checked
-        rs.Fields("giorno").Value = IIf(_chkRegole_2.Checked And _optG_0.Checked, cmbGiorno.SelectedIndex + 1, 0)
-        rs.Fields("bformula").Value = _chkRegole_2.Checked And _optG_1.Checked
-        rs.Fields("idformula").Value = IIf(_chkRegole_2.Checked And _optG_1.Checked, idCombo(cmbFormule), 0)
-        rs.Fields("bsettore").Value = _chkRegole_3.Checked
-        rs.Fields("idsettore").Value = IIf(_chkRegole_3.Checked, idCombo(cmbSettore), 0)
-        rs.Fields("bpacco").Value = nPezzi > 1
-        rs.Fields("bprezzofisso").Value = _chkRegole_4.Checked
-        rs.Fields("prezzo1").Value = FormattaInEuro(_cmbPrezzo_0.Text)
-        rs.Fields("prezzo2").Value = FormattaInEuro(_cmbPrezzo_1.Text)
-        rs.Fields("prezzo3").Value = FormattaInEuro(_cmbPrezzo_2.Text)
-        rs.Fields("nTab").Value = nTabSelezionato
-        rs.Update()
-        chiudiConnessione(False)
+        EseguiQueryParametri("UPDATE tblListino SET idrif=@p0, descrizione=@p1, idarticolo=@p2, quantita=@p3, bore=@p4, ore=@p5, bfascia=@p6, idfascia=@p7, bgiorno=@p8, giorno=@p9, " &
+                             "bformula=@p10, idformula=@p11, bsettore=@p12, idsettore=@p13, bpacco=@p14, bprezzofisso=@p15, prezzo1=@p16, prezzo2=@p17, prezzo3=@p18 WHERE idlistino=@p19",
+                             strListinoSelezionatoID, txtArticolo.Text, tmpStringaId, strQuantita, _chkRegole_0.Checked, IIf(_chkRegole_0.Checked, CInt(Val(cmbOre.Text)), 0),
+                             _chkRegole_1.Checked, IIf(_chkRegole_1.Checked, idCombo(cmbFasciaOraria), 0), _chkRegole_2.Checked And _optG_0.Checked, IIf(_chkRegole_2.Checked And _optG_0.Checked, cmbGiorno.SelectedIndex + 1, 0),
+                             _chkRegole_2.Checked And _optG_1.Checked, IIf(_chkRegole_2.Checked And _optG_1.Checked, idCombo(cmbFormule), 0), _chkRegole_3.Checked, IIf(_chkRegole_3.Checked, idCombo(cmbSettore), 0),
+                             nPezzi > 1, _chkRegole_4.Checked, FormattaInEuro(_cmbPrezzo_0.Text), FormattaInEuro(_cmbPrezzo_1.Text), FormattaInEuro(_cmbPrezzo_2.Text), idVoceListino)
         idVoceListino = 0
         Return True
-    End Function
-#End Region
-
-#Region "DATABASE"
-    ''' <summary>
-    ''' Runs sql with its values bound to @p0, @p1, … and returns the first column of the first
-    ''' row, or Nothing.
-    ''' </summary>
-    Private Function ValoreSql(ByVal sql As String, ByVal ParamArray valori() As Object) As Object
-        Dim cnx As New ADODB.OleDb.OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            Return ComandoSql(sql, cnx, valori).ExecuteScalar()
-        Finally
-            cnx.Close()
-        End Try
-    End Function
-
-    Private Sub EseguiSql(ByVal sql As String, ByVal ParamArray valori() As Object)
-        Dim cnx As New ADODB.OleDb.OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            ComandoSql(sql, cnx, valori).ExecuteNonQuery()
-        Finally
-            cnx.Close()
-        End Try
-    End Sub
-
-    Private Function ComandoSql(ByVal sql As String, ByVal cnx As ADODB.OleDb.OleDbConnection, ByVal valori() As Object) As ADODB.OleDb.OleDbCommand
-        Dim cmd As New ADODB.OleDb.OleDbCommand(sql, cnx)
-        For i As Integer = 0 To valori.Length - 1
-            cmd.Parameters.AddWithValue("@p" & i, valori(i))
-        Next
-        Return cmd
     End Function
 #End Region
 

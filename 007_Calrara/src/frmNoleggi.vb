@@ -36,7 +36,7 @@ Friend Class frmNoleggi
     End Sub
 
     Friend Sub caricaArticoli()
-        VisualizzaInCombo(cmbArticolo, "Select id,descrizione from tblArticoliNoleggio where nTab=" & nTabSelezionato & " order by descrizione", "descrizione")
+        frmPrenotazione.CaricaComboDaQuery(cmbArticolo, "Select id,descrizione from tblArticoliNoleggio where nTab=@p0 order by descrizione", nTabSelezionato)
         lblPrezzo.Text = ""
     End Sub
 
@@ -55,21 +55,17 @@ Friend Class frmNoleggi
             "tblArticoliNoleggio.descrizione, tblNoleggi.daora, tblNoleggi.aora, tblNoleggi.tempo, tblNoleggi.totale, tblNoleggi.saldato " &
             "FROM (tblNoleggi INNER JOIN tblClienti ON tblNoleggi.cod_cli = tblClienti.cod_cli) " &
             "LEFT JOIN tblArticoliNoleggio ON tblNoleggi.idarticolonoleggio = tblArticoliNoleggio.id " &
-            "WHERE tblNoleggi.nTab=" & nTabSelezionato & " AND tblNoleggi.data=#" & getFormatoData(dtData.Value, True) & "# ORDER BY tblNoleggi.idnoleggio"
-        Dim ds As New DataSet
-        If bNotDatasetEof(ds, sql, strConn, Nothing) Then
-            For Each r As DataRow In ds.Tables(0).Rows
-                Dim n As Integer = msNoleggi.Rows.Add(r(0), r(1), r(2).ToString, getFormatoData(r(3)), r(4).ToString, r(5).ToString, r(6).ToString, r(7).ToString, FormattaInEuro(r(8).ToString), IIf(CBool(NotNull(r(9), False)), "SALDATO", "DEBITO"))
-                If Not CBool(NotNull(r(9), False)) Then msNoleggi.Item(9, n).Style.BackColor = colSelezionato
-            Next
-            ds.Clear()
-        End If
+            "WHERE tblNoleggi.nTab=@p0 AND tblNoleggi.data=@p1 ORDER BY tblNoleggi.idnoleggio"
+        For Each r As DataRow In EseguiQueryParametri(sql, nTabSelezionato, dtData.Value.Date).Rows
+            Dim n As Integer = msNoleggi.Rows.Add(r(0), r(1), r(2).ToString, getFormatoData(r(3)), r(4).ToString, r(5).ToString, r(6).ToString, r(7).ToString, FormattaInEuro(r(8).ToString), IIf(CBool(NotNull(r(9), False)), "SALDATO", "DEBITO"))
+            If Not CBool(NotNull(r(9), False)) Then msNoleggi.Item(9, n).Style.BackColor = colSelezionato
+        Next
         msNoleggi.ClearSelection()
     End Sub
 
     Private Function prezzoArticolo() As String
         If cmbArticolo.SelectedIndex < 0 Then Return ""
-        Return getCampoDaRs("tblArticoliNoleggio", "id=" & CLng(cmbArticolo.ItemData(cmbArticolo.SelectedIndex)), "prezzo")
+        Return EseguiQueryParametri("Select prezzo from tblArticoliNoleggio where id=@p0", CLng(cmbArticolo.ItemData(cmbArticolo.SelectedIndex))).Rows(0)(0).ToString
     End Function
 
     ''' <summary>
@@ -107,30 +103,18 @@ Friend Class frmNoleggi
         End If
         aggiornaTotale()
         Dim idcliente As Int32 = CInt(ObjCercaCliente1.lblNome.Tag)
-        apriConnessione("Select * from tblNoleggi where nTab=" & nTabSelezionato)
-        rs.AddNew()
-        rs.Fields("cod_cli").Value = idcliente
-        rs.Fields("saldato").Value = False
-        rs.Fields("terminata").Value = False
-        rs.Fields("data").Value = dtData.Value.Date
-        rs.Fields("daora").Value = FormatDateTime(dtDalle.Value, DateFormat.ShortTime)
-        rs.Fields("aora").Value = FormatDateTime(dtAlle.Value, DateFormat.ShortTime)
-        rs.Fields("tempo").Value = lblTempo.Text
-        rs.Fields("totale").Value = CDbl(lblTotale.Text)
-        rs.Fields("idarticolonoleggio").Value = CInt(cmbArticolo.ItemData(cmbArticolo.SelectedIndex))
-        rs.Fields("nTab").Value = nTabSelezionato
-        rs.Update()
-        rs.MoveLast()
-        Dim id As Int32 = rs.Fields("idnoleggio").Value
-        chiudiConnessione()
+        EseguiQueryParametri("INSERT INTO tblNoleggi (cod_cli, saldato, terminata, data, daora, aora, tempo, totale, idarticolonoleggio, nTab) VALUES (@p0, false, false, @p1, @p2, @p3, @p4, @p5, @p6, @p7)",
+                             idcliente, dtData.Value.Date, FormatDateTime(dtDalle.Value, DateFormat.ShortTime), FormatDateTime(dtAlle.Value, DateFormat.ShortTime), lblTempo.Text, CDbl(lblTotale.Text),
+                             CInt(cmbArticolo.ItemData(cmbArticolo.SelectedIndex)), nTabSelezionato)
+        Dim id As Int32 = UltimoIDInserito()
         AggiungiATotali(id, lblTotale.Text, CShort(tipoMovimenti.NOLEGGIO), idcliente, vtStrMovimenti(0, tipoMovimenti.NOLEGGIO))
         nuovo()
         Return True
     End Function
 
     Friend Sub eliminaNoleggio(ByVal id As Integer)
-        eseguiQuery("DELETE FROM tblNoleggi WHERE idnoleggio=" & id & " and nTab=" & nTabSelezionato)
-        eseguiQuery("DELETE FROM tblTotali WHERE idpren=" & id & " and ntipo=" & tipoMovimenti.NOLEGGIO & " and nTab=" & nTabSelezionato)
+        EseguiQueryParametri("DELETE FROM tblNoleggi WHERE idnoleggio=@p0 and nTab=@p1", id, nTabSelezionato)
+        EseguiQueryParametri("DELETE FROM tblTotali WHERE idpren=@p0 and ntipo=@p1 and nTab=@p2", id, tipoMovimenti.NOLEGGIO, nTabSelezionato)
     End Sub
 
     Friend Function salvaArticolo() As Boolean
@@ -138,13 +122,7 @@ Friend Class frmNoleggi
             MessageBox.Show("Inserire descrizione e prezzo orario dell'articolo.", "DATI MANCANTI", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If
-        apriConnessione("Select * from tblArticoliNoleggio where nTab=" & nTabSelezionato)
-        rs.AddNew()
-        rs.Fields("descrizione").Value = Trim(txtArticolo.Text)
-        rs.Fields("prezzo").Value = CDbl(txtPrezzoArticolo.Text)
-        rs.Fields("nTab").Value = nTabSelezionato
-        rs.Update()
-        chiudiConnessione()
+        EseguiQueryParametri("INSERT INTO tblArticoliNoleggio (descrizione, prezzo, nTab) VALUES (@p0, @p1, @p2)", Trim(txtArticolo.Text), CDbl(txtPrezzoArticolo.Text), nTabSelezionato)
         txtArticolo.Text = ""
         txtPrezzoArticolo.Text = ""
         caricaArticoli()
@@ -190,7 +168,7 @@ Friend Class frmNoleggi
     Private Sub btnEliminaArticolo_Click(sender As Object, e As EventArgs) Handles btnEliminaArticolo.Click
         If cmbArticolo.SelectedIndex < 0 Then Return
         If MessageBox.Show("Eliminare l'articolo '" & cmbArticolo.Text & "'?", "ATTENZIONE!!!", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
-            eseguiQuery("DELETE FROM tblArticoliNoleggio WHERE id=" & CLng(cmbArticolo.ItemData(cmbArticolo.SelectedIndex)) & " and nTab=" & nTabSelezionato)
+            EseguiQueryParametri("DELETE FROM tblArticoliNoleggio WHERE id=@p0 and nTab=@p1", CLng(cmbArticolo.ItemData(cmbArticolo.SelectedIndex)), nTabSelezionato)
             caricaArticoli()
         End If
     End Sub

@@ -90,7 +90,7 @@ Partial Friend Class frmPrenotazione
     ''' is active.
     ''' </summary>
     Private Function impostaListinoAttivo(ByVal idcliente As String) As Short
-        Dim t As DataTable = LeggiTabella("SELECT id FROM tblListaListini WHERE nTab=@p0 AND bAttivo=true ORDER BY id", {"id"}, nTabSelezionato)
+        Dim t As DataTable = EseguiQueryParametri("SELECT id FROM tblListaListini WHERE nTab=@p0 AND bAttivo=true ORDER BY id", nTabSelezionato)
         Dim id As Short = 0
         If t.Rows.Count > 0 Then id = CShort(t.Rows(0)(0))
         cmbListino.SelectedIndex = cmbListino.getIndexFromItemData(id.ToString)
@@ -99,7 +99,7 @@ Partial Friend Class frmPrenotazione
 
     Private Sub caricaComboFiltri()
         cmbOre.Items.Clear()
-        For Each r As DataRow In LeggiTabella("SELECT DISTINCT ore FROM tblListino WHERE nTab=@p0 AND ore>0 ORDER BY ore", {"ore"}, nTabSelezionato).Rows
+        For Each r As DataRow In EseguiQueryParametri("SELECT DISTINCT ore FROM tblListino WHERE nTab=@p0 AND ore>0 ORDER BY ore", nTabSelezionato).Rows
             cmbOre.Items.Add(r(0).ToString)
         Next
         cmbGiorno.Items.Clear()
@@ -132,9 +132,7 @@ Partial Friend Class frmPrenotazione
     ''' days, entry limits and discount.
     ''' </summary>
     Private Sub caricaDatiPrenotazione()
-        Dim t As DataTable = LeggiTabella("SELECT cod_cli, note, giornaliero, stagionale, dal, al, totale, saldato, idrif, bConfermata, nIngressi, nIngressiRimanenti, nAzzeramento, bGiorniSelezionati FROM tblPrenotazioni WHERE idpren=@p0 AND nTab=@p1",
-                                          {"cod_cli", "note", "giornaliero", "stagionale", "dal", "al", "totale", "saldato", "idrif", "bConfermata", "nIngressi", "nIngressiRimanenti", "nAzzeramento", "bGiorniSelezionati"},
-                                          idprenotazione, nTabSelezionato)
+        Dim t As DataTable = EseguiQueryParametri("SELECT cod_cli, note, giornaliero, stagionale, dal, al, totale, saldato, idrif, bConfermata, nIngressi, nIngressiRimanenti, nAzzeramento, bGiorniSelezionati FROM tblPrenotazioni WHERE idpren=@p0 AND nTab=@p1", idprenotazione, nTabSelezionato)
         If t.Rows.Count = 0 Then Exit Sub
         Dim r As DataRow = t.Rows(0)
         Dim bCaricamentoPrec As Boolean = bCaricamento
@@ -182,7 +180,7 @@ Partial Friend Class frmPrenotazione
         ' Fills the receipt lines too, for the print button.
         DisegnaECaricaGrigliaSelezionePosti(msSelezionePosti, idprenotazione, 0)
 
-        Dim ts As DataTable = LeggiTabella("SELECT sconto, ricarico FROM tblSconti WHERE idpren=@p0", {"sconto", "ricarico"}, idprenotazione)
+        Dim ts As DataTable = EseguiQueryParametri("SELECT sconto, ricarico FROM tblSconti WHERE idpren=@p0", idprenotazione)
         lblSconto.Text = FormattaInEuro(0)
         If ts.Rows.Count > 0 Then
             If ts.Rows(0)(0).ToString <> "" Then
@@ -230,7 +228,7 @@ Partial Friend Class frmPrenotazione
     ''' </summary>
     Private Sub salvaPrenotazioneDate()
         For Each d As Date In GiorniPrenotazione()
-            EseguiComando("INSERT INTO tblPrenotazioniDate (idpren, data) VALUES (@p0, @p1)", idprenotazione, d)
+            EseguiQueryParametri("INSERT INTO tblPrenotazioniDate (idpren, data) VALUES (@p0, @p1)", idprenotazione, d)
         Next
     End Sub
 
@@ -243,7 +241,7 @@ Partial Friend Class frmPrenotazione
         End If
         Dim nAzzeramento As Integer = 0
         If chkAzzeraConteggioIngressi.Checked And cmbPeriodoAzzeramentoIngressi.SelectedIndex > 0 Then nAzzeramento = cmbPeriodoAzzeramentoIngressi.SelectedIndex
-        EseguiComando("UPDATE tblPrenotazioni SET nIngressi=@p0, nIngressiRimanenti=@p1, nAzzeramento=@p2, bGiorniSelezionati=@p3, nGiorni=@p4 WHERE idpren=@p5",
+        EseguiQueryParametri("UPDATE tblPrenotazioni SET nIngressi=@p0, nIngressiRimanenti=@p1, nAzzeramento=@p2, bGiorniSelezionati=@p3, nGiorni=@p4 WHERE idpren=@p5",
                       nIngressi, nRimanenti, nAzzeramento, Not arrGiorni Is Nothing, GiorniPrenotazione().Count, idprenotazione)
     End Sub
 #End Region
@@ -364,8 +362,7 @@ Partial Friend Class frmPrenotazione
         Dim dataDa As Date = CDate(dtPren_0.Text)
         For Each r As DataGridViewRow In msRiepilogo.Rows
             If IsNumeric(r.Cells(8).Value) And Not IsNothing(r.Cells(10).Value) Then
-                Dim t As DataTable = LeggiTabella("SELECT tblListino.descrizione, tblListino.ore, tblListino.idfascia, tblFormule.descrizione, tblListino.giorno, tblListino.prezzo1, tblListino.prezzo2, tblListino.prezzo3, tblListino.bprezzofisso FROM tblFormule RIGHT JOIN tblListino ON tblFormule.id = tblListino.idformula WHERE tblListino.idlistino=@p0",
-                                                  {"articoli", "ore", "idfascia", "descrizione", "giorno", "prezzo1", "prezzo2", "prezzo3", "bprezzofisso"}, CInt(r.Cells(10).Value))
+                Dim t As DataTable = EseguiQueryParametri("SELECT tblListino.descrizione AS articoli, tblListino.ore, tblListino.idfascia, tblFormule.descrizione, tblListino.giorno, tblListino.prezzo1, tblListino.prezzo2, tblListino.prezzo3, tblListino.bprezzofisso FROM tblFormule RIGHT JOIN tblListino ON tblFormule.id = tblListino.idformula WHERE tblListino.idlistino=@p0", CInt(r.Cells(10).Value))
                 If t.Rows.Count > 0 Then
                     Dim unitario As Double = CDbl(getPrezzoArticolo(dataDa, lblBassa, lblMedia, lblAlta, t.Rows(0)))
                     r.Cells(8).Value = FormattaInEuro(unitario * CInt(r.Cells(0).Value) * FattoreOre(CInt(VuotoNumero(t.Rows(0)("ore").ToString)), r.Cells(4).Value & "", r.Cells(5).Value & ""))
@@ -655,7 +652,7 @@ Partial Friend Class frmPrenotazione
             panSelezioneMappa.Visible = False
             Exit Sub
         End If
-        Dim t As DataTable = LeggiTabella("SELECT riga, colonna, tipo, visualizzato FROM tblSituazioneAccessori WHERE nTab=@p0", {"riga", "colonna", "tipo", "visualizzato"}, nTabSelezionato)
+        Dim t As DataTable = EseguiQueryParametri("SELECT riga, colonna, tipo, visualizzato FROM tblSituazioneAccessori WHERE nTab=@p0", nTabSelezionato)
         If t.Rows.Count = 0 Then
             MessageBox.Show("La mappa non è stata disegnata.", "MAPPA NON DISPONIBILE", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -784,55 +781,11 @@ Partial Friend Class frmPrenotazione
 
 #Region "DATABASE"
     ''' <summary>
-    ''' Runs sql with its values bound to @p0, @p1, … and returns the rows with the given column
-    ''' names.
-    ''' </summary>
-    Private Function LeggiTabella(ByVal sql As String, ByVal colonne() As String, ByVal ParamArray valori() As Object) As DataTable
-        Dim t As New DataTable
-        For Each c As String In colonne
-            t.Columns.Add(c, GetType(Object))
-        Next
-        Dim cnx As New ADODB.OleDb.OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            Dim rd As ADODB.OleDb.OleDbDataReader = NuovoComando(sql, cnx, valori).ExecuteReader()
-            Do While rd.Read()
-                Dim r As DataRow = t.NewRow()
-                For i As Integer = 0 To colonne.Length - 1
-                    r(i) = IIf(rd(i) Is Nothing, DBNull.Value, rd(i))
-                Next
-                t.Rows.Add(r)
-            Loop
-        Finally
-            cnx.Close()
-        End Try
-        Return t
-    End Function
-
-    Private Sub EseguiComando(ByVal sql As String, ByVal ParamArray valori() As Object)
-        Dim cnx As New ADODB.OleDb.OleDbConnection(strConn)
-        cnx.Open()
-        Try
-            NuovoComando(sql, cnx, valori).ExecuteNonQuery()
-        Finally
-            cnx.Close()
-        End Try
-    End Sub
-
-    Private Function NuovoComando(ByVal sql As String, ByVal cnx As ADODB.OleDb.OleDbConnection, ByVal valori() As Object) As ADODB.OleDb.OleDbCommand
-        Dim cmd As New ADODB.OleDb.OleDbCommand(sql, cnx)
-        For i As Integer = 0 To valori.Length - 1
-            cmd.Parameters.AddWithValue("@p" & i, valori(i))
-        Next
-        Return cmd
-    End Function
-
-    ''' <summary>
     ''' Fills cmb with the first column of the rows as item data and the second as text.
     ''' </summary>
-    Private Sub CaricaComboDaQuery(ByVal cmb As clsMyCombo, ByVal sql As String, ByVal ParamArray valori() As Object)
+    Friend Shared Sub CaricaComboDaQuery(ByVal cmb As clsMyCombo, ByVal sql As String, ByVal ParamArray valori() As Object)
         cmb.Items.Clear()
-        For Each r As DataRow In LeggiTabella(sql, {"id", "testo"}, valori).Rows
+        For Each r As DataRow In EseguiQueryParametri(sql, valori).Rows
             cmb.ItemData(cmb.Items.Add(r(1).ToString)) = r(0).ToString
         Next
     End Sub

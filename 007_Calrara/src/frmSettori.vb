@@ -71,18 +71,14 @@ Friend Class frmSettori
             Return False
         End If
         If bNew Or lblCodice.Text = "" Then
-            apriConnessione("Select * from tblSettori where nTab=" & nTabSelezionato)
-            rs.AddNew()
-        ElseIf bRsEOF("Select * from tblSettori where idsettore=" & CInt(lblCodice.Text) & " and nTab=" & nTabSelezionato) Then
+            EseguiQueryParametri("INSERT INTO tblSettori (nTab) VALUES (@p0)", nTabSelezionato)
+            lblCodice.Text = UltimoIDInserito()
+        ElseIf EseguiQueryParametri("Select idsettore from tblSettori where idsettore=@p0 and nTab=@p1", CInt(lblCodice.Text), nTabSelezionato).Rows.Count = 0 Then
             MsgBox("Settore non esistente! ", MsgBoxStyle.Critical, "Salvataggio annullato")
             caricaSettori()
             Return False
         End If
-        rs.Fields("descrizione").Value = Trim(txtSettore.Text)
-        rs.Fields("colore").Value = CStr(ColorTranslator.ToOle(lblColore.BackColor))
-        rs.Fields("nTab").Value = nTabSelezionato
-        rs.Update()
-        chiudiConnessione()
+        EseguiQueryParametri("UPDATE tblSettori SET descrizione=@p0, colore=@p1 WHERE idsettore=@p2", Trim(txtSettore.Text), CStr(ColorTranslator.ToOle(lblColore.BackColor)), CInt(lblCodice.Text))
         caricaSettori()
         Return True
     End Function
@@ -91,8 +87,8 @@ Friend Class frmSettori
     ''' The sector's cells on the map are released with it.
     ''' </summary>
     Friend Sub eliminaSettore(ByVal id As Integer)
-        eseguiQuery("DELETE FROM tblSettoriAccessori WHERE settore=" & id & " and nTab=" & nTabSelezionato)
-        eseguiQuery("DELETE FROM tblSettori WHERE idsettore=" & id & " and nTab=" & nTabSelezionato)
+        EseguiQueryParametri("DELETE FROM tblSettoriAccessori WHERE settore=@p0 and nTab=@p1", id, nTabSelezionato)
+        EseguiQueryParametri("DELETE FROM tblSettori WHERE idsettore=@p0 and nTab=@p1", id, nTabSelezionato)
     End Sub
 
     Private Sub lblColore_Click(sender As Object, e As EventArgs) Handles lblColore.Click

@@ -19,32 +19,17 @@ Friend Class frmStagioni
     End Sub
 
     Friend Sub caricaStagioni()
-        Dim sql As String = "Select * from tblStagioni where nTab=" & nTabSelezionato & " order by idstagione"
-        If bRsEOF(sql) Then
-            apriConnessione(sql)
+        Dim sql As String = "Select * from tblStagioni where nTab=@p0 order by idstagione"
+        If EseguiQueryParametri(sql, nTabSelezionato).Rows.Count = 0 Then
             For Each s As String In STAGIONI
-                rs.AddNew()
-                rs.Fields("descrizione").Value = s
-                rs.Fields("dal1").Value = ""
-                rs.Fields("al1").Value = ""
-                rs.Fields("dal2").Value = ""
-                rs.Fields("al2").Value = ""
-                rs.Fields("attiva1").Value = False
-                rs.Fields("attiva2").Value = False
-                rs.Fields("nTab").Value = nTabSelezionato
-                rs.Update()
+                EseguiQueryParametri("INSERT INTO tblStagioni (descrizione, dal1, al1, dal2, al2, attiva1, attiva2, nTab) VALUES (@p0, '', '', '', '', false, false, @p1)", s, nTabSelezionato)
             Next
         End If
-        chiudiConnessione()
 
         msStagioni.Rows.Clear()
-        Dim ds As New DataSet
-        If bNotDatasetEof(ds, sql, strConn, Nothing) Then
-            For Each r As DataRow In ds.Tables(0).Rows
-                msStagioni.Rows.Add(r("idstagione"), r("descrizione").ToString, r("dal1").ToString, r("al1").ToString, NotNull(r("attiva1"), False), r("dal2").ToString, r("al2").ToString, NotNull(r("attiva2"), False))
-            Next
-            ds.Clear()
-        End If
+        For Each r As DataRow In EseguiQueryParametri(sql, nTabSelezionato).Rows
+            msStagioni.Rows.Add(r("idstagione"), r("descrizione").ToString, r("dal1").ToString, r("al1").ToString, NotNull(r("attiva1"), False), r("dal2").ToString, r("al2").ToString, NotNull(r("attiva2"), False))
+        Next
     End Sub
 
     ''' <summary>
@@ -82,16 +67,9 @@ Friend Class frmStagioni
             Return False
         End If
         For Each r As DataGridViewRow In msStagioni.Rows
-            If Not bRsEOF("Select * from tblStagioni where idstagione=" & CInt(r.Cells(0).Value) & " and nTab=" & nTabSelezionato) Then
-                rs.Fields("dal1").Value = normalizzaData(r.Cells(2).Value)
-                rs.Fields("al1").Value = normalizzaData(r.Cells(3).Value)
-                rs.Fields("attiva1").Value = CBool(NotNull(r.Cells(4).Value, False))
-                rs.Fields("dal2").Value = normalizzaData(r.Cells(5).Value)
-                rs.Fields("al2").Value = normalizzaData(r.Cells(6).Value)
-                rs.Fields("attiva2").Value = CBool(NotNull(r.Cells(7).Value, False))
-                rs.Update()
-                chiudiConnessione()
-            End If
+            EseguiQueryParametri("UPDATE tblStagioni SET dal1=@p0, al1=@p1, attiva1=@p2, dal2=@p3, al2=@p4, attiva2=@p5 WHERE idstagione=@p6 and nTab=@p7",
+                                 normalizzaData(r.Cells(2).Value), normalizzaData(r.Cells(3).Value), CBool(NotNull(r.Cells(4).Value, False)),
+                                 normalizzaData(r.Cells(5).Value), normalizzaData(r.Cells(6).Value), CBool(NotNull(r.Cells(7).Value, False)), CInt(r.Cells(0).Value), nTabSelezionato)
         Next
         caricaStagioni()
         Return True
