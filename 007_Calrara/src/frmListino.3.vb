@@ -356,12 +356,14 @@ Partial Friend Class frmListino
         _cmdRicercaModifica_1.Click, _cmdRicercaModifica_2.Click, _cmdRicercaModifica_3.Click
         Dim bModifica As Boolean = CStr(sender.Name).StartsWith("_cmdRicercaModifica")
         Dim n As Integer = CInt(Microsoft.VisualBasic.Right(sender.Name, 1))
-        Dim id As Integer = IIf(bModifica, idCombo({cmbFasciaOraria, cmbFormule, cmbSettore}(n - 1)), 0)
+        Dim cmb As fgen.clsMyCombo = {cmbFasciaOraria, cmbFormule, cmbSettore}(n - 1)
+        Dim id As Integer = IIf(bModifica, idCombo(cmb), 0)
         If bModifica And id = 0 Then Return
         If n < 3 Then Call New frmListinoNuovo().visualizza(n, id) ' a new form each time: Mono keeps the last page of a reused one in view
         ' Sectors are kept in their own form, which creates, edits and deletes them.
         If n = 3 Then frmSettori.idScelto = id : frmSettori.ShowDialog()
-        cmdSceltaAggiorna_Click(Controls.Find("_cmdSceltaAggiorna_" & Microsoft.VisualBasic.Right(sender.Name, 1), True)(0), e)
+        cmdSceltaAggiorna_Click(Controls.Find("_cmdSceltaAggiorna_" & n, True)(0), e)
+        cmb.SelectedIndex = cmb.getIndexFromItemData(CStr(id)) ' the edited item stays chosen
     End Sub
 
     Private Sub cmdSceltaAggiorna_Click(ByVal sender As Object, ByVal e As EventArgs) Handles _cmdSceltaAggiorna_1.Click, _cmdSceltaAggiorna_2.Click, _cmdSceltaAggiorna_3.Click

@@ -240,7 +240,7 @@ Public Class ListinoTests
                       s.Close()
                   End Sub
         Con(AddressOf f._cmdRicercaModifica_3.PerformClick)
-        Assert.Equal({"Pedana", "Prima fila mare"}, f.cmbSettore.Items.Cast(Of String))
+        Assert.Equal("Prima fila mare", f.cmbSettore.Text)
     End Sub
 
     <Fact>
