@@ -43,8 +43,9 @@ Partial Friend Class frmListinoNuovo
 
     Private Sub frmListinoNuovo_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         fgen.mdlGrafica.impostaSfondo(Me, "")
-        Me.Width = 648
-        Me.Height = 300
+        ' The controls are already scaled by the font (designed at 6x13): the size is scaled the same.
+        Me.Width = 648 * CurrentAutoScaleDimensions.Width / 6
+        Me.Height = 300 * CurrentAutoScaleDimensions.Height / 13
     End Sub
 
     Public Function visualizza(ByVal nApertura As tipoApertureForm, Optional ByVal id As Object = Nothing) As Boolean

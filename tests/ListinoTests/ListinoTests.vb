@@ -211,14 +211,17 @@ Public Class ListinoTests
         Assert.Equal(1L, Valore("select count(*) from tblFormule where descrizione='Weekend' and sab=1 and dom=1 and lun=0 and ngiorni=2"))
         f.cmbFormule.SelectedIndex = 0
         Dim pagina1 As Boolean = True ' Mono showed the band's page over it on a reused form
+        Dim conferma As Boolean = False ' Mono's larger font left it outside the form's unscaled size
         Azioni(GetType(frmListinoNuovo)) = Sub(d)
                       Dim n As frmListinoNuovo = DirectCast(d, frmListinoNuovo)
                       pagina1 = n._tabNuovo_TabPage1.Visible
+                      conferma = n.ClientRectangle.Contains(n.cmdRicercaConferma.Bounds)
                       n._chkGiorno_5.Checked = True
                       n.cmdRicercaConferma.PerformClick()
                   End Sub
         Con(AddressOf f._cmdRicercaModifica_2.PerformClick)
         Assert.False(pagina1)
+        Assert.True(conferma)
         Assert.Equal(1L, Valore("select count(*) from tblFormule where ven=1 and sab=1 and ngiorni=3"))
         Assert.Equal(1L, Valore("select count(*) from tblFormule"))
 
