@@ -72,7 +72,7 @@ Partial Friend Class frmArticoliPrenotazione
 
     Private Sub caricaCategorie()
         ' The combo keeps the first column as item data.
-        frmPrenotazione.CaricaComboDaQuery(cmbCategoria, "Select id, descrizione from tblCategorieArticoli where nTab=@p0 order by descrizione", nTabSelezionato)
+        CaricaComboDaQuery(cmbCategoria, "Select id, descrizione from tblCategorieArticoli where nTab=@p0 order by descrizione", nTabSelezionato)
     End Sub
 
     ''' <summary>

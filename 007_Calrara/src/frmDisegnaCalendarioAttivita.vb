@@ -12,11 +12,8 @@ Friend Class frmDisegnaCalendarioAttivita
         disegnaSettimana("")
         dtDal.Value = Today
         dtAl.Value = Today
-        For Each cmb As clsMyCombo In {cmbCalendario, cmbSale}
-            For Each r As DataRow In EseguiQueryParametri("Select id,descrizione from " & If(cmb Is cmbSale, "tblSale", "tblCalendari") & " where nTab=@p0 order by descrizione", nTabSelezionato).Rows
-                cmb.ItemData(cmb.Items.Add(r("descrizione").ToString)) = r("id").ToString
-            Next
-        Next
+        CaricaComboDaQuery(cmbCalendario, "Select id,descrizione from tblCalendari where nTab=@p0 order by descrizione", nTabSelezionato)
+        CaricaComboDaQuery(cmbSale, "Select id,descrizione from tblSale where nTab=@p0 order by descrizione", nTabSelezionato)
         If cmbSale.Items.Count > 0 Then cmbSale.SelectedIndex = 0
     End Sub
 

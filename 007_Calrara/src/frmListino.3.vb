@@ -329,8 +329,8 @@ Partial Friend Class frmListino
     End Sub
 
     Private Sub caricaSettori()
-        frmPrenotazione.CaricaComboDaQuery(cmbSettore, "SELECT idsettore, descrizione FROM tblSettori WHERE nTab=@p0 ORDER BY descrizione", nTabSelezionato)
-        frmPrenotazione.CaricaComboDaQuery(_cmbFiltro_4, "SELECT idsettore, descrizione FROM tblSettori WHERE nTab=@p0 ORDER BY descrizione", nTabSelezionato)
+        CaricaComboDaQuery(cmbSettore, "SELECT idsettore, descrizione FROM tblSettori WHERE nTab=@p0 ORDER BY descrizione", nTabSelezionato)
+        CaricaComboDaQuery(_cmbFiltro_4, "SELECT idsettore, descrizione FROM tblSettori WHERE nTab=@p0 ORDER BY descrizione", nTabSelezionato)
     End Sub
 
     Private Function idCombo(ByVal cmb As fgen.clsMyCombo) As Integer

@@ -36,7 +36,7 @@ Friend Class frmNoleggi
     End Sub
 
     Friend Sub caricaArticoli()
-        frmPrenotazione.CaricaComboDaQuery(cmbArticolo, "Select id,descrizione from tblArticoliNoleggio where nTab=@p0 order by descrizione", nTabSelezionato)
+        CaricaComboDaQuery(cmbArticolo, "Select id,descrizione from tblArticoliNoleggio where nTab=@p0 order by descrizione", nTabSelezionato)
         lblPrezzo.Text = ""
     End Sub
 

@@ -780,16 +780,6 @@ Partial Friend Class frmPrenotazione
     End Sub
 
 #Region "DATABASE"
-    ''' <summary>
-    ''' Fills cmb with the first column of the rows as item data and the second as text.
-    ''' </summary>
-    Friend Shared Sub CaricaComboDaQuery(ByVal cmb As clsMyCombo, ByVal sql As String, ByVal ParamArray valori() As Object)
-        cmb.Items.Clear()
-        For Each r As DataRow In EseguiQueryParametri(sql, valori).Rows
-            cmb.ItemData(cmb.Items.Add(r(1).ToString)) = r(0).ToString
-        Next
-    End Sub
-
     Private Shared Function Vero(ByVal v As Object) As Boolean
         Return Not IsDBNull(v) AndAlso CBool(v)
     End Function

@@ -20,14 +20,16 @@ Friend Class frmStagioni
 
     Friend Sub caricaStagioni()
         Dim sql As String = "Select * from tblStagioni where nTab=@p0 order by idstagione"
-        If EseguiQueryParametri(sql, nTabSelezionato).Rows.Count = 0 Then
+        Dim t As DataTable = EseguiQueryParametri(sql, nTabSelezionato)
+        If t.Rows.Count = 0 Then
             For Each s As String In STAGIONI
                 EseguiQueryParametri("INSERT INTO tblStagioni (descrizione, dal1, al1, dal2, al2, attiva1, attiva2, nTab) VALUES (@p0, '', '', '', '', false, false, @p1)", s, nTabSelezionato)
             Next
+            t = EseguiQueryParametri(sql, nTabSelezionato)
         End If
 
         msStagioni.Rows.Clear()
-        For Each r As DataRow In EseguiQueryParametri(sql, nTabSelezionato).Rows
+        For Each r As DataRow In t.Rows
             msStagioni.Rows.Add(r("idstagione"), r("descrizione").ToString, r("dal1").ToString, r("al1").ToString, NotNull(r("attiva1"), False), r("dal2").ToString, r("al2").ToString, NotNull(r("attiva2"), False))
         Next
     End Sub

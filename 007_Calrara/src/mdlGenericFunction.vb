@@ -122,6 +122,17 @@ Module mdlGenericFunction
     End Sub
 
 
+    ''' <summary>
+    ''' Fills cmb with the first column of the rows of sql (values bound to @p0, @p1, …) as item data
+    ''' and the second as text.
+    ''' </summary>
+    Public Sub CaricaComboDaQuery(ByVal cmb As clsMyCombo, ByVal sql As String, ByVal ParamArray valori() As Object)
+        cmb.Items.Clear()
+        For Each r As DataRow In EseguiQueryParametri(sql, valori).Rows
+            cmb.ItemData(cmb.Items.Add(r(1).ToString)) = r(0).ToString
+        Next
+    End Sub
+
     Public Sub VisualizzaInCombo(ByRef objCombo As clsMyCombo, ByVal strQuery As String, ByVal strCampo As String, Optional ByVal strCampo2 As Object = Nothing, Optional strPrimoElementoZero As String = "")
         'carica il TEXT combo con i dati del recordset
         Dim numOggetto As Long = 0

@@ -107,20 +107,18 @@ Namespace OleDb
     End Class
 
     Public Class OleDbDataAdapter
-        Private ReadOnly _sql As String
-        Private ReadOnly _cn As OleDbConnection
         Private ReadOnly _cmd As OleDbCommand
 
         Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As OleDbConnection)
-            _sql = selectCommandText : _cn = selectConnection
+            _cmd = New OleDbCommand(selectCommandText, selectConnection)
         End Sub
 
         Public Sub New(ByVal selectCommand As OleDbCommand)
-            _cmd = selectCommand : _sql = selectCommand.CommandText : _cn = selectCommand.Connection
+            _cmd = selectCommand
         End Sub
 
         Public Function Fill(ByVal ds As DataSet) As Integer
-            Dim t = Jet.Query(_cn.Db, _sql, False, If(_cmd Is Nothing, Nothing, _cmd.Args())).ToDataTable()
+            Dim t = Jet.Query(_cmd.Connection.Db, _cmd.CommandText, False, _cmd.Args()).ToDataTable()
             If ds.Tables.Contains(t.TableName) Then ds.Tables(t.TableName).Merge(t) Else ds.Tables.Add(t)
             Return t.Rows.Count
         End Function
