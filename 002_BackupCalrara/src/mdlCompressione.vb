@@ -12,7 +12,7 @@ Module mdlCompressione
         If ofSave.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim nInfoFile As IO.FileInfo = New IO.FileInfo(ofSave.FileName)
             nFilePathCompresso = ofSave.FileName
-            nFilePathCompresso = nFilePath.Replace(nInfoFile.Extension, ".zip")
+            nFilePathCompresso = IO.Path.ChangeExtension(ofSave.FileName, ".zip")
         End If
     End Sub
 
