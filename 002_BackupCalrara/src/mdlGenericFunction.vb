@@ -260,10 +260,12 @@ Module mdlGenericFunction
 
                 'prendo l'estensione di file
                 Dim fi As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(strFile)
-                If IMMAGINI_SUPPORTATE.ToLower.Contains(fi.Extension.ToLower) Then
+                If fi.Extension.Length > 1 AndAlso (IMMAGINI_SUPPORTATE.ToLower & ".").Contains(fi.Extension.ToLower & ".") Then
 
                     'aggiungo immagine
-                    imgLst.Images.Add(fi.Name, Image.FromFile(strFile))
+                    Using img As Image = Image.FromFile(strFile)
+                        imgLst.Images.Add(fi.Name, New Bitmap(img))
+                    End Using
                     'aggiungo file in ListView
                     .Items.Add("", fi.Name, fi.Name)
 
@@ -362,7 +364,7 @@ Module mdlGenericFunction
 
     Public Function GetNomeFile(sFilename As String, Optional bSenzaEstensione As Boolean = False) As String
         If bSenzaEstensione = True Then
-            Return FileIO.FileSystem.GetFileInfo(sFilename).Name.Remove(FileIO.FileSystem.GetFileInfo(sFilename).Name.IndexOf(FileIO.FileSystem.GetFileInfo(sFilename).Extension))
+            Return IO.Path.GetFileNameWithoutExtension(FileIO.FileSystem.GetFileInfo(sFilename).Name)
         Else
             Return FileIO.FileSystem.GetFileInfo(sFilename).Name
         End If
@@ -471,22 +473,22 @@ Module mdlGenericFunction
 
     Private Sub ImpostaLstItemTrovato(ByRef lst As ListViewItem, lstView As ListView, Optional associa As Object = Nothing)
 
-        ' Every item becomes bold. Only items whose text equals the found item's text are red; all
-        ' others are black.
+        ' Only items whose text equals the found item's text are bold and red; all others are
+        ' regular and black.
         For Each ListItem As ListViewItem In lstView.Items
 
             If Not lst Is Nothing AndAlso lst.Text = ListItem.Text Then
                 ListItem.Font = New Font(ListItem.Font, FontStyle.Bold)
                 ListItem.ForeColor = Color.Red
             Else
-                ListItem.Font = New Font(ListItem.Font, FontStyle.Bold)
+                ListItem.Font = New Font(ListItem.Font, FontStyle.Regular)
                 ListItem.ForeColor = Color.Black
             End If
 
         Next
 
         If Not associa Is Nothing Then
-            associa.Text = lst.Text
+            associa.Text = If(lst Is Nothing, "", lst.Text)
         End If
 
     End Sub
