@@ -13,18 +13,20 @@ Partial Class frmClienteDip
             End If
         Next
 
-        If (bValoriPresenti = False) Then
-            Exit Sub
-        End If
-
         ' The code is concatenated unquoted into the query, so only a numeric code goes on.
         If (Not Long.TryParse(txtCodice.Text, Nothing)) Then
             Exit Sub
         End If
 
         apriConnessione("Select * from " & strTblCampiPersonali & " where cod_cli=" & txtCodice.Text, False)
-        ' Reuse the client's row, or add one.
-        If (rs.EOF) Then rs.AddNew()
+        ' Reuse the client's row, or add one when there are values to store.
+        If (rs.EOF) Then
+            If (bValoriPresenti = False) Then
+                chiudiConnessione(False)
+                Exit Sub
+            End If
+            rs.AddNew()
+        End If
         rs.Fields("cod_cli").Value = txtCodice.Text
 
         For Each lstItem In lstCampiPersonali.Items
