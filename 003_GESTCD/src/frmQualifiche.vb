@@ -161,7 +161,7 @@ Friend Class frmQualifiche
                 apriConnessione(sSQL, False)
                 rs.AddNew()
             Else
-                If txtCodice.Text = "" Then
+                If txtCodice.Text = "" OrElse Not IsNumeric(txtCodice.Text) Then
                     MessageBox.Show("Selezionare una qualifica", "NESSUNA QUALIFICA SELEZIONATA", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
                 End If
@@ -200,7 +200,7 @@ Friend Class frmQualifiche
     End Sub
 
     Private Sub elimina()
-        If txtCodice.Text <> "" Then
+        If txtCodice.Text <> "" AndAlso IsNumeric(txtCodice.Text) Then
             ' The delete runs at once, apart from salva.
             eseguiQuery("Delete from tblQualifica where id=" & CLng(txtCodice.Text))
             caricaQualifiche()
