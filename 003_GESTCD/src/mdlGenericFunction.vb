@@ -104,7 +104,7 @@ Module mdlGenericFunction
             ' to the generic message box.
             If ex.Message = "Password non valida." Then
                 MessageBox.Show("Il database in uso non corrisponde alla versione del programma installato." & vbCrLf & "Il programma verrà terminato.", "DATABASE NON RICONOSCIUTO", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Exit Sub
+                End
             End If
             MessageBox.Show(ex.Message)
         End Try
@@ -123,7 +123,7 @@ Module mdlGenericFunction
                 Catch ex As Exception
                     If ex.Message = "Password non valida." Then
                         MessageBox.Show("Il database in uso non corrisponde alla versione del programma installato." & vbCrLf & "Il programma verrà terminato.", "DATABASE NON RICONOSCIUTO", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        Exit Sub
+                        End
                     End If
                     MessageBox.Show(ex.Message)
 
@@ -164,6 +164,7 @@ Module mdlGenericFunction
                 apriConn()
             End If
             If Not IsNothing(rs2) Then
+                If rs2.State = ADODB.ObjectStateEnum.adStateOpen Then rs2.Close()
                 rs2 = Nothing
             End If
 
@@ -327,7 +328,7 @@ Module mdlGenericFunction
     End Sub
     Public Function FormattaInEuro(ByVal val_Renamed) As String
         If TypeOf val_Renamed Is ADODB.Field Then
-            val_Renamed = val_Renamed.value
+            val_Renamed = Nullo(val_Renamed)
         End If
         ' Empty input is formatted as 0 with two decimals.
         val_Renamed = VuotoNumero(val_Renamed)
@@ -438,7 +439,7 @@ Module mdlGenericFunction
     End Sub
     Public Function ControllaEuroInserito(ByRef obj As Object) As Boolean
         If obj.Text <> "" Then
-            If Left(obj.Text, 1) = "," Or Right(obj.Text, Len(obj.Text) - 1) = "," Then
+            If Left(obj.Text, 1) = "," Or Right(obj.Text, 1) = "," Then
                 MessageBox.Show("Inserire correttamente un prezzo in Euro")
                 ControllaEuroInserito = False
             Else
@@ -695,13 +696,16 @@ Module mdlGenericFunction
             For Each strFile In Directory.GetFiles(pathFileList)
                 file = My.Computer.FileSystem.GetFileInfo(strFile)
 
-                ' This is a substring test against the list, so an extension is accepted if it
-                ' occurs anywhere in the list, and an empty extension always passes.
-                If IMMAGINI_SUPPORTATE.ToLower.Contains(file.Extension.ToLower) Then
+                ' The extension must match a whole entry of the list; an empty extension is
+                ' rejected.
+                If file.Extension <> "" AndAlso (IMMAGINI_SUPPORTATE & ".").ToLower.Contains(file.Extension.ToLower & ".") Then
 
-                    ' Image.FromFile keeps the file open for as long as the image exists. Images
+                    ' Image.FromFile keeps the file open for as long as the image exists, so a
+                    ' copy is added and the loaded image is released at once. Images
                     ' are keyed by file name, which the item uses as its image key.
-                    imgLst.Images.Add(file.Name, System.Drawing.Image.FromFile(strFile))
+                    Using imgFile As Image = System.Drawing.Image.FromFile(strFile)
+                        imgLst.Images.Add(file.Name, New Bitmap(imgFile))
+                    End Using
 
                     .Items.Add("", file.Name, file.Name)
 
@@ -791,9 +795,8 @@ Module mdlGenericFunction
     Public Function GetNomeFile(ByVal sFilename As String, Optional ByVal bSenzaEstensione As Boolean = False) As String
 
         If bSenzaEstensione Then
-            ' Cuts at the first occurrence of the extension, so "foto.jpg" gives "foto". A name
-            ' without an extension gives an empty string.
-            GetNomeFile = FileIO.FileSystem.GetFileInfo(sFilename).Name.Remove(FileIO.FileSystem.GetFileInfo(sFilename).Name.IndexOf(FileIO.FileSystem.GetFileInfo(sFilename).Extension))
+            ' Drops the last extension, so "foto.jpg" gives "foto".
+            GetNomeFile = IO.Path.GetFileNameWithoutExtension(FileIO.FileSystem.GetFileInfo(sFilename).Name)
         Else
             GetNomeFile = FileIO.FileSystem.GetFileInfo(sFilename).Name
         End If
@@ -876,6 +879,7 @@ Module mdlGenericFunction
                     .Items.Add(innerItem)
                     rs.MoveNext()
                 Loop
+                chiudiConnessione()
             End If
             .ResumeLayout()
         End With
@@ -913,17 +917,17 @@ Module mdlGenericFunction
     Private Sub ImpostaLstItemTrovato(ByRef lst As ListViewItem, ByVal lstView As ListView, Optional ByVal associa As Object = Nothing)
         Dim lstItem As ListViewItem
         For Each lstItem In lstView.Items
-            ' Every item becomes bold. Only the matching one is drawn red.
+            ' Only the matching item is drawn bold and red.
             If Not lst Is Nothing AndAlso lst.Text = lstItem.Text Then
 
                 lstItem.Font = New Font(lstItem.Font, FontStyle.Bold)
                 lstItem.ForeColor = Color.Red
             Else
-                lstItem.Font = New Font(lstItem.Font, FontStyle.Bold)
+                lstItem.Font = New Font(lstItem.Font, FontStyle.Regular)
                 lstItem.ForeColor = Color.Black
             End If
         Next
-        If Not associa Is Nothing Then
+        If Not associa Is Nothing AndAlso Not lst Is Nothing Then
             associa.Text = lst.Text
         End If
 
