@@ -363,6 +363,11 @@ Module mdlPublicRidotto
             mdlGenericFunction.chiudiConnessione(False)
             Return True
         Catch ex As Exception
+            Try
+                mdlGenericFunction.rs.CancelUpdate()
+            Catch
+            End Try
+            mdlGenericFunction.chiudiConnessione(False)
             Return False
         End Try
     End Function
