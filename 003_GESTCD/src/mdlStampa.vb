@@ -88,10 +88,10 @@ Module mdlStampa
         ' necessarie per stampare tutto. In un Recordset è semplice perchè basta aprendolo
         ' e leggendo la proprietà PageCount; qua in alternativa uso il modulo
         ' se il modulo è maggiore di 0 inserisco una pagina in più per il resto delle righe
-        If row_totali Mod row_pagina > 0 Then
-            nPagTotali = row_totali \ row_pagina + 1
+        If (row_totali - 1) Mod (row_pagina - 1) > 0 Then
+            nPagTotali = (row_totali - 1) \ (row_pagina - 1) + 1
         Else
-            nPagTotali = row_totali \ row_pagina
+            nPagTotali = Math.Max(1, (row_totali - 1) \ (row_pagina - 1))
         End If
 
         ' Stampo i numeri di pagina 
@@ -217,6 +217,9 @@ Module mdlStampa
             nRowStamp = 0
             nPagInCorso = 0
         End If
+        font_8.Dispose()
+        font_11_B.Dispose()
+        font_16_B.Dispose()
     End Sub
 
 
