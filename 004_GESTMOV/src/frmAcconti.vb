@@ -49,9 +49,9 @@ Friend Class frmAcconti
 					Dim tmpForm As New frmCrediti
 					If tmpForm.visualizza(cod_cli, ntipo, nTabCorrente, Math.Abs(resto), id) Then
 						risultato = 1
-						' The recorded amount is cut to the operation balance, so the rest is not
+						' The recorded amount is cut to the balance being checked, so the rest is not
 						' counted twice.
-						versato.Text = lblSaldoParz.Text
+						versato.Text = saldo.text
 					Else
 						risultato = -1
 						valutazioneAcconto = risultato
@@ -253,7 +253,11 @@ Friend Class frmAcconti
 		
 		Call MsgBox("Conto del cliente saldato!", MsgBoxStyle.Information, "OPERAZIONE ESEGUITA")
 		Call caricaTotali()
+		Exit Sub
 uscita:
+		Call clsAttesa.chiudi()
+		clsAttesa.Dispose()
+		Call caricaTotali()
     End Sub
 	
     Private Sub cmdSceltaConferma_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _cmdSceltaConferma_0.Click, _cmdSceltaConferma_1.Click, _cmdSceltaConferma_2.Click
