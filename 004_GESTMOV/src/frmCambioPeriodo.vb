@@ -22,6 +22,7 @@ Public Class frmCambioPeriodo
     Public Function Visualizza(ByRef dt1 As DateTime, ByRef dt2 As DateTime, ByRef ora1 As String, ByRef ora2 As String, ByVal bData As Boolean, ByVal bOra As Boolean) As Boolean
         ' Reset each call, because earlier calls may have taken the hidden groups' heights off.
         Me.Height = 410
+        bCambiato = False
 
         If bData Then
             pdt1 = dt1
@@ -54,10 +55,14 @@ Public Class frmCambioPeriodo
         Me.BringToFront()
         Me.ShowDialog()
 
-        dt1 = pdt1
-        dt2 = pdt2
-        ora1 = FormattaInOreMinuti(pora1, Nothing)
-        ora2 = FormattaInOreMinuti(pora2, Nothing)
+        If bData Then
+            dt1 = pdt1
+            dt2 = pdt2
+        End If
+        If bOra Then
+            ora1 = FormattaInOreMinuti(pora1, Nothing)
+            ora2 = FormattaInOreMinuti(pora2, Nothing)
+        End If
 
         Return bCambiato
     End Function
