@@ -9,6 +9,7 @@ Friend Class frmDettagliAcconti
     Private nprog As Short
 
     Private nRigaSelezionata As Integer = 0
+    Private bPeriodo As Boolean = False
 
     Public Sub visualizza(Optional ByRef idcliente As Object = Nothing, Optional ByRef data1 As Object = Nothing, Optional ByRef data2 As Object = Nothing)
         Dim strNomeCliente As String
@@ -19,6 +20,7 @@ Friend Class frmDettagliAcconti
         Else
             dtPeriodo_0.Text = data1
             dtPeriodo_1.Text = data2
+            bPeriodo = True
         End If
 
         If Not IsNothing(idcliente) Then
@@ -66,7 +68,7 @@ Friend Class frmDettagliAcconti
 
         ' The designer starts lblIDMovimento at "0", and it only changes when a row of msAcconti
         ' is clicked, so "0" means no payment has been picked yet.
-        If lblIDMovimento.Text = "0" Then
+        If lblIDMovimento.Text = "0" OrElse lblIDMovimento.Text = "" Then
             MessageBox.Show("Selezionare un movimento dalla lista e riprovare.", "NESSUN MOVIMENTO SELEZIONATO", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
@@ -259,7 +261,10 @@ Friend Class frmDettagliAcconti
             & " AND (tblTotali.idpren = tblAcconti.idpren) " _
             & "WHERE tblAcconti.ntipo=" & tmpTipo & " And tblTotali.ntipo=" & tmpTipo _
             & " AND tblAcconti.nTab=" & lstApplicazioni.Items(nApp).Tag
-        strAddSQL = " AND tblAcconti.cod_cli=" & cod_cli & " AND " & tbl & ".cod_cli=" & cod_cli & " AND tblTotali.cod_cli=" & cod_cli
+        strAddSQL = ""
+        If cod_cli <> 0 Then
+            strAddSQL = " AND tblAcconti.cod_cli=" & cod_cli & " AND " & tbl & ".cod_cli=" & cod_cli & " AND tblTotali.cod_cli=" & cod_cli
+        End If
         ' The period filter is added only while bNonEseguireQueryData is False.
         If Not bNonEseguireQueryData Then
             strAddSQL = strAddSQL & " AND (tblAcconti.data >= #" & getFormatoData(dtPeriodo_0.Text, True) & "#  AND " _
@@ -303,7 +308,7 @@ Friend Class frmDettagliAcconti
         Dim i As Integer
         ' This flag is shared with aggiungiAGriglia and the movement loaders, and it must be reset
         ' to False at the end.
-        bNonEseguireQueryData = True
+        bNonEseguireQueryData = Not bPeriodo
         With Me.msAcconti
             .SuspendLayout()
             strConn = objConnessioni.strConnGenerale
@@ -451,7 +456,7 @@ Friend Class frmDettagliAcconti
         Dim newFP As New GEST_MOV.frmCambioPeriodo
 
         With newFP
-            .Visualizza(dtPeriodo_0.Text, dtPeriodo_1.Text, "", "", True, False)
+            If .Visualizza(dtPeriodo_0.Text, dtPeriodo_1.Text, "", "", True, False) Then bPeriodo = True
         End With
 
         ' The grid is reloaded after the period dialog, using whatever dates the labels now hold.
