@@ -22,15 +22,15 @@ Friend Class frmMovimenti
     Public Sub visualizza(ByVal id As Long, ByVal nTabSelezionato As Integer)
         '** cerca impostazioni utente salvati se ce ne sono
         mdlImpostazioniUtente.CaricaImpostazioniChiusura()
-        ' This overwrites idClienteCorrente from the saved settings, so below, a saved client
-        ' other than "0" wins over the id argument.
+        ' This overwrites idClienteCorrente from the saved settings; below, a saved client other
+        ' than "0" is used only when no id argument is passed.
         inizializzaImpostazioni()
 
         mdlXQuery.disegnaGriglia(msMovimenti)
         ' Applies the view restored by inizializzaImpostazioni.
         Call CambiaFormXVista()
 
-        If idClienteCorrente <> "0" Then
+        If id = 0 AndAlso idClienteCorrente <> "0" Then
             id = CLng(idClienteCorrente)
         End If
         If id <> 0 Then
@@ -120,6 +120,10 @@ Friend Class frmMovimenti
 
     End Sub
 
+    Private Sub frmMovimenti_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        Call aggiornaGriglia()
+    End Sub
+
     Private Sub SalvaImpostazioni()
         Dim lstItem As ListViewItem
         If MessageBox.Show("Salvare i filtri di ricerca impostati per la prossima apertura?", _
@@ -177,6 +181,7 @@ Friend Class frmMovimenti
             Next i
         End If
 
+        tmpMostraMovCredito = objConfigPersonali.bMostraCredito
         Call CambiaLabelCredito(objConfigPersonali.bMostraCredito)
 
         bVistaGenerale = objConfigPersonali.bVistaGenerale
@@ -373,9 +378,9 @@ Friend Class frmMovimenti
 
                 lblSaldo.Text = FormattaInEuro(totaleSaldo)
                 lblTotale.Text = FormattaInEuro(totaleMovimenti)
-                ' Deposits are derived rather than loaded. Total 500, balance 120 and discounts 30
-                ' give deposits of 350.
-                lblAcconti.Text = FormattaInEuro(totaleMovimenti - totaleSaldo - totaleAbbuono)
+                ' Deposits are derived rather than loaded; a row's balance leaves discounts out.
+                ' Total 500 and balance 150 give deposits of 350.
+                lblAcconti.Text = FormattaInEuro(totaleMovimenti - totaleSaldo)
                 lblAbbuoni.Text = FormattaInEuro(totaleAbbuono)
             Else
                 ' General view has one row per checked site, and the row index is the position in
@@ -581,6 +586,9 @@ Friend Class frmMovimenti
             panStato.Enabled = False
         Else
             Call disegnaGriglia(msMovimenti)
+            panTempistiche.Enabled = (cmbTipoMovimento.SelectedIndex = 1)
+            panStato.Enabled = (cmbTipoMovimento.SelectedIndex = 1)
+            panTipoIngresso.Enabled = (cmbTipoMovimento.SelectedIndex = 3)
         End If
 
         ' Receipts and credit movements exist only in the detailed view.
@@ -597,13 +605,13 @@ Friend Class frmMovimenti
         With msMovimenti
             If .Item(0, 0).Value = "" Then Exit Sub
             If Not bVistaGenerale Then
-                ' Single quotes are stripped from the name that goes into the receipt heading.
-                strIntest = "RICEVUTA '" & Replace(CStr(.Item(9, nR).Value), "'", "") & "' DEL " & _
-                            getFormatoData(CStr(Now()), Nothing)
                 If nR < 0 Then Exit Sub
                 ' The details grid is filled only after clicking a row, so a receipt needs a prior
                 ' selection.
                 If msRiepilogo.RowCount = 0 Then Exit Sub
+                ' Single quotes are stripped from the name that goes into the receipt heading.
+                strIntest = "RICEVUTA '" & Replace(CStr(.Item(9, nR).Value), "'", "") & "' DEL " & _
+                            getFormatoData(CStr(Now()), Nothing)
                 Call stampaReportRicevuta(strIntest, CLng(.Item(10, nR).Value), CShort(.Item(11, nR).Value), _
                                                   CShort(.Item(12, nR).Value), CStr(.Item(13, nR).Value))
             Else
@@ -774,7 +782,7 @@ Friend Class frmMovimenti
     End Sub
 
     Private Sub CambiaLabelCredito(ByVal bChecked As Boolean)
-        ToolStripButton1.Text = CStr(IIf(tmpMostraMovCredito, "Nascondi movimenti credito", "Mostra movimenti credito"))
+        ToolStripButton1.Text = CStr(IIf(bChecked, "Nascondi movimenti credito", "Mostra movimenti credito"))
     End Sub
 
     Private Sub msMovimenti_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles msMovimenti.CellClick
