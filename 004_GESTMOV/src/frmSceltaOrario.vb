@@ -142,7 +142,7 @@ Friend Class frmSceltaOrario
                     txtSconto.Text = ""
                     lblScontato.Text = "0,00"
 
-                ElseIf obj.Equals(_cmdCheckNumero_11) Then
+                ElseIf obj.Equals(_cmdCheckNumero_12) Then
                     If InStr(1, txtSconto.Text, ",", CompareMethod.Text) = 0 And txtSconto.Text <> "" Then
                         txtSconto.Text = txtSconto.Text & obj.Text
                     End If
@@ -175,7 +175,11 @@ Friend Class frmSceltaOrario
 
                     Select Case posizioneCorrente
                         Case 0 'ora
-                            cmbOrarioOre.Text = "0" & nToString
+                            If IsNumeric(nToString) Then
+                                cmbOrarioOre.Text = "0" & nToString
+                            Else
+                                posizioneCorrente -= 1
+                            End If
 
                         Case 1
                             If IsNumeric(nToString) Then
@@ -192,7 +196,11 @@ Friend Class frmSceltaOrario
                             End If
 
                         Case 3
-                            cmbOrarioMinuti.Text = cmbOrarioMinuti.Text.Substring(1, 1).ToString & nToString
+                            If IsNumeric(nToString) Then
+                                cmbOrarioMinuti.Text = cmbOrarioMinuti.Text.Substring(1, 1).ToString & nToString
+                            Else
+                                posizioneCorrente -= 1
+                            End If
 
                         Case Else
                             posizioneCorrente = 0
@@ -592,7 +600,7 @@ Friend Class frmSceltaOrario
         Dim vett() As String
         RendiFrameVisibile(True, False, False, False)
 
-        tmpOra = dalle
+        tmpOra = ""
         tmpFascia = alle
 
         If dalle <> "" And dalle <> "-" Then
