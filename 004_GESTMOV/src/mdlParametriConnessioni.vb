@@ -31,7 +31,7 @@ Module mdlParametriConnessioni
     ''' </summary>
     Public Sub ApriDataset(ByRef ds As DataSet, ByVal strQuery As String, Optional ByRef dgv As DataGridView = Nothing)
 
-        Dim oDbConnection As OleDbConnection
+        Dim oDbConnection As OleDbConnection = Nothing
         Dim oDbDataAdapter As OleDbDataAdapter
 
         Dim sSql As String = strQuery
@@ -58,6 +58,8 @@ Module mdlParametriConnessioni
         Catch ex As Exception
             GestisciEccezione(ex)
             MsgBox(ex.Message)
+        Finally
+            If oDbConnection IsNot Nothing Then oDbConnection.Close()
         End Try
 
     End Sub
@@ -67,7 +69,7 @@ Module mdlParametriConnessioni
     ''' </summary>
     Public Sub ApriDataset(ByRef ds As DataSet, ByVal strQuery As String, ByVal strConn As String, Optional ByRef dgv As DataGridView = Nothing)
 
-        Dim oDbConnection As OleDbConnection
+        Dim oDbConnection As OleDbConnection = Nothing
         Dim oDbDataAdapter As OleDbDataAdapter
 
         Dim sSql As String = strQuery
@@ -97,12 +99,14 @@ Module mdlParametriConnessioni
             ' or partly filled DataSet.
             GestisciEccezione(ex)
             MsgBox(ex.Message)
+        Finally
+            If oDbConnection IsNot Nothing Then oDbConnection.Close()
         End Try
 
     End Sub
     Public Sub EseguiQueryDataset(ByVal strQuery As String, ByVal bCatturaID As Boolean, ByVal strConn As String)
 
-        Dim oDbConnection As OleDbConnection
+        Dim oDbConnection As OleDbConnection = Nothing
         Dim oDbCommand As OleDbCommand
 
         Dim sSql As String = strQuery
@@ -137,6 +141,8 @@ Module mdlParametriConnessioni
         Catch ex As Exception
             GestisciEccezione(ex)
             MsgBox(ex.Message)
+        Finally
+            If oDbConnection IsNot Nothing Then oDbConnection.Close()
         End Try
 
     End Sub
