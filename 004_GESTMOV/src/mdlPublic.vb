@@ -616,6 +616,7 @@ Module mdlPublic
                     ' Only the first overlapping row is compared with idpren. A unit already held
                     ' by the booking being edited counts as free.
                     If CStr(rs.Fields("idpren").Value) = idpren Then
+                        chiudiConnessione()
                         Return True
                     Else
                         chiudiConnessione()
@@ -800,7 +801,7 @@ Module mdlPublic
                 End If
                 rs2.MoveNext()
                 strStagione += 1
-            Loop Until strStagione > 3
+            Loop Until strStagione > 3 Or rs2.EOF
 
             ' The targets are late-bound and must expose a text property. data1 and data2 must
             ' expose Value.
@@ -883,7 +884,11 @@ Module mdlPublic
             End If
 
             If FileExists(objConnessioni.pathFotoClienti & Nullo(rs2.Fields("foto"))) Then
-                foto.BackgroundImage = Image.FromFile(objConnessioni.pathFotoClienti & rs2.Fields("foto").Value)
+                Dim imgPrecedente As Image = foto.BackgroundImage
+                Using imgFile As Image = Image.FromFile(objConnessioni.pathFotoClienti & rs2.Fields("foto").Value)
+                    foto.BackgroundImage = New Bitmap(imgFile)
+                End Using
+                If imgPrecedente IsNot Nothing Then imgPrecedente.Dispose()
             Else
                 foto.BackgroundImage = imglist.Images(0)
             End If
@@ -974,6 +979,7 @@ Module mdlPublic
             yMouse = 0
 
             getPosizioneAssolutaOggetto(Frm, ms, xMouse, yMouse)
+            xMouse = Frm.PointToScreen(New Point(xMouse, yMouse)).X
 
             ' The popup is flipped above the pointer when it would extend past the bottom of the
             ' primary screen's working area.
