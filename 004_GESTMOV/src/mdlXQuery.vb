@@ -597,6 +597,7 @@ Module mdlXQuery
             .Item(11, nR).Value = ntipo
             .Item(12, nR).Value = idLstProgramma
             .Item(13, nR).Value = strLstProgramma
+            .Item(14, nR).Value = abbuono
 
             ' Only DEBITO rows get the highlight colour, and only on the status cell.
             If colore = colSelezionato Then
@@ -1166,7 +1167,6 @@ Module mdlXQuery
 
         With ms
             If Not bRsEOF(query, False) Then
-                .Rows.Add(rs.RecordCount + 1)
 
                 Do While Not rs.EOF
                     idPren = CType(rs.Fields("idpren").Value, Int32)
