@@ -228,7 +228,7 @@ Public Class TelleLix
             If sfdImage.ShowDialog = Windows.Forms.DialogResult.OK Then
                 percorsoSalvataggio = sfdImage.FileName
                 ' Se il nome dell'immagine non ha l'estensione, la aggiunge manualmente
-                If Not Mid(percorsoSalvataggio, Len(percorsoSalvataggio) - 3) = extImage Then
+                If Not LCase(Mid(percorsoSalvataggio, Len(percorsoSalvataggio) - 3)) = extImage Then
                     percorsoSalvataggio = percorsoSalvataggio & extImage
                 End If
                 ' Salvataggio su percorso secondario e principale
