@@ -70,7 +70,10 @@ Module Ridimensiona
     Private Sub CambiaFontDelControllo(ByRef C As Windows.Forms.Control, K As Single)
         ' Keeps family, style and unit and multiplies only the size, so 10pt at factor 1.2 becomes
         ' 12pt.
-        C.Font = New System.Drawing.Font(C.Font.FontFamily, C.Font.Size * K, C.Font.Style, C.Font.Unit)
+        ' A control that inherits its font from an already scaled container is not scaled again.
+        If C.Parent Is Nothing OrElse TypeOf C.Parent Is Windows.Forms.Form OrElse C.Font IsNot C.Parent.Font Then
+            C.Font = New System.Drawing.Font(C.Font.FontFamily, C.Font.Size * K, C.Font.Style, C.Font.Unit)
+        End If
 
         Dim cc As Windows.Forms.Control
         ' Recurses so that controls inside containers are resized too.
