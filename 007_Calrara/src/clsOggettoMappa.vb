@@ -459,6 +459,7 @@ Public Class clsOggettoMappa
                     Brushes.Black,
                     getCoordinataCentrata(Me.Width, CInt(viewTextSize.Width)),
                     0)
+                tagFont.Dispose()
             End With
         Else
             If Me.OccupantiVisibili Then
@@ -473,6 +474,7 @@ Public Class clsOggettoMappa
                             Brushes.Black,
                             getCoordinataCentrata(Me.Width, CInt(viewTextSize.Width)),
                             0)
+                        tagFont.Dispose()
                     End With
                 End If
             End If
