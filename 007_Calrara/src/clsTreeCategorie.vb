@@ -145,6 +145,8 @@ Public Class clsTreeCategorie
 
         ' Text is drawn 2 pixels left of the default bounds.
         e.Graphics.DrawString(e.Node.Text, nodeFont, fgBrush, e.Bounds.Left - 2, e.Bounds.Top)
+        bgBrush.Dispose()
+        fgBrush.Dispose()
 
         ' If the node has Focus, draw the focus rectangle large, making
         ' it cover the same area as the text.
