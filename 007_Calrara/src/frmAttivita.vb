@@ -131,7 +131,10 @@ Friend Class frmAttivita
             Else
                 ' Tag holds the description as it was loaded from the grid, so the prompt shows
                 ' the old name rather than the edited text.
-                If MessageBox.Show("Confermare la modifica dell'attività '" & txtAttivita.Tag & "' ?", "ATTENZIONE!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbNo Then Exit Sub
+                If MessageBox.Show("Confermare la modifica dell'attività '" & txtAttivita.Tag & "' ?", "ATTENZIONE!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbNo Then
+                    chiudiConnessione(False)
+                    Exit Sub
+                End If
             End If
         End If
 
