@@ -73,6 +73,7 @@ Friend Class frmCalendarioAttivita
             MsgBox("Inserire correttamente i dati richiesti", MsgBoxStyle.Exclamation, "DATI NON INSERITI CORRETTAMENTE")
             Exit Sub
         End If
+        If msCalendario.CurrentRow Is Nothing Then Exit Sub
         ScriviInGriglia(lblDalle.Text, lblAlle.Text, cmbAttivita.Text, "", msCalendario.CurrentRow.Index)
         pulisciCampiInserimento()
     End Sub
@@ -344,7 +345,7 @@ Friend Class frmCalendarioAttivita
     ''' With idgiorno omitted every day is printed; otherwise only day idgiorno (1-7).
     ''' </summary>
     Private Sub stampaCalendario(Optional idgiorno As Object = Nothing)
-        If cmbCalendario.Text = "" Then Exit Sub
+        If cmbCalendario.Text = "" Or idCalendario = "" Then Exit Sub
 
         Dim sTitolo As String = ""
         sTitolo = "CALENDARIO: " & cmbCalendario.Text
@@ -411,6 +412,7 @@ Friend Class frmCalendarioAttivita
                     .Rows.Add(nGiornoNew, rs.Fields("daora").Value, rs.Fields("aora").Value, rs.Fields("descrizione").Value, rs.Fields("prezzo").Value, rs.Fields("nmax").Value)
                     rs.MoveNext()
                 End While
+                chiudiConnessione()
             End If
         End With
     End Sub
