@@ -17,9 +17,9 @@ Public Class frmCambioPeriodo
         ' The height is reset on every call because each hidden group box subtracts its own
         ' height. With both hidden it becomes 410 - 179 - 107 = 124.
         Me.Height = 410
+        pdt1 = dt1
+        pdt2 = dt2
         If bData Then
-            pdt1 = dt1
-            pdt2 = dt2
 
             CaricaComboMesi()
 
@@ -46,8 +46,10 @@ Public Class frmCambioPeriodo
         Me.ShowDialog()
         dt1 = pdt1
         dt2 = pdt2
-        ora1 = FormattaInOreMinuti(CStr(pora1), Nothing)
-        ora2 = FormattaInOreMinuti(CStr(pora2), Nothing)
+        If bOra Then
+            ora1 = FormattaInOreMinuti(CStr(pora1), Nothing)
+            ora2 = FormattaInOreMinuti(CStr(pora2), Nothing)
+        End If
 
         Return bCambiato
     End Function
