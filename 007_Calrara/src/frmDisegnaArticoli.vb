@@ -151,6 +151,7 @@ Friend Class frmDisegnaArticoli
         With msMappaArticoli
 
             ' The start number must convert to a Short, so at most 32767.
+            If txtNumDa.Text = "" Then Exit Sub
             Dim cont As Short = CShort(txtNumDa.Text)
             If _optVerso_0.Checked = True Then
                 'riga iniziale e finale
@@ -202,7 +203,7 @@ Friend Class frmDisegnaArticoli
         With msMappaArticoli
 
             ' Cells without text, passage and bar cells, and erased cells are left untouched.
-            If .Item(colonna, Riga).Value.ToString <> "" Then
+            If Convert.ToString(.Item(colonna, Riga).Value) <> "" Then
 
 
                 Dim tmpColor As Integer = System.Drawing.ColorTranslator.ToOle(.Item(colonna, Riga).Style.BackColor)
@@ -348,7 +349,7 @@ Friend Class frmDisegnaArticoli
             Do While Not rs.EOF
                 .Rows.Add(rs("idaccessorio").Value, rs("descrizione").Value, rs("quantita").Value, "")
                 ' A null colour shows as white.
-                .Item(3, .RowCount - 1).Style.BackColor = CType(IIf(Nullo(rs("colore")) <> "", System.Drawing.ColorTranslator.FromOle(rs("colore").Value), System.Drawing.Color.White), System.Drawing.Color)
+                .Item(3, .RowCount - 1).Style.BackColor = CType(If(Nullo(rs("colore")) <> "", System.Drawing.ColorTranslator.FromOle(rs("colore").Value), System.Drawing.Color.White), System.Drawing.Color)
                 rs.MoveNext()
             Loop
 
@@ -373,7 +374,7 @@ Friend Class frmDisegnaArticoli
             sSQL = "Select * from tblSituazioneAccessori " & _
             "where nTab=" & nTabSelezionato & " order by riga,colonna"
             ' With no saved cells, the grid is left as it is.
-            If bRsEOF(sSQL, False) Then ChiudiFormAttesa() : Exit Sub
+            If bRsEOF(sSQL, False) Then .ResumeLayout() : ChiudiFormAttesa() : Exit Sub
 
             ' Before the form is shown, the size comes from the text boxes that Load fills from
             ' nRigheMappa and nColonneMappa.
@@ -394,6 +395,8 @@ Friend Class frmDisegnaArticoli
                 txtNfile.Text = CStr(nRigheMappa)
                 .ColumnCount = nColonneMappa
                 .RowCount = nRigheMappa
+                chiudiConnessione(False)
+                apriConnessione(sSQL, False)
 
             End If
 
@@ -775,6 +778,7 @@ prossimoRecord:
 	End Sub
 
 	Private Sub msSettori_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles msSettori.CellClick
+        If e.RowIndex = -1 Then Exit Sub
         With msSettori
             coloraRigaGriglia(msSettori, e.RowIndex, Nothing, 2)
 
