@@ -20,6 +20,8 @@ Public Class frmEditorVisuale
     Private Const pathImg4 As String = "C:\Documents and Settings\All Users\Documenti\Immagini\Immagini campione\Ninfee.jpg"
 
 
+    Private Shared ReadOnly GeneratoreCasuale As New System.Random()
+
     ''' <summary>
     ''' Returns a value from MinNumber up to but not including MaxNumber. RandomNumber(5, 1) yields
     ''' 1 to 4, one for each Case branch below. If the bounds are equal, that value is returned.
@@ -27,7 +29,7 @@ Public Class frmEditorVisuale
     Public Function RandomNumber(ByVal MaxNumber As Integer, _
                                  Optional ByVal MinNumber As Integer = 0) As Integer
 
-        Dim Generator As System.Random = New System.Random(DateTime.Now.Millisecond)
+        Dim Generator As System.Random = GeneratoreCasuale
 
         'Exchange MinNumber and MaxNumber if Min > Max 
         If MinNumber > MaxNumber Then
@@ -98,12 +100,13 @@ Public Class frmEditorVisuale
             'Create another Image cell '
             imgCell = New DataGridViewImageCell
             imgCell.Style.NullValue = Nothing  'necessary in case of no value '
-            imgCell.Value = Image.FromFile(pathImg1)
+            imgCell.Value = Image.FromFile(pathImg2)
             imgCell.ImageLayout = DataGridViewImageCellLayout.Zoom
 
 
             'Add a row '
-            .Rows.Add("0001", Image.FromFile(pathImg2), "Prodotto2", "2,00", "Aggiungi al conto")
+            .Rows.Add("0001", "", "Prodotto2", "2,00", "Aggiungi al conto")
+            .Item(nImgIndex, 1) = imgCell
 
             Dim index As Int16
             For index = 0 To .RowCount - 1
@@ -225,6 +228,7 @@ Public Class frmEditorVisuale
         ' back, undoing whatever the preview load did to it.
         FormAnteprima.ShowDialog()
         RipristinaTmpDati()
+        FormAnteprima.Dispose()
     End Sub
 
     ''' <summary>
@@ -528,6 +532,8 @@ Public Class frmEditorVisuale
                 Case "Funzione associata"
                     objCorrente.GetFunction = ""
                     objCorrente.GetFunctionParameters = Nothing
+                Case Else
+                    Exit Sub
             End Select
 
             row.Cells(1).Value = Nothing
