@@ -157,8 +157,8 @@ Partial Public Class frmFiltriIngresso
             chkAudioPersonale.Checked = rs2.Fields("bAudio").Value
             chkVideoPersonale.Checked = rs2.Fields("bVideo").Value
             chkPrivatoPersonale.Checked = rs2.Fields("bPrivato").Value
-            chiudiConnessione(True)
         End If
+        chiudiConnessione(True)
         MostraTab(1)
     End Sub
 
