@@ -345,7 +345,7 @@ Partial Public Class frmFiltriIngresso
                     rs.Fields("bVideo").Value = chkVideoNegativo.Checked
                     rs.Fields("bIngresso").Value = chkIngressoNegativo.Checked
                     rs.Fields("bUscita").Value = chkUscitaNegativo.Checked
-                    rs.Fields("bPrivato").Value = chkPrivatoPositivo.Checked
+                    rs.Fields("bPrivato").Value = chkPrivatoNegativo.Checked
                 End If
                 rs.Update()
                 rs.MoveNext()
@@ -396,7 +396,7 @@ Partial Public Class frmFiltriIngresso
                     chkVideoNegativo.Checked = rs2.Fields("bVideo").Value
                     chkIngressoNegativo.Checked = rs2.Fields("bIngresso").Value
                     chkUscitaNegativo.Checked = rs2.Fields("bUscita").Value
-                    chkPrivatoPositivo.Checked = rs2.Fields("bPrivato").Value
+                    chkPrivatoNegativo.Checked = rs2.Fields("bPrivato").Value
                 End If
                 rs2.MoveNext()
             Loop
