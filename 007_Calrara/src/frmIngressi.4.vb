@@ -206,9 +206,9 @@ Partial Friend Class frmIngressi
             CType(cmbSaleArchivio, ComboBox).SelectedIndex = cmbSaleArchivio.getIndexFromItemData(idsala)
         Else
             ' Without ATTIVITA the room choice for registration is hidden and both combos are
-            ' emptied, but the archive room panel is still shown.
+            ' emptied, and the archive room panel is hidden too.
             panSale.Visible = False
-            panSaleArchivio.Visible = True
+            panSaleArchivio.Visible = False
 
             CType(cmbSale, ComboBox).Items.Clear()
             CType(cmbSaleArchivio, ComboBox).Items.Clear()
