@@ -34,9 +34,9 @@ Public Class frmIstat
             Call CaricaPresenze()
         End With
 
-        ' With Format on a date, "hh" is the 12-hour clock, so an export at 14:05 gets "0205" in
+        ' With Format on a date, "HH" is the 24-hour clock, so an export at 14:05 gets "1405" in
         ' its name.
-        strFileIstat = Format(dtPeriodo.Value, "yyMMdd") & Format(TimeOfDay, "hhmm") & ".xls"
+        strFileIstat = Format(dtPeriodo.Value, "yyMMdd") & Format(TimeOfDay, "HHmm") & ".xls"
 
         With objIntestazioneIstat
             .progressivo = txtProgressivo.Text
@@ -87,9 +87,9 @@ Public Class frmIstat
 
     Private Sub SalvaIstat()
 
-        ' The row is looked up by idprog alone. When it is missing, a new row is added; otherwise
+        ' The row is looked up by idprog and year. When it is missing, a new row is added; otherwise
         ' the row bRsEOF left open in rs is updated.
-        If bRsEOF("Select * from tblAlloggiatiSchedeIstat where idprog=" & CLng(Val(txtProgressivo.Text)), False) = True Then
+        If bRsEOF("Select * from tblAlloggiatiSchedeIstat where idprog=" & CLng(Val(txtProgressivo.Text)) & " and anno=" & DatePart(DateInterval.Year, dtPeriodo.Value), False) = True Then
             apriConnessione("Select * from tblAlloggiatiSchedeIstat", False)
             rs.AddNew()
             rs.Fields("idprog").Value = txtProgressivo.Text
@@ -252,7 +252,7 @@ Public Class frmIstat
                     strProv = getCampoDaRs("tblAlloggiatiSchedeAlloggiati", "idcliente=" & rs.Fields("idcliente").Value & " and bcapo=true", "prov_residenza", Nothing, Nothing)
                 Else
                     strStato = rs.Fields("stato_residenza").Value
-                    strProv = rs.Fields("prov_residenza").Value
+                    strProv = Nullo(rs.Fields("prov_residenza"))
                 End If
 
 
