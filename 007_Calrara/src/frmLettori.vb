@@ -16,7 +16,7 @@ Public Class frmLettori
         nomeFIMScelto = ""
         bDirezioneIngresso = False
         Call CaricaLettoriConnessi()
-        ShowDialog()
+        If ShowDialog() <> DialogResult.OK Then nomeFIMScelto = ""
         Return nomeFIMScelto
     End Function
     Public Function visualizza(ByRef bIngresso As Boolean) As String
@@ -28,7 +28,11 @@ Public Class frmLettori
         ' With no open readers the dialog is never shown. The result is an empty string, and
         ' bIngresso keeps the caller's value.
         If msLettori.RowCount > 0 Then
-            ShowDialog()
+            If ShowDialog() <> DialogResult.OK Then
+                portaScelta = ""
+                nomeFIMScelto = ""
+                bDirezioneIngresso = False
+            End If
             bIngresso = bDirezioneIngresso
         Else
             MessageBox.Show("Nessun varco disponibile. Controllare che i dispositivi siano connessi correttamente e che il programma di gestione dei varchi sia attivo.", "NESSUN DISPOSITIVO COLLEGATO", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -85,6 +89,7 @@ Public Class frmLettori
         If portaScelta = "" Then
             MessageBox.Show("Nessun dispositivo selezionato. Selezionare un dispositivo e riprovare.", "OPERAZIONE ANNULLATA", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
+            Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
     End Sub
