@@ -312,7 +312,7 @@ Partial Friend Class frmListinoNuovo
         Else
             apriConnessione("Select * from tblListino where idrif=" & iddestinazione & " and nTab=" & nTabSelezionato, True)
         End If
-        rs.MoveFirst()
+        If Not rs.EOF Then rs.MoveFirst()
         For i As Short = 1 To rs.RecordCount
             Dim bCopia As Boolean
 
@@ -354,9 +354,7 @@ Partial Friend Class frmListinoNuovo
                 Next
                 rs2.Update()
 
-                If Not bNuovo Then
-                    chiudiConnessione(True)
-                End If
+                chiudiConnessione(True)
             End If
 
             rs.MoveNext()
