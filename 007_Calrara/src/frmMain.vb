@@ -473,9 +473,14 @@ Partial Friend Class frmMain
             ' equals the target. ImpostaFormPersonale sets it to the saved tab before this runs,
             ' so without the flag nothing would load.
             bForzaCambioTab = True
-            ' With no saved tab the first dropdown item is used, so at least one item must exist
-            ' here.
-            CambiaApplicazioneClick(Me, New ToolStripItemClickedEventArgs(toolStripDownApplicazioni.DropDownItems(0)))
+            ' With no saved tab the first enabled dropdown item is used. If none is enabled,
+            ' nothing is selected.
+            For Each itemMenu As ToolStripItem In toolStripDownApplicazioni.DropDownItems
+                If itemMenu.Enabled Then
+                    CambiaApplicazioneClick(Me, New ToolStripItemClickedEventArgs(itemMenu))
+                    Exit For
+                End If
+            Next
             bForzaCambioTab = False
         Else
             For Each itemMenu As ToolStripDropDownItem In toolStripDownApplicazioni.DropDownItems
