@@ -121,7 +121,7 @@ Friend Class frmMappaPrenotazioni
 
             htRighe.Clear()
 
-            If Not resettaGriglia() Then Exit Sub
+            If Not resettaGriglia() Then .ResumeLayout() : Exit Sub
 
 
             Dim descrAccessorioSel As String
@@ -588,6 +588,7 @@ Friend Class frmMappaPrenotazioni
 				
 		' Limits the print date to the shown period, which keeps conta in stampaLiberi within the
 		' map's columns.
+		dtStampa.MaxDate = DateTimePicker.MaximumDateTime
 		dtStampa.MinDate = CDate(dtPeriodo_0.Text)
 		dtStampa.MaxDate = CDate(dtPeriodo_1.Text)
 				
@@ -633,7 +634,7 @@ Friend Class frmMappaPrenotazioni
                 fraSel.SetBounds(CInt(xCord), CInt(yCord), .Item(tmpCol1, tmpRow1).Size.Width, fraSel.Height)
                 fraSel.Visible = True
 
-                lblNAccessorio.Text = .Rows(tmpRow1).HeaderCell.Value.ToString()
+                lblNAccessorio.Text = Convert.ToString(.Rows(tmpRow1).HeaderCell.Value)
 
 
                 ' A cell with no value has no booking, so the details panel is hidden.
@@ -746,13 +747,13 @@ Friend Class frmMappaPrenotazioni
             ' leaves 3 and 7.
             If tmpCol1 < nC Then
                 For index As Integer = tmpCol To nC
-                    If .Item(index, nR).Value Is Nothing Then .Item(index, nR).Style.BackColor = colLibero
+                    If String.IsNullOrEmpty(.Item(index, nR).Value) Then .Item(index, nR).Style.BackColor = colLibero
                 Next
                 tmpCol1 = tmpCol : tmpCol2 = nC
 
             Else
                 For index As Integer = tmpCol To nC Step -1
-                    If .Item(index, nR).Value Is Nothing Then .Item(index, nR).Style.BackColor = colLibero
+                    If String.IsNullOrEmpty(.Item(index, nR).Value) Then .Item(index, nR).Style.BackColor = colLibero
                 Next
                 tmpCol1 = nC : tmpCol2 = tmpCol
 
