@@ -7,6 +7,7 @@ Public Class frmPopup
         timerVisibilita.Stop()
         timerVisibilita.Enabled = False
         Me.Opacity = 0
+        Me.Close()
     End Sub
 
     Public Sub MostraMessageBox(ByVal messaggio As String, ByVal caption As String, ByVal tipo As Short)
@@ -79,6 +80,9 @@ Public Class frmPopup
                         Application.DoEvents()
                         inizioAttesa = Now
                     End While
+                    If Me.IsDisposed Then
+                        Exit Sub
+                    End If
                     timerVisibilita.Enabled = True
                     timerVisibilita.Start()
                 End If
