@@ -89,7 +89,7 @@ Partial Friend Class frmPrenotazione
                 DisegnaGrigliaOccupanti(gridOccupantiArticolo, "Elenco occupanti")
             End If
 
-            If msSelezionePosti(8, nR).Value Is Nothing Then
+            If msSelezionePosti(8, nR).Value Is Nothing OrElse msSelezionePosti(8, nR).Value.ToString = "" Then
                 Exit Sub
             End If
             'inserisco i dati dell'occupante
