@@ -22,6 +22,7 @@ Public Class frmRicerca
         ' Must be set before ShowDialog, because typing only happens while the dialog is shown and
         ' this flag picks the query builder.
         bAperturaSpecifica = True
+        strSelezionato = ""
         ShowDialog()
 
         visualizza = strSelezionato
@@ -39,6 +40,7 @@ Public Class frmRicerca
         bAperturaSpecifica = False
         Call CaricaListViewGenerica()
 
+        strSelezionato = ""
         ShowDialog()
 
         visualizza = strSelezionato
