@@ -64,6 +64,7 @@ Friend Class frmSale
             ' The next code is the business's highest id plus one. For example, a maximum of 7
             ' shows 8.
             lblCodice.Text = VuotoNumero(Nullo(rs.Fields(0))) + 1
+            Call chiudiConnessione()
         Else
             lblCodice.Text = 1
         End If
