@@ -166,7 +166,11 @@ Friend Class frmSceltaOrario
                 tmp = obj.Text.Replace(",", ".")
                 Select Case nPos
                     Case 0
-                        cmbOrarioOre.Text = "0" & tmp
+                        If IsNumeric(tmp) Then
+                            cmbOrarioOre.Text = "0" & tmp
+                        Else
+                            nPos = nPos - 1
+                        End If
                     Case 1
                         If IsNumeric(tmp) Then
                             cmbOrarioOre.Text = cmbOrarioOre.Text.Substring(1, 1).ToString & tmp
@@ -183,7 +187,9 @@ Friend Class frmSceltaOrario
                         End If
 
                     Case 3
-                        cmbOrarioMinuti.Text = cmbOrarioMinuti.Text.Substring(1, 1).ToString & tmp
+                        If IsNumeric(tmp) Then
+                            cmbOrarioMinuti.Text = cmbOrarioMinuti.Text.Substring(1, 1).ToString & tmp
+                        End If
                     Case Else
                         nPos = 0
                         Call ClickNumero(obj)
@@ -262,7 +268,7 @@ Friend Class frmSceltaOrario
                 lblScontato.Text = FormattaInEuro(nSc - nTmp)
                 bSconto = True
             Else
-                lblScontato.Text = FormattaInEuro(nSc + nTmp)
+                lblScontato.Text = FormattaInEuro(CDbl(nSc) + CDbl(nTmp))
                 bSconto = False
             End If
         End If
@@ -270,9 +276,10 @@ Friend Class frmSceltaOrario
 
     Private Sub cmdRicercaAnnulla_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRicercaAnnulla.Click
         Select Case nOperazione
-            ' Emptied so visualizza returns empty strings after cancel. Quantity and single-time
-            ' modes leave tmpOra untouched, so their callers fall back to the previous value.
-            Case opCorrente.orario, opCorrente.sconto
+            ' Emptied so visualizza returns empty strings after cancel. Discount, quantity and
+            ' single-time modes leave tmpOra untouched, so their callers fall back to the previous
+            ' value.
+            Case opCorrente.orario
                 tmpOra = ""
                 tmpFascia = ""
             Case opCorrente.quantita
@@ -507,6 +514,10 @@ Friend Class frmSceltaOrario
         ' shown.
         If perc Then _optPSconto_0.Checked = True Else _optPSconto_1.Checked = True
         If bscontato Then _optSSconto_0.Checked = True Else _optSSconto_1.Checked = True
+        tmpOra = sconto
+        tmpFascia = scontato
+        bPerc = perc
+        bSconto = bscontato
 
         Timer1.Enabled = True
         Me.ShowDialog()
