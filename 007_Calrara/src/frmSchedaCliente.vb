@@ -66,7 +66,11 @@ Public Class frmSchedaCliente
     Private Sub lstComunicazioni_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles lstComunicazioni.ItemSelectionChanged
         ' This also fires on deselection, so the edit and delete buttons use this id only when a
         ' row is still selected.
-        idmessaggio = CStr(e.Item.Tag)
+        If e.IsSelected Then
+            idmessaggio = CStr(e.Item.Tag)
+        ElseIf lstComunicazioni.SelectedItems.Count > 0 Then
+            idmessaggio = CStr(lstComunicazioni.SelectedItems(0).Tag)
+        End If
     End Sub
 
     Private Sub lstAnomalie_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles lstAnomalie.ItemSelectionChanged
@@ -127,6 +131,7 @@ Public Class frmSchedaCliente
     End Sub
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        If idcliente = "" Then Exit Sub
         frmMain.AvviaForm(frmArchivioPrenotazioni.Name)
         frmArchivioPrenotazioni.visualizza(CInt(idcliente))
         Me.Close()
