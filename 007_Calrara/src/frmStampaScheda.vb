@@ -248,7 +248,7 @@ Public Class frmStampaScheda
         Dim sFiltroAggiuntivo As String
 
         ' Only check-ins of the head of a group that have no card yet are listed.
-        strSql = "idcont not in (Select idcheck from tblAlloggiatiSchedePS) and bcapo=true  and (data_in<>'' or not data_in is null)"
+        strSql = "idcont not in (Select idcheck from tblAlloggiatiSchedePS) and bcapo=true  and (data_in<>'' and not data_in is null)"
 
         sFiltroAggiuntivo = getFiltriUsati()
 
@@ -388,7 +388,7 @@ Public Class frmStampaScheda
 
                 For i As Integer = 0 To lstAlloggiati.CheckedItems.Count - 1
 
-                    eseguiQuery(strsql & lstAlloggiati.CheckedItems.Item(i).Tag)
+                    eseguiQuery(strsql & lstAlloggiati.CheckedItems.Item(i).Text)
 
                 Next
                 MsgBox("Eliminazione eseguita!", MsgBoxStyle.Information, "")
