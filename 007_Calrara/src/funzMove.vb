@@ -62,7 +62,7 @@ Module funzMove
     Public Function getNomeCasualeOggetto() As String
         Dim nome As String
 
-        nome = "oggetto" & Now.ToString("yyyymmddhhmmssfffffff")
+        nome = "oggetto" & Now.ToString("yyyyMMddHHmmssfffffff")
 
         Return nome
     End Function
@@ -363,7 +363,7 @@ Module funzMove
         With objProprietaCorrente
 
             ' Each part is created once and reused, so its event handlers are attached only once.
-            If .dgvProprieta Is Nothing Then
+            If .dgvProprieta Is Nothing OrElse .dgvProprieta.IsDisposed Then
 
                 .dgvProprieta = New DataGridView
 
@@ -389,7 +389,7 @@ Module funzMove
 
             End If
 
-            If .panProprieta Is Nothing Then
+            If .panProprieta Is Nothing OrElse .panProprieta.IsDisposed Then
                 .panProprieta = New Panel
                 With .panProprieta
                     .BorderStyle = BorderStyle.FixedSingle
@@ -398,7 +398,7 @@ Module funzMove
                 .panProprieta.Name = "panProprieta"
             End If
 
-            If .lblProprieta Is Nothing Then
+            If .lblProprieta Is Nothing OrElse .lblProprieta.IsDisposed Then
                 .lblProprieta = New Label
                 With .lblProprieta
                     .Location = New Drawing.Point(3, 10)
@@ -410,7 +410,7 @@ Module funzMove
                 .panProprieta.Controls.Add(.lblProprieta)
             End If
 
-            If .btnProprieta Is Nothing Then
+            If .btnProprieta Is Nothing OrElse .btnProprieta.IsDisposed Then
                 .btnProprieta = New Button
                 With .btnProprieta
                     .Size = New Size(40, 30)
@@ -559,15 +559,15 @@ Module funzMove
                 .Location = pos
 
                 If pos.X + [dim].Width >= cForm.Width Then
-                    ' If the panel would pass the right edge, it moves left by its own width plus
-                    ' the control's width.
-                    .Location = pos - New Point([dim].Width, 0) - New Size(objCorrente.Controllo.Width, 0)
+                    ' If the panel would pass the right edge, it moves left by its own width, so
+                    ' its right edge meets the control's left edge.
+                    .Location = pos - New Point([dim].Width, 0)
                 End If
 
                 If pos.Y + [dim].Height >= cForm.Height Then
                     ' If it would pass the bottom, it moves up by its height plus the control's
                     ' height, so its bottom meets the control's top.
-                    .Location = pos - New Point(0, [dim].Height) - New Size(0, objCorrente.Controllo.Height)
+                    .Location = .Location - New Point(0, [dim].Height) - New Size(0, objCorrente.Controllo.Height)
                 End If
 
                 .Controls.Add(objProprietaCorrente.btnProprieta)
