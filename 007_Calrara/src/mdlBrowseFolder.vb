@@ -37,17 +37,19 @@ Module mdlBrowseFolder
         tmp1 = titolo
 
         Dim udtBI As BrowseInfo
+        Dim pTitle As IntPtr = System.Runtime.InteropServices.Marshal.StringToHGlobalAnsi(tmp1)
         With udtBI
             .hWndOwner = frm.Handle.ToInt32
-            ' Appending an empty string leaves the title unchanged. The returned value is stored
+            ' The title is copied into an unmanaged buffer whose address is stored
             ' as the title pointer.
-            .lpszTitle = lstrcat(tmp1, "")
+            .lpszTitle = pTitle.ToInt32
             ' 1 + 2: return only file-system folders and do not browse below the domain.
             .ulFlags = BIF_DONTGOBELOWDOMAIN + BIF_RETURNONLYFSDIRS
         End With
 
 
         lpIDList = SHBrowseForFolder(udtBI)
+        System.Runtime.InteropServices.Marshal.FreeHGlobal(pTitle)
 
 
         ' Zero means the dialog was cancelled, and the function then returns "".
@@ -56,6 +58,7 @@ Module mdlBrowseFolder
             sPath = Space(MAX_PATH)
 
             SHGetPathFromIDList(lpIDList, sPath)
+            System.Runtime.InteropServices.Marshal.FreeCoTaskMem(New IntPtr(lpIDList))
 
             ' The API writes a null-terminated path into the 260-character buffer, so everything
             ' from the first null character on is cut off.
