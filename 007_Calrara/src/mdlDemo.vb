@@ -72,6 +72,8 @@ Friend Module mdlDemo
                         strP = tmpPathDB
                     Case "pathFileImpronte"
                         strP = tmpPathFP
+                    Case Else
+                        Continue For
                 End Select
 
                 strSql = "UPDATE tblCartelleCondivise SET pathAssoluto='" & TestoSql(strP) & "',"
