@@ -117,6 +117,7 @@ Module mdlEditorFunzioniOggetti
     End Sub
 
     Public Sub f_Azzera_conto()
+        ContoTotale = 0
         ReDim objTotaleConto(0)
         ReDim objQuantitaTotaleConto(0)
     End Sub
@@ -266,6 +267,17 @@ Module mdlEditorFunzioniOggetti
         CATEGORIA = 2
         ARTICOLO = 3
     End Enum
+    Private Sub SvuotaContenitore(ByVal contenitore As Control)
+        Do While contenitore.Controls.Count > 0
+            Dim c As Control = contenitore.Controls(0)
+            contenitore.Controls.RemoveAt(0)
+            For Each f As Control In c.Controls
+                RemoveHandler f.Paint, AddressOf doDraw
+                If Not f.BackgroundImage Is Nothing Then f.BackgroundImage.Dispose()
+            Next
+            c.Dispose()
+        Loop
+    End Sub
     Private Sub CaricaOggettiMove(tipo As TipoOggettoMove)
         Dim strQuery As String = ""
 
@@ -307,8 +319,10 @@ Module mdlEditorFunzioniOggetti
             If Not rs2 Is Nothing AndAlso rs2.State = 1 Then Exit Sub
             'apre il recordset in cui sono contenute tutte le informazioni
             If bRsEOF(strQuery, True) = True Then
+                If Not obj Is Nothing Then SvuotaContenitore(obj.Controllo)
                 Exit Sub
             End If
+            Try
 
             '==============================================================================================================
 
@@ -336,7 +350,7 @@ Module mdlEditorFunzioniOggetti
             End With
 
             ' Old tiles are discarded before the new container is added.
-            obj.Controllo.Controls.Clear()
+            SvuotaContenitore(obj.Controllo)
             obj.Controllo.Controls.Add(tmpControllo)
 
             Dim htPersonalizzazioneControllo As Hashtable = New Hashtable()
@@ -442,7 +456,9 @@ Module mdlEditorFunzioniOggetti
                 rs2.MoveNext()
             Next
 
-            chiudiConnessione(True)
+            Finally
+                chiudiConnessione(True)
+            End Try
 
         End With
     End Sub
@@ -469,6 +485,8 @@ Module mdlEditorFunzioniOggetti
 
         Dim tmpFont As New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold, GraphicsUnit.Point)
         e.Graphics.DrawString(sender.Tag, tmpFont, Brushes.Black, sender.ClientRectangle, Sf)
+        tmpFont.Dispose()
+        Sf.Dispose()
 
         e.Dispose()
     End Sub
