@@ -79,6 +79,15 @@ Module mdlExcel
                     objWorkBook = Nothing
                 End If
             Catch ex As Exception
+                If objWorkBook IsNot Nothing Then
+                    MessageBox.Show("Impossibile salvare il file Excel." & vbNewLine & ex.Message, "ATTENZIONE!", _
+                                    MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Try
+                        objWorkBook.Close(False)
+                    Catch
+                    End Try
+                    objWorkBook = Nothing
+                End If
             End Try
         End With
     End Sub
