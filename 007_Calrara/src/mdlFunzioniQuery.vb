@@ -98,14 +98,14 @@ Module mdlFunzioniQuery
                     End If
                     creDa = DateAdd(DateInterval.Day, 1, creDa)
                 Next
+                Return False
             End If
         ElseIf rsCorrente("giorno") <> 0 Then
             'Controllo occupazione giorno
             Dim iDiff As Short
             Dim creW As Date
-            ' This counts day boundaries, so Monday to Wednesday gives 2 and the same day gives 0,
-            ' in which case the loop does not run.
-            iDiff = DateDiff(DateInterval.Day, dataDa, dataA, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1)
+            ' This counts days inclusively, so Monday to Wednesday gives 3 and the same day gives 1.
+            iDiff = DateDiff(DateInterval.Day, dataDa, dataA, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1) + 1
             creW = dataDa
             ' Seven consecutive days cover every weekday, so checking more adds nothing.
             If iDiff > 7 Then
@@ -120,7 +120,7 @@ Module mdlFunzioniQuery
                 creW = DateAdd(DateInterval.Day, 1, creW)
             Next
             If i > iDiff Then
-                isOccupato = False
+                Return False
             End If
         End If
 
