@@ -81,7 +81,7 @@ Module mdlGenericFunction
     End Sub
 
     Public Function FormattaInEuro(ByVal val_Renamed As Object) As String
-        If TypeOf val_Renamed Is ADODB.Field Then val_Renamed = val_Renamed.value
+        If TypeOf val_Renamed Is ADODB.Field Then val_Renamed = Nullo(val_Renamed)
         val_Renamed = VuotoNumero(val_Renamed)
         Return FormatNumber(CStr(val_Renamed), 2)
     End Function
@@ -108,7 +108,7 @@ Module mdlGenericFunction
         If bNotDatasetEof(ds, strQuery, strConn) Then
             For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
                 With ds.Tables(0).Rows(i)
-                    If Not IsDBNull(.Item(strCampo).ToString()) Then
+                    If Not IsDBNull(.Item(strCampo)) Then
                         If Not IsNothing(strCampo2) Then
                             objCombo.Items.Add(.Item(strCampo).ToString() & Space(1) & .Item(strCampo2).ToString())
                         Else
@@ -319,7 +319,7 @@ Module mdlGenericFunction
     End Sub
     Public Function ControllaEuroInserito(ByRef obj As Object) As Boolean
         If obj.Text <> "" Then
-            If Left(obj.Text, 1) = "," Or Right(obj.Text, Len(obj.Text) - 1) = "," Then
+            If Left(obj.Text, 1) = "," Or Right(obj.Text, 1) = "," Then
                 MessageBox.Show("Inserire correttamente un prezzo in Euro")
                 Return False
             End If
@@ -388,8 +388,8 @@ Module mdlGenericFunction
                 Dim differenzaAnni As Short = Year(al) - Year(dal)
                 nGiorni = giorniPrimoAnno 'start
                 For i As Short = 1 To differenzaAnni
-                    limite1 = DateAdd(DateInterval.Year, i, ConvertiDataOra(limite1)) 'traslo di un anno in avanti..
-                    limite2 = DateAdd(DateInterval.Year, i, ConvertiDataOra(limite2))
+                    limite1 = DateAdd(DateInterval.Year, 1, ConvertiDataOra(limite1)) 'traslo di un anno in avanti..
+                    limite2 = DateAdd(DateInterval.Year, 1, ConvertiDataOra(limite2))
                     If i = differenzaAnni Then 'se è l'ultimo cicolo
                         'giorni del secondo anno e finisco di contare
                         'dal 1 gennaio della data Al
@@ -473,6 +473,7 @@ Module mdlGenericFunction
                 End If
             Next
         Next
+        b.Dispose()
         If (Not b1.Width = b2.Width OrElse Not b1.Height = b2.Height) Then bIdentiche = False
         If bIdentiche Then Return True
         Return False
@@ -488,8 +489,10 @@ Module mdlGenericFunction
             imgLst.ImageSize = sizeImg
             For Each currentFile As String In System.IO.Directory.GetFiles(pathFileList)
                 fileImm = My.Computer.FileSystem.GetFileInfo(currentFile)
-                If IMMAGINI_SUPPORTATE.ToLower.Contains(fileImm.Extension.ToLower) Then
-                    imgLst.Images.Add(fileImm.Name, Image.FromFile(currentFile))
+                If Array.IndexOf(IMMAGINI_SUPPORTATE.ToLower.Split("."c), fileImm.Extension.ToLower.TrimStart("."c)) > 0 Then
+                    Using img As Image = Image.FromFile(currentFile)
+                        imgLst.Images.Add(fileImm.Name, New Bitmap(img))
+                    End Using
                     .Items.Add("", fileImm.Name, fileImm.Name)
                 End If
             Next
@@ -509,9 +512,27 @@ Module mdlGenericFunction
             Else
                 .Sorting = SortOrder.Ascending
             End If
+            .ListViewItemSorter = New ComparatoreColonna(colonna, .Sorting)
             .Sort()
         End With
     End Sub
+    Private Class ComparatoreColonna
+        Implements System.Collections.IComparer
+        Private ReadOnly col As Integer
+        Private ReadOnly ordine As SortOrder
+        Public Sub New(colonna As Integer, verso As SortOrder)
+            col = colonna
+            ordine = verso
+        End Sub
+        Public Function Compare(x As Object, y As Object) As Integer Implements System.Collections.IComparer.Compare
+            Dim a As ListViewItem = CType(x, ListViewItem)
+            Dim b As ListViewItem = CType(y, ListViewItem)
+            Dim ta As String = If(col < a.SubItems.Count, a.SubItems(col).Text, "")
+            Dim tb As String = If(col < b.SubItems.Count, b.SubItems(col).Text, "")
+            Dim r As Integer = String.Compare(ta, tb)
+            Return If(ordine = SortOrder.Descending, -r, r)
+        End Function
+    End Class
     Public Function FormattaPersonale(stringa As String, tipo As Short) As String
         Select Case tipo
             Case tipoFormat.DATACOMPLETA_TO_DATARIDOTTA
@@ -542,7 +563,7 @@ Module mdlGenericFunction
 
     Public Function GetNomeFile(ByVal sFilename As String, Optional bSenzaEstensione As Boolean = False) As String
         If bSenzaEstensione Then
-            Return FileIO.FileSystem.GetFileInfo(sFilename).Name.Remove(FileIO.FileSystem.GetFileInfo(sFilename).Name.IndexOf(FileIO.FileSystem.GetFileInfo(sFilename).Extension))
+            Return FileIO.FileSystem.GetFileInfo(sFilename).Name.Substring(0, FileIO.FileSystem.GetFileInfo(sFilename).Name.Length - FileIO.FileSystem.GetFileInfo(sFilename).Extension.Length)
         Else
             Return FileIO.FileSystem.GetFileInfo(sFilename).Name
         End If
@@ -634,11 +655,11 @@ Module mdlGenericFunction
                 item.Font = New Font(item.Font, FontStyle.Bold)
                 item.ForeColor = Color.Red
             Else
-                item.Font = New Font(item.Font, FontStyle.Bold)
+                item.Font = New Font(item.Font, FontStyle.Regular)
                 item.ForeColor = Color.Black
             End If
         Next
-        If associa IsNot Nothing Then associa.Text = lst.Text
+        If associa IsNot Nothing AndAlso lst IsNot Nothing Then associa.Text = lst.Text
     End Sub
     Public Sub VisualizzaPanelSovrapposti(ByRef p As Panel, pContainer As Control, frm As Form)
         If frm.Visible = False Then
@@ -663,7 +684,7 @@ Module mdlGenericFunction
         ElseIf tempo.Contains(".") Then
             SEPARATORE_ORARIO = "."
         Else
-            SEPARATORE_ORARIO = tempo.Substring(0, 3)
+            SEPARATORE_ORARIO = CultureInfo.CurrentCulture.DateTimeFormat.TimeSeparator
         End If
     End Sub
 
