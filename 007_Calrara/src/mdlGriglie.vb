@@ -373,7 +373,7 @@ Module mdlGriglie
 
                 ' Without bDisegna the loop walks the rows already in the grid, so the grid must
                 ' not have more rows than records or Rows.Item(nRis) goes out of range.
-                If bDisegna Then DisegnaGrigliaListino(ms, True, rs.Tables(0).Rows.Count)
+                If bDisegna Then DisegnaGrigliaListino(ms, True, rs.Tables(0).Rows.Count, altezzaRighe)
                 If altezzaRighe = 0 Then altezzaRighe = 40
                 .RowTemplate.Height = altezzaRighe
 
@@ -526,6 +526,7 @@ Module mdlGriglie
                 c.ValueType = GetType(DataGridViewImageCell)
                 c.Width = 40
             Next
+            .ResumeLayout()
         End With
     End Sub
     Public Sub DisegnaGrigliaSelezionePosti(ByRef grid As DataGridView, Optional ByVal altezzaRighe As Int16 = 0)
