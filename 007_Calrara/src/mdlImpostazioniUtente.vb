@@ -51,6 +51,8 @@ Module mdlImpostazioniUtente
             .bToolMainVisible = IIf(s = "", True, s)
             s = mdlINI.CaricaImpostazione(strSezione, "bToolCercaVisible")
             .bToolCercaVisible = IIf(s = "", True, s)
+            s = mdlINI.CaricaImpostazione(strSezione, "bToolNotificheVisible")
+            .bToolNotificheVisible = IIf(s = "", True, s)
             s = mdlINI.CaricaImpostazione(strSezione, "bCalendarioAnnuale")
             .bCalendarioAnnuale = IIf(s = "", False, s)
         End With
