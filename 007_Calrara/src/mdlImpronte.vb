@@ -984,8 +984,8 @@ Module mdlImpronte
 
         strSql = "Select noteBlocco from tblPrenotazioni where " _
                     & " cod_cli=" & cod_cliente _
-                    & " and dal <= #" & data & "#" _
-                    & " and al >= #" & data & "#" _
+                    & " and dal <= #" & getFormatoData(data, True) & "#" _
+                    & " and al >= #" & getFormatoData(data, True) & "#" _
                     & " and bBloccata=true" _
                     & " and " & getQueryDateSelezionateIDEsterno(getFormatoData(data, Nothing), getFormatoData(data, Nothing))
         If bNotDatasetEof(rsPrenotazioniBloccate, strSql, strConn, Nothing) Then
@@ -1212,7 +1212,7 @@ Module mdlImpronte
                             If strAllePren = "" Then
                                 strAllePren = vtOrariApplicazioni(rsStatus.Tables(0).Rows(i)("nTab") - 1, 1)
                             End If
-                            vtBloccati(contIngressi) = strAppoCliente & ",'" & strDalleSql & "','" & strAllePren & "'," & strIDUtenteLoggato & "," & rsStatus.Tables(0).Rows(i)("idpren").ToString & ",'" & getStringaXSql(strID) & "','" & rsStatus.Tables(0).Rows(i)("noteBlocco").ToString & "'," & bNotModif & "," & nProg & "," & 10 & ",#" & getFormatoData(Now.ToShortDateString, True) & "#"
+                            vtBloccati(contIngressi) = strAppoCliente & ",'" & strDalleSql & "','" & strAllePren & "'," & strIDUtenteLoggato & "," & rsStatus.Tables(0).Rows(i)("idpren").ToString & ",'" & getStringaXSql(strID) & "','" & getStringaXSql(rsStatus.Tables(0).Rows(i)("noteBlocco").ToString) & "'," & bNotModif & "," & nProg & "," & 10 & ",#" & getFormatoData(Now.ToShortDateString, True) & "#"
 
                             strQueryInsert = getQueryInsertIngressoGiornaliero(False, nProg)
                             eseguiQuery(strQueryInsert & "(" & vtBloccati(contIngressi) & ")")
@@ -1376,7 +1376,7 @@ Module mdlImpronte
         Dim strQuery As String, rsControllo As DataSet
 
         strQuery = "Select * from tblIngressi where " _
-                    & " data BETWEEN #" & CStr(dInizio) & "# AND #" & CStr(dFine) & "# and cod_cli=" & CStr(cod_cli) _
+                    & " data BETWEEN #" & getFormatoData(dInizio, True) & "# AND #" & getFormatoData(dFine, True) & "# and cod_cli=" & CStr(cod_cli) _
                     & " and nTab=" & nTabSelezionato
         rsControllo = New DataSet
         If bNotDatasetEof(rsControllo, strQuery, strConn, Nothing) Then
