@@ -68,15 +68,18 @@ Module mdlIstat
 
     Public Sub EsportaIstat(ByVal strFileSource As String, ByVal strFileDest As String, ByVal lstI As ListView, ByVal lstS As ListView, ByVal strTotAI As String, ByVal strTotPI As String, ByVal strTotAS As String, ByVal strTotPS As String)
         ' Exits without any error if either check fails, so no destination file is written.
-        If CreaOggettoExcel() Is Nothing Or mdlGenericFunction.FileExists(strFileSource) = False Then Exit Sub
-        objWorkBook = oExcel.Workbooks.Open(strFileSource)
+        If mdlGenericFunction.FileExists(strFileSource) = False OrElse CreaOggettoExcel() Is Nothing Then Exit Sub
+        Try
+            objWorkBook = oExcel.Workbooks.Open(strFileSource)
 
-        SettaValori()
+            SettaValori()
 
-        CaricaDatiLista(lstI, lstS, strTotAI, strTotPI, strTotAS, strTotPS)
+            CaricaDatiLista(lstI, lstS, strTotAI, strTotPI, strTotAS, strTotPS)
 
-        SalvaFileExcel(strFileDest)
-        DistruggiOggettoExcel()
+            SalvaFileExcel(strFileDest)
+        Finally
+            DistruggiOggettoExcel()
+        End Try
     End Sub
 
 End Module
