@@ -541,7 +541,7 @@ Module mdlPublic
     ''' <summary>
     ''' Fills both pickers with a season's range, by default the 'stagionale' row. nIndex 0 picks
     ''' the first active period, then the second, then the whole year. With bIniziaOggi the start is
-    ''' now. On any error it starts over with the defaults.
+    ''' now. On any error it starts over once with the defaults.
     ''' </summary>
     Public Sub setDataStagionale(ByRef dt1 As DateTimePicker, ByRef dt2 As DateTimePicker, Optional ByVal bIniziaOggi As Boolean = False, Optional ByVal strStagione As String = "", Optional ByVal nIndex As Int32 = 0)
         Dim dtMin As Date
@@ -582,7 +582,7 @@ Module mdlPublic
         dt2.Value = dtMax
         Return
 fine:
-        setDataStagionale(dt1, dt2, False, "", 0)
+        If strStagione <> "stagionale" Or nIndex <> 0 Or bIniziaOggi Then setDataStagionale(dt1, dt2, False, "", 0)
     End Sub
 
     Public Sub setDataStagionale(ByRef dt1 As Date, ByRef dt2 As Date, Optional ByVal bIniziaOggi As Boolean = False, Optional ByVal strStagione As String = "", Optional ByVal nIndex As Int32 = 0)
@@ -705,11 +705,7 @@ fine:
                 If Not rs2.Fields("attiva2").Value Or Nullo(rs2.Fields("dal2")) = "" Or Nullo(rs2.Fields("al2")) = "" Then
                     bDal2Nullo = True
                 Else
-                    If bDal1Nullo = False Then
-                        strQuery &= " OR "
-                    Else
-                        strQuery &= " AND "
-                    End If
+                    If bDal1Nullo = False Then strQuery &= " OR "
                     strQuery &= " (data BETWEEN #" & getFormatoData(rs2.Fields("dal2").Value & "/" & data1.Year, True) & "#  AND #" & getFormatoData(rs2.Fields("al2").Value & "/" & data2.Year, True) & "#) "
                 End If
 
@@ -1170,8 +1166,7 @@ fine:
 
     ''' <summary>
     ''' Fields are cleared first, so an unknown id leaves them blank with the placeholder image. The
-    ''' document shown is ndoc, then codfis, then piva. Image.FromFile keeps the file locked while
-    ''' the image is in use.
+    ''' document shown is ndoc, then codfis, then piva.
     ''' </summary>
     Public Sub caricaDatiCliente(ByRef id As Long, ByRef cod As TextBox, ByRef nome As TextBox, ByRef doc As TextBox, ByRef foto As PictureBox, ByVal no_img As Image)
         cod.Text = ""
@@ -1190,7 +1185,11 @@ fine:
                     doc.Text = Nullo(rs2.Fields("piva"))
                 End If
             End If
-            If FileExists(objConnessioni.pathFotoClienti & Nullo(rs2.Fields("foto"))) Then foto.BackgroundImage = Image.FromFile(objConnessioni.pathFotoClienti & rs2.Fields("foto").Value)
+            If FileExists(objConnessioni.pathFotoClienti & Nullo(rs2.Fields("foto"))) Then
+                Using imgFile As Image = Image.FromFile(objConnessioni.pathFotoClienti & rs2.Fields("foto").Value)
+                    foto.BackgroundImage = New Bitmap(imgFile)
+                End Using
+            End If
             chiudiConnessione(True)
         End If
 
@@ -1215,7 +1214,11 @@ fine:
                         doc.Text = .Item("piva").ToString
                     End If
                 End If
-                If FileExists(objConnessioni.pathFotoClienti & .Item("foto").ToString) Then foto.BackgroundImage = Image.FromFile(objConnessioni.pathFotoClienti & .Item("foto").ToString)
+                If FileExists(objConnessioni.pathFotoClienti & .Item("foto").ToString) Then
+                    Using imgFile As Image = Image.FromFile(objConnessioni.pathFotoClienti & .Item("foto").ToString)
+                        foto.BackgroundImage = New Bitmap(imgFile)
+                    End Using
+                End If
             End With
             ds.Clear()
         End If
@@ -1630,6 +1633,7 @@ fine:
             frmPacchetto.visualizza(idlistino, idref)
             Dim Left As Integer = 0, Top As Integer = 0
             getPosizioneAssolutaOggetto(Frm, ms, Left, Top)
+            Left = Frm.PointToScreen(New System.Drawing.Point(Left, Top)).X
             If Windows.Forms.Control.MousePosition.Y + frmPacchetto.Height > Screen.PrimaryScreen.WorkingArea.Height Then
                 Top = Windows.Forms.Control.MousePosition.Y - frmPacchetto.Height
             Else
@@ -2190,7 +2194,9 @@ fine:
         If id <> "0" Then
             Dim strFoto As String = getCampoDaRs("tblClienti", "cod_cli=" & id, "foto", Nothing, Nothing)
             If FileExists(objConnessioni.pathFotoClienti & strFoto) Then
-                img.BackgroundImage = Image.FromFile(objConnessioni.pathFotoClienti & strFoto)
+                Using imgFile As Image = Image.FromFile(objConnessioni.pathFotoClienti & strFoto)
+                    img.BackgroundImage = New Bitmap(imgFile)
+                End Using
             Else
                 img.BackgroundImage = getIconaNoImmagine()
             End If
