@@ -44,10 +44,12 @@ Friend Module mdlRunFile
         ' reported. A later crash still returns True.
         If Prc.HasExited Then
             Msg = "Errore nell'apertura del programma '" & File & "'. Codice: " & Prc.ExitCode
+            Prc.Dispose()
             System.Windows.Forms.MessageBox.Show(Msg, "", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             Return False
         End If
 
+        Prc.Dispose()
         Return True
 
     End Function
