@@ -23,9 +23,9 @@ Module mdlSpeech
 
         If InStr(nota, TAG_CLIENTE, CompareMethod.Text) Then
             If bIsNumeric Then
-                nota = Replace(nota, TAG_CLIENTE, getNomeCliente(strNome))
+                nota = Replace(nota, TAG_CLIENTE, getNomeCliente(strNome), Compare:=CompareMethod.Text)
             Else
-                nota = Replace(nota, TAG_CLIENTE, strNome)
+                nota = Replace(nota, TAG_CLIENTE, strNome, Compare:=CompareMethod.Text)
             End If
         End If
 
@@ -74,7 +74,7 @@ Module mdlSpeech
                     If nDay = 0 Then
                         nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "oggi", 1)
                     Else
-                        nota = "Iscrizione scaduta;"
+                        nota = "Certificato scaduto;"
                     End If
                 End If
 
