@@ -49,6 +49,7 @@ Module mdlStampa
         pvDialog.SetBounds(0, 0, Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
         pvDialog.Document = docToPrint
         pvDialog.ShowDialog()
+        pvDialog.Dispose()
     End Sub
 
     Private Sub docToPrint_PrintPage(ByVal sender As Object,
@@ -82,12 +83,12 @@ Module mdlStampa
         ' 45.45, stored as 45.
         Dim iRowForPage As Integer = e.MarginBounds.Height / iRowHeigth
         Dim iNumPages As Integer
-        ' Rounds the page count up: 45 grid rows plus the header make 46, and at 20 per page that
-        ' is 3 pages.
-        If rowsTot Mod iRowForPage > 0 Then
-            iNumPages = rowsTot \ iRowForPage + 1
+        ' Rounds the page count up: the header takes one line on every page, so 45 grid rows at
+        ' 19 per page is 3 pages.
+        If Tabella.Rows.Count Mod (iRowForPage - 1) > 0 Then
+            iNumPages = Tabella.Rows.Count \ (iRowForPage - 1) + 1
         Else
-            iNumPages = rowsTot \ iRowForPage
+            iNumPages = Tabella.Rows.Count \ (iRowForPage - 1)
         End If
         sPagina = Date.Now & " - Pag. " & (iCurrentPage + 1) & "/" & iNumPages & ""
         e.Graphics.DrawString(sPagina, fntCellaGrassetto, Brushes.Black,
@@ -147,6 +148,7 @@ Module mdlStampa
             For Each cell As DataGridViewColumn In Tabella.Columns
                 If (cell.Visible) Then
                     Dim oValCella = Tabella.Item(cell.Index, I).Value
+                    If IsDBNull(oValCella) Then oValCella = Nothing
                     sContent = oValCella
 
                     ' Only values containing "/" are reformatted as short dates, so other values
@@ -214,6 +216,9 @@ Module mdlStampa
             iCurrentRow = 0
             iCurrentPage = 0
         End If
+        fntCella.Dispose()
+        fntCellaGrassetto.Dispose()
+        fntTitolo.Dispose()
     End Sub
 
 
