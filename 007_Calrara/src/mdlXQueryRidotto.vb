@@ -77,7 +77,6 @@ Module mdlXQueryRidotto
         Dim dg As DataGridView = ms
         Dim ds As New DataSet
         If bNotDatasetEof(ds, query, strConn, Nothing) Then
-            dg.Rows.Add(rs.RecordCount + 1)
             For Each Dr As DataRow In ds.Tables(0).Rows
                 idpren = Dr.Item("idpren")
                 ' Total and discounted total are passed empty, so the row's balance and status
@@ -155,7 +154,7 @@ Module mdlXQueryRidotto
                 strSaldo = "DEBITO"
                 colore = colSelezionato
             Else
-                If tot <> 0 Then
+                If VuotoNumero(tot) <> 0 Then
                     debito = VuotoNumero(tot)
                     strSaldo = "DEBITO"
                     colore = colSelezionato
