@@ -227,7 +227,9 @@ Public Class objMove
         CalcAdornments(DragRect.Rettangolo)
         ' Draws at once through a Graphics taken from the window handle instead of waiting for a
         ' repaint.
-        DisegnaRettangolo(New PaintEventArgs(Graphics.FromHwnd(obj.Handle), DragRect.Rettangolo))
+        Using g As Graphics = Graphics.FromHwnd(obj.Handle)
+            DisegnaRettangolo(New PaintEventArgs(g, DragRect.Rettangolo))
+        End Using
         bSelezionato = True
     End Sub
     Public Sub DeselectObject()
@@ -758,7 +760,7 @@ Public Class objMove
             Else
                 c = Nothing
                 getControlloPosizioneMouse(c, CType(frm, Control))
-                If c IsNot Nothing Then
+                If c IsNot Nothing AndAlso Not Object.ReferenceEquals(c, obj) Then
                     If Not c.Controls.Contains(obj) And Not c.Controls.IsReadOnly Then
                         c.Controls.Add(obj)
                     End If
