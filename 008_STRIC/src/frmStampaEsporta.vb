@@ -23,7 +23,7 @@ Public Class frmStampaEsporta
         Next
         'Info aggiuntive
         lstVisInfo.Items.Clear()
-        If s.Length > 1 Then
+        If s.Length > n + 1 Then
             Dim strayAdd() As String
             Dim j As Int16
             strayAdd = Split(s(n + 1), ";")
