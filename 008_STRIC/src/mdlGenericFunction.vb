@@ -153,7 +153,7 @@ Module mdlGenericFunction
     ''' <remarks>Non vengono tutelate tutte e tre le formattazioni quali date, orari e date con orari</remarks>
     Public Function FormattaInEuro(ByVal val_Renamed As Object) As String
         If TypeOf val_Renamed Is Field Then
-            val_Renamed = val_Renamed.value
+            val_Renamed = Nullo(val_Renamed)
         End If
         val_Renamed = VuotoNumero(val_Renamed)
         Return FormatNumber(CStr(val_Renamed), 2)
@@ -290,6 +290,7 @@ Module mdlGenericFunction
         Catch ex As Exception
             If ex.Message = "Password non valida." Then
                 MessageBox.Show("Il database in uso non corrisponde alla versione del programma installato." & vbNewLine & "Il programma verrà terminato.", "DATABASE NON RICONOSCIUTO", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Environment.Exit(0)
             Else
                 MessageBox.Show(ex.Message)
             End If
@@ -323,7 +324,7 @@ Module mdlGenericFunction
                     Select Case ex.Message
                         Case "Password non valida."
                             MessageBox.Show("Il database in uso non corrisponde alla versione del programma installato." & vbNewLine & "Il programma verrà terminato.", "DATABASE NON RICONOSCIUTO", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Exit Sub
+                            Environment.Exit(0)
                         Case Else
                             MessageBox.Show(ex.Message)
                     End Select
@@ -362,6 +363,7 @@ Module mdlGenericFunction
             End If
             'chiude prima di riaprire qualora sia possibile
             If Not IsNothing(rs2) Then
+                If rs2.State = ObjectStateEnum.adStateOpen Then rs2.Close()
                 rs2 = Nothing
             End If
 
@@ -438,12 +440,14 @@ Module mdlGenericFunction
             bChiudiConn = True
         End If
 
-        cn.Execute(sql)
-
-        If bChiudiConn = True Then
-            cn.Close()
-            cn = Nothing
-        End If
+        Try
+            cn.Execute(sql)
+        Finally
+            If bChiudiConn = True Then
+                cn.Close()
+                cn = Nothing
+            End If
+        End Try
 
     End Sub
     ''' <summary>
@@ -650,8 +654,8 @@ Module mdlGenericFunction
             s = st
             For i = 1 To ii
                 'fiso un anno per limiti in avanti
-                limite1.Value = DateAdd(DateInterval.Year, i, limite1.Value)
-                limite2.Value = DateAdd(DateInterval.Year, i, limite2.Value)
+                limite1.Value = DateAdd(DateInterval.Year, 1, limite1.Value)
+                limite2.Value = DateAdd(DateInterval.Year, 1, limite2.Value)
                 If i = ii Then
                     st = contaGiorni(limite1, limite2, New Date(Year(al), 1, 1), al, somma, bFine)
                 Else
@@ -821,8 +825,10 @@ OuttaHere:
 
             For Each sFile In IO.Directory.GetFiles(pathFileList)
                 fi = My.Computer.FileSystem.GetFileInfo(sFile)
-                If IMMAGINI_SUPPORTATE.ToLower().Contains(fi.Extension.ToLower()) Then
-                    imgLst.Images.Add(fi.Name, Image.FromFile(sFile))
+                If fi.Extension <> "" AndAlso (IMMAGINI_SUPPORTATE.ToLower() & ".").Contains(fi.Extension.ToLower() & ".") Then
+                    Using img As Image = Image.FromFile(sFile)
+                        imgLst.Images.Add(fi.Name, New Bitmap(img))
+                    End Using
                     .Items.Add("", fi.Name, fi.Name)
                 End If
             Next
@@ -890,7 +896,7 @@ OuttaHere:
     ''' <returns>La data invertita</returns>
     ''' <remarks></remarks>
     Public Function invertiData(ByVal data As String) As String
-        Return Right(data, 2) & Mid(data, 3, 2) & Left(data, 2)
+        Return IIf(Len(data) = 8, Right(data, 4), Right(data, 2)) & Mid(data, 3, 2) & Left(data, 2)
     End Function
     ''' <summary>
     ''' Ritorna TRUE se le due connessioni puntano allo stesso database
@@ -933,7 +939,7 @@ OuttaHere:
     Public Function GetNomeFile(ByVal sFilename As String, Optional ByVal bSenzaEstensione As Boolean = False) As String
 
         If bSenzaEstensione Then
-            GetNomeFile = FileIO.FileSystem.GetFileInfo(sFilename).Name.Remove(FileIO.FileSystem.GetFileInfo(sFilename).Name.IndexOf(FileIO.FileSystem.GetFileInfo(sFilename).Extension))
+            GetNomeFile = IO.Path.GetFileNameWithoutExtension(FileIO.FileSystem.GetFileInfo(sFilename).Name)
 
         Else
             GetNomeFile = FileIO.FileSystem.GetFileInfo(sFilename).Name
@@ -1061,6 +1067,7 @@ OuttaHere:
                     rs.MoveNext()
 
                 Loop
+                chiudiConnessione()
             End If
 
             .ResumeLayout()
@@ -1133,12 +1140,12 @@ OuttaHere:
                 lItem.Font = New Font(lItem.Font, FontStyle.Bold)
                 lItem.ForeColor = Color.Red
             Else
-                lItem.Font = New Font(lItem.Font, FontStyle.Bold)
+                lItem.Font = New Font(lItem.Font, FontStyle.Regular)
                 lItem.ForeColor = Color.Black
             End If
         Next
 
-        If Not associa Is Nothing Then associa.Text = lst.Text
+        If Not associa Is Nothing AndAlso Not lst Is Nothing Then associa.Text = lst.Text
 
     End Sub
 End Module
