@@ -43,6 +43,7 @@ Module mdlStampa
         prevdoc.SetBounds(0, 0, Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
         prevdoc.Document = docToPrint
         prevdoc.ShowDialog()
+        prevdoc.Dispose()
     End Sub
     Private Sub docToPrint_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles docToPrint.PrintPage
         ' Static, so the next row to print carries over between PrintPage calls. It is reset only
@@ -90,10 +91,10 @@ Module mdlStampa
         intRowsPerPage = CInt(rectHeader.Height / intRowHeight)
 
         'calcola il numero totale di pagine
-        If intCurrentRow Mod intRowsPerPage > 0 Then
-            intTotalPages = CInt((intCurrentRow \ intRowsPerPage) + 1)
+        If (intCurrentRow - 1) Mod (intRowsPerPage - 1) > 0 Then
+            intTotalPages = CInt(((intCurrentRow - 1) \ (intRowsPerPage - 1)) + 1)
         Else
-            intTotalPages = CInt(intCurrentRow \ intRowsPerPage)
+            intTotalPages = Math.Max(1, CInt((intCurrentRow - 1) \ (intRowsPerPage - 1)))
         End If
 
         'assegnamento valori sTempText e sHeader
@@ -214,5 +215,8 @@ Module mdlStampa
             intPage = 0
         End If
 
+        fntFont.Dispose()
+        fntBoldFont.Dispose()
+        fnttitle.Dispose()
     End Sub
 End Module
