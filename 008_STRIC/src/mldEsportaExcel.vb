@@ -16,18 +16,20 @@ Module mldEsportaExcel
         'creo un nuovo documento
         If CreaOggettoExcel() Is Nothing Then Exit Sub
 
-        'creo il foglio excel
-        CreaWorkSheet(strCaption)
+        Try
+            'creo il foglio excel
+            CreaWorkSheet(strCaption)
 
-        'copio i dati della query nel foglio
-        'Default VALORI
-        If IsNothing(strCampi) Then
-            CopyRecords(Sn, objExlSht, stCell)
-        Else
-            CopyRecords(Sn, objExlSht, stCell, strCampi)
-        End If
-
-        DistruggiOggettoExcel()
+            'copio i dati della query nel foglio
+            'Default VALORI
+            If IsNothing(strCampi) Then
+                CopyRecords(Sn, objExlSht, stCell)
+            Else
+                CopyRecords(Sn, objExlSht, stCell, strCampi)
+            End If
+        Finally
+            DistruggiOggettoExcel()
+        End Try
         ' Sn is ByRef, so the caller's recordset variable is cleared.
         Sn = Nothing
 
@@ -126,7 +128,7 @@ Module mldEsportaExcel
         '   Optimization: dump the entire recordset into
         '   a 2 dimensional array
         '   dimensiono il recordset allocando lo spazio dinamicamente
-        rs.MoveLast()
+        If rs.RecordCount <> 0 Then rs.MoveLast()
         ' ReDim bounds are inclusive, so this leaves one spare row and column. With 3 records and
         ' 2 fields the array is 5 x 3, but only 4 rows x 2 columns are written.
         ReDim vaAllData(rs.RecordCount + 1, rs.Fields.Count)
@@ -148,7 +150,7 @@ Module mldEsportaExcel
         End If
 
         ' Go back to the first record, since MoveLast left the cursor at the end.
-        rs.MoveFirst()
+        If rs.RecordCount <> 0 Then rs.MoveFirst()
         For i = 1 To rs.RecordCount
             For iCol = 0 To rs.Fields.Count - 1
                 If IsDBNull(rs.Fields(iCol).Value) Then
