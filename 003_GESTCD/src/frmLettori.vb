@@ -15,7 +15,7 @@ Public Class frmLettori
 
         portaScelta = "" : nomeFIMScelto = "" : bDirezioneIngresso = False
         CaricaLettoriConnessi()
-        Me.ShowDialog()
+        If Me.ShowDialog() <> DialogResult.OK Then nomeFIMScelto = ""
         visualizza = nomeFIMScelto
     End Function
 
@@ -29,7 +29,11 @@ Public Class frmLettori
         CaricaLettoriConnessi()
 
         If (msLettori.RowCount > 0) Then
-            Me.ShowDialog()
+            If Me.ShowDialog() <> DialogResult.OK Then
+                portaScelta = ""
+                nomeFIMScelto = ""
+                bDirezioneIngresso = False
+            End If
             bIngresso = bDirezioneIngresso
         Else
             MessageBox.Show("Nessun varco disponibile. Controllare che i dispositivi siano connessi correttamente e che il programma di gestione dei varchi sia attivo.", "NESSUN DISPOSITIVO COLLEGATO", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -79,6 +83,7 @@ Public Class frmLettori
         If portaScelta = "" Then
             MessageBox.Show("Nessun dispositivo selezionato. Selezionare un dispositivo e riprovare.", "OPERAZIONE ANNULLATA", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
+            Me.DialogResult = DialogResult.OK
             Me.Close()
         End If
     End Sub
