@@ -133,6 +133,27 @@ Public Class SchedaTests
     End Sub
 
     <Fact>
+    Public Sub CampoPersonaleSvuotatoVieneSalvatoVuoto()
+        ClientiDiProva()
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
+            Sub(f As frmClienteDip)
+                f.TabControl1.SelectedTab = f.TabPage5
+                f.txtNuovoCampoPersonale.Text = "Taglia maglia"
+                f.ToolStripButton14.PerformClick()
+                f.lstCampiPersonali.Items(0).Selected = True
+                f.txtValoreCampoPersonale.Text = "XL"
+                f.btnConfermaCampoPersonale.PerformClick()
+                f._Toolbar1_Button3.PerformClick()
+                f.lstCampiPersonali.Items(0).Selected = False
+                f.lstCampiPersonali.Items(0).Selected = True
+                f.txtValoreCampoPersonale.Text = ""
+                f.btnConfermaCampoPersonale.PerformClick()
+                f._Toolbar1_Button3.PerformClick()
+            End Sub)
+        Assert.Equal("", Valore("select p_taglia_maglia from tblCampiPersonaliClienti where cod_cli=1"))
+    End Sub
+
+    <Fact>
     Public Sub FotoDellaWebcamPresaDalTimerESalvataNellaScheda()
         ClientiDiProva()
         Dim cartellaFoto = IO.Path.Combine(cartella, "Data", "IMG") & "/"
