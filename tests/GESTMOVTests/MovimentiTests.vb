@@ -50,6 +50,19 @@ Public Class MovimentiTests
     End Sub
 
     <Fact>
+    Public Sub MovimentiConAbbuonoNeiTotali()
+        Dim totali As String() = Nothing
+        Esegui("update tblTotali set abbuono=20 where idpren=1")
+        Risposte.Enqueue(DialogResult.No)
+        Pilota("frmMovimenti", Sub() Call New cls_Mov().MostraMovimenti(1, 1),
+            Sub(f As frmMovimenti)
+                f._Toolbar1_Button1.PerformClick()
+                totali = {f.lblTotale.Text, f.lblAcconti.Text, f.lblAbbuoni.Text}
+            End Sub)
+        Assert.Equal({"100,00", "30,00", "20,00"}, totali)
+    End Sub
+
+    <Fact>
     Public Sub AccontoOltreIlSaldoVaACreditoSulContoScelto()
         Risposte.Enqueue(DialogResult.Yes)
         Pilota("frmAcconti", Sub() Call New cls_Mov().MostraAcconti(1, 1, "10", 1, True),
