@@ -150,6 +150,22 @@ Public Class AlloggiatiTests
     End Sub
 
     <Fact>
+    Public Sub SchedaPSEliminataPerNumeroDiScheda()
+        Ospiti("1,'" & oggi & "'", "2,'" & oggi & "'")
+        Esegui("insert into tblAlloggiatiSchedePS (idscheda,data,id,idcheck) values (5,'" & oggi & "',1,1),(1,'" & oggi & "',2,2)")
+        Dim s As frmStampaScheda = Calrara.My.MyProject.Forms.frmStampaScheda
+        Risposte.Enqueue(DialogResult.Yes)
+        Con(Sub()
+                s.visualizza(True)
+                s._Toolbar1_Button1.PerformClick()
+                s.lstAlloggiati.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "5").Checked = True
+                s.ToolStripButton1.PerformClick()
+            End Sub)
+        ' Only the checked card 5 (of guest 1) goes; card 1 stays.
+        Assert.Equal("1", Valore("select group_concat(idscheda) from tblAlloggiatiSchedePS").ToString)
+    End Sub
+
+    <Fact>
     Public Sub ModuloIstatSalvatoEdEsportato()
         Ospiti("1,'" & oggi & "'", "2,'" & oggi & "'")
         Dim modello As String = IO.Path.Combine(cartella, "Calrara", "Data", "Mod. ISTAT C59.xls")
