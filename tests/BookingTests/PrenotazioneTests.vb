@@ -40,6 +40,26 @@ Public Class PrenotazioneTests
     End Sub
 
     <Fact>
+    Public Sub RicaricoMostratoEAnnullatoSenzaPerdereLaVariazione()
+        Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 1))
+        Dim f As frmPrenotazione = Calrara.My.MyProject.Forms.frmPrenotazione
+        Dim mostrato As String = ""
+        Con(Sub()
+                f.visualizza(1, Nothing, False)
+                f.lblSconto.Text = "+10%"
+                Azioni(GetType(frmSceltaOrario)) = Sub(d)
+                                                       mostrato = DirectCast(d, frmSceltaOrario).lblScontato.Text
+                                                       DirectCast(d, frmSceltaOrario).cmdRicercaAnnulla.PerformClick()
+                                                   End Sub
+                f.cmdRicercaApplicaSconto.PerformClick()
+            End Sub)
+        ' 10% on 50,00 marks the total up to 55,00; cancelling keeps the markup.
+        Assert.Equal("55,00", mostrato)
+        Assert.Equal("+10%", f.lblSconto.Text)
+        Assert.Equal("55,00", f.lblPrzScontato.Text)
+    End Sub
+
+    <Fact>
     Public Sub GiorniSelezionatiContanoPerPrezzoEDate()
         Dim f As frmPrenotazione = Calrara.My.MyProject.Forms.frmPrenotazione
         Risposte.Enqueue(DialogResult.Yes)
