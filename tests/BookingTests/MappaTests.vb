@@ -66,6 +66,18 @@ Public Class MappaTests
     End Sub
 
     <Fact>
+    Public Sub PostoDelMercolediOccupatoNelSuoGiorno()
+        ' 30 June 2027 is a Wednesday (giorno 3): the one-day search tests that day too.
+        Esegui("insert into tblListino (idlistino,descrizione,idarticolo,quantita,ore,idfascia,idformula,giorno,idsettore,prezzo1,nTab) values (2,'Ombrellone del mercoledì','-1;','-1;',0,0,0,3,0,'5,00',1);" &
+               "insert into tblPrenotazioni (idpren,cod_cli,dal,al,bConfermata,terminata,nTab) values (1,2,'2027-06-01 00:00:00','2027-07-31 00:00:00',1,0,1);" &
+               "insert into tblPrenotazioniArticoli (idpren,idlistino,descrizione,nquant,dalle,alle) values (1,2,'Ombrellone del mercoledì',1,'','');" &
+               "insert into tblPrenotazioniPosti (idpren,idlistino,idarticolo,posto) values (1,2,1,'3');" &
+               "insert into tblPrenotazioniDate values (1,'2027-06-30 00:00:00')")
+        Assert.Equal("Occupato", Posto(Mappa(#6/30/2027#, #6/30/2027#), "3").Stato)
+        Assert.Equal("Libero", Posto(Mappa(#7/1/2027#, #7/1/2027#), "3").Stato)
+    End Sub
+
+    <Fact>
     Public Sub OperazioniRapideSulPostoOccupatoESulLibero()
         Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 2))
         Dim f As frmMappaMain = Mappa(#6/30/2027#, #6/30/2027#)
