@@ -113,4 +113,30 @@ Public Class RegoleTests
         Assert.True(mdlImpronte.ControllaFiltriIngresso(False, "1", "0001", True))
     End Sub
 
+    <Fact>
+    Public Sub PrivatoDelMessaggioNegativoSalvatoERiletto()
+        Dim riletto As String = "", errore As String = ""
+        Azioni(GetType(frmFiltriIngresso)) = Sub(d)
+                                                  Dim f = CType(d, frmFiltriIngresso)
+                                                  Try
+                                                  f.lstFiltriUtente.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "9").Selected = True
+                                                  f.cmdSceltaModifica.PerformClick()
+                                                  f.chkPrivatoPositivo.Checked = False
+                                                  f.chkPrivatoNegativo.Checked = True
+                                                  f.cmdSceltaConfermaModificaRegola.PerformClick()
+                                                  f.chkPrivatoNegativo.Checked = False
+                                                  f.lstFiltriUtente.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "9").Selected = True
+                                                  f.cmdSceltaModifica.PerformClick()
+                                                  riletto = f.chkPrivatoPositivo.Checked & "|" & f.chkPrivatoNegativo.Checked
+                                                  f.Close()
+                                                  Catch ex As Exception
+                                                      errore = ex.ToString : f.Close()
+                                                  End Try
+                                              End Sub
+        Con(Sub() Calrara.My.MyProject.Forms.frmFiltriIngresso.visualizza("1", "Amministratore"))
+        Assert.Equal("", errore)
+        Assert.Equal("0|1", Valore("select abs(p.bPrivato)||'|'||abs(n.bPrivato) from tblRegoleNote p, tblRegoleNote n where p.idregola=9 and n.idregola=9 and p.bPositivo=1 and n.bPositivo=0"))
+        Assert.Equal("False|True", riletto)
+    End Sub
+
 End Class
