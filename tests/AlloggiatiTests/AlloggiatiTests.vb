@@ -197,4 +197,20 @@ Public Class AlloggiatiTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PrimoModuloIstatDellAnnoNonSovrascriveQuelloDellAnnoPrima()
+        Ospiti("1,'" & oggi & "'", "2,'" & oggi & "'")
+        Dim anno As Integer = Today.Year - 1
+        Esegui("insert into tblAlloggiatiSchedeIstat (idprog,data,anno,arrivati,partiti) values (1,'01/12/" & anno & "'," & anno & ",5,4)")
+        Dim f As frmIstat = Calrara.My.MyProject.Forms.frmIstat
+        Risposte.Enqueue(DialogResult.Yes)
+        Con(Sub()
+                f.visualizza()
+                f.ToolStripButton3.PerformClick()
+                f._cmdSceltaSpostamento_1.PerformClick()
+                f.Button2.PerformClick()
+            End Sub)
+        Assert.Equal("1|" & anno & "|5,1|" & Today.Year & "|2", Valore("select group_concat(r, ',') from (select idprog||'|'||anno||'|'||arrivati as r from tblAlloggiatiSchedeIstat order by anno)"))
+    End Sub
+
 End Class
