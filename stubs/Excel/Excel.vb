@@ -1,5 +1,5 @@
 ' STAND-IN for Microsoft Excel, which the program drives through CreateObject("Excel.Application")
-' (008 mldEsportaExcel, 007 mdlExcel and mdlIstat). There is no COM here: the Visual Basic runtime
+' (008 mdlEsportaExcel, 007 mdlExcel and mdlIstat). There is no COM here: the Visual Basic runtime
 ' finds this class by its ProgId among the assemblies in the program's folder. It holds only the
 ' members those modules call and writes real workbooks through the NPOI package (.xls).
 ' A workbook that is never saved is written to the temporary folder and opened when the

@@ -1,5 +1,5 @@
 Option Explicit On
-Module mldEsportaExcel
+Module mdlEsportaExcel
 
     Private oExcel As Object
     Private objExlSht As Object
