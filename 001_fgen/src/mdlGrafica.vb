@@ -49,8 +49,8 @@ Public Module mdlGrafica
     Public imgUtenti As String = "system_users.png"
     Public imgExcel As String = "esporta_excel.gif"
 
-    Private Function escludiCambioCaption(ByRef str_Renamed As String) As Boolean
-        Select Case UCase(str_Renamed)
+    Private Function escludiCambioCaption(ByRef nomeForm As String) As Boolean
+        Select Case UCase(nomeForm)
             ' Names are compared in upper case, so these forms keep their caption whatever the
             ' casing of their Name.
             Case "FRMMAIN", "FRMCONFIGURAZIONE", "FRMQUALIFICHE", "FRMFILTRIINGRESSO" : Return True

@@ -99,12 +99,12 @@ Module mdlGenericFunction
         If Trim(x) = "" Then Return 0
         Return x
     End Function
-    Public Function getStringaSenzaFinale(str_Renamed As String, nCaratteri As Short) As String
-        If String.IsNullOrEmpty(str_Renamed) Then Return String.Empty
+    Public Function getStringaSenzaFinale(testo As String, nCaratteri As Short) As String
+        If String.IsNullOrEmpty(testo) Then Return String.Empty
 
         ' Drops the last nCaratteri characters, e.g. ("backup.bak", 4) → "backup". A count larger
         ' than the length throws ArgumentOutOfRangeException.
-        Return str_Renamed.Substring(0, Len(str_Renamed) - nCaratteri)
+        Return testo.Substring(0, Len(testo) - nCaratteri)
     End Function
     Public Function verificaDate(x As String, y As String, Optional msgErrore As Object = Nothing) As Boolean
         Dim data1 As DateTime = CDate(x)
@@ -139,15 +139,15 @@ Module mdlGenericFunction
         If testo = "" Then Return ""
         Return testo
     End Function
-    Public Function FormattaInOreMinuti(str_Renamed As String, Optional bSecondi As Object = Nothing) As String
-        If String.IsNullOrEmpty(str_Renamed) Then Return String.Empty
+    Public Function FormattaInOreMinuti(orario As String, Optional bSecondi As Object = Nothing) As String
+        If String.IsNullOrEmpty(orario) Then Return String.Empty
         ' Inputs under three characters are treated as whole hours by appending ".00".
-        If Len(str_Renamed) < 3 Then str_Renamed &= ".00"
+        If Len(orario) < 3 Then orario &= ".00"
 
         If IsNothing(bSecondi) Then
-            Return FormatDateTime(CDate(str_Renamed), DateFormat.ShortTime)
+            Return FormatDateTime(CDate(orario), DateFormat.ShortTime)
         Else
-            Return FormatDateTime(CDate(str_Renamed), DateFormat.LongTime)
+            Return FormatDateTime(CDate(orario), DateFormat.LongTime)
         End If
 
     End Function

@@ -293,19 +293,19 @@ Module mdlGenericFunction
         prezzoTotale = minutiTrascorsi * prezzoMinuto
         CalcolaPrezzoTariffaAllOra = FormattaInEuro(prezzoTotale)
     End Function
-    Public Function FormattaInOreMinuti(ByVal str_Renamed As String, Optional ByVal bSecondi As Object = Nothing) As String
-        If String.IsNullOrEmpty(str_Renamed) Then
+    Public Function FormattaInOreMinuti(ByVal orario As String, Optional ByVal bSecondi As Object = Nothing) As String
+        If String.IsNullOrEmpty(orario) Then
             Return String.Empty
         End If
         ' A bare hour of one or two characters gets ".00" appended, so "14" becomes "14.00" before
         ' CDate.
-        If Len(str_Renamed) < 3 Then
-            str_Renamed &= ".00"
+        If Len(orario) < 3 Then
+            orario &= ".00"
         End If
         If IsNothing(bSecondi) Then
-            Return FormatDateTime(CDate(str_Renamed), DateFormat.ShortTime)
+            Return FormatDateTime(CDate(orario), DateFormat.ShortTime)
         Else
-            Return FormatDateTime(CDate(str_Renamed), DateFormat.LongTime)
+            Return FormatDateTime(CDate(orario), DateFormat.LongTime)
         End If
     End Function
     Public Function verificaDate(ByVal x As String, ByVal y As String, Optional ByVal msgErrore As Object = Nothing) As Boolean
@@ -326,13 +326,13 @@ Module mdlGenericFunction
     Public Sub MostraMsgPrivilegi()
         MessageBox.Show("Non si dispone dei privilegi necessari per accedere alla funzione!", "ACCESSO NEGATO", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
-    Public Function FormattaInEuro(ByVal val_Renamed) As String
-        If TypeOf val_Renamed Is ADODB.Field Then
-            val_Renamed = Nullo(val_Renamed)
+    Public Function FormattaInEuro(ByVal valore) As String
+        If TypeOf valore Is ADODB.Field Then
+            valore = Nullo(valore)
         End If
         ' Empty input is formatted as 0 with two decimals.
-        val_Renamed = VuotoNumero(val_Renamed)
-        FormattaInEuro = FormatNumber(CStr(val_Renamed), 2)
+        valore = VuotoNumero(valore)
+        FormattaInEuro = FormatNumber(CStr(valore), 2)
     End Function
 #Region "Verification Data"
 
@@ -372,12 +372,12 @@ Module mdlGenericFunction
 #End Region
 
 
-    Public Function getStringaSenzaFinale(ByVal str_Renamed As String, ByVal nCaratteri As Short) As String
-        If String.IsNullOrEmpty(str_Renamed) Then
+    Public Function getStringaSenzaFinale(ByVal testo As String, ByVal nCaratteri As Short) As String
+        If String.IsNullOrEmpty(testo) Then
             Return String.Empty
         End If
         ' nCaratteri must not exceed the length. "abcdef" with 2 gives "abcd".
-        Return str_Renamed.Substring(0, Len(str_Renamed) - nCaratteri)
+        Return testo.Substring(0, Len(testo) - nCaratteri)
     End Function
     Public Sub VisualizzaInCombo(ByRef objCombo As ComboBox, ByVal strQuery As String, ByVal strCampo As String, Optional ByVal strCampo2 As Object = Nothing)
 

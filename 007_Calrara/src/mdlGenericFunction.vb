@@ -62,9 +62,9 @@ Module mdlGenericFunction
     Public Function VuotoNumero(ByVal x As String) As String
         Return IIf(String.IsNullOrEmpty(Trim(x)), 0, x)
     End Function
-    Public Function getStringaSenzaFinale(str_Renamed As String, nCaratteri As Short) As String
-        If (String.IsNullOrEmpty(str_Renamed)) Then Return String.Empty
-        Return str_Renamed.Substring(0, Len(str_Renamed) - nCaratteri)
+    Public Function getStringaSenzaFinale(testo As String, nCaratteri As Short) As String
+        If (String.IsNullOrEmpty(testo)) Then Return String.Empty
+        Return testo.Substring(0, Len(testo) - nCaratteri)
     End Function
     Public Function verificaDate(ByVal x As String, ByVal y As String, Optional msgErrore As Object = vbNullString) As Boolean
         'x = data iniziale, y = data finale
@@ -80,10 +80,10 @@ Module mdlGenericFunction
         MessageBox.Show("Non si dispone dei privilegi necessari per accedere alla funzione!", "ACCESSO NEGATO", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
-    Public Function FormattaInEuro(ByVal val_Renamed As Object) As String
-        If TypeOf val_Renamed Is ADODB.Field Then val_Renamed = Nullo(val_Renamed)
-        val_Renamed = VuotoNumero(val_Renamed)
-        Return FormatNumber(CStr(val_Renamed), 2)
+    Public Function FormattaInEuro(ByVal valore As Object) As String
+        If TypeOf valore Is ADODB.Field Then valore = Nullo(valore)
+        valore = VuotoNumero(valore)
+        Return FormatNumber(CStr(valore), 2)
     End Function
 
     Public Function getFormatoData(ByVal x As Object, Optional ByVal inverso As Object = Nothing) As String
@@ -292,13 +292,13 @@ Module mdlGenericFunction
         Dim tot As String = CDbl(tempo) * CDbl(p)
         Return FormattaInEuro(tot)
     End Function
-    Public Function FormattaInOreMinuti(ByVal str_Renamed As String, Optional ByVal bSecondi As Object = Nothing) As String
-        If String.IsNullOrEmpty(str_Renamed) Then Return String.Empty
-        If Len(str_Renamed) < 3 Then str_Renamed &= SEPARATORE_ORARIO & "00"
+    Public Function FormattaInOreMinuti(ByVal orario As String, Optional ByVal bSecondi As Object = Nothing) As String
+        If String.IsNullOrEmpty(orario) Then Return String.Empty
+        If Len(orario) < 3 Then orario &= SEPARATORE_ORARIO & "00"
         If IsNothing(bSecondi) Then
-            Return FormatDateTime(ConvertiDataOra(str_Renamed), DateFormat.ShortTime)
+            Return FormatDateTime(ConvertiDataOra(orario), DateFormat.ShortTime)
         Else
-            Return FormatDateTime(ConvertiDataOra(str_Renamed), DateFormat.LongTime)
+            Return FormatDateTime(ConvertiDataOra(orario), DateFormat.LongTime)
         End If
     End Function
     Public Sub ControllaInserimentoEuro(ByRef KeyAscii As Short, ByRef obj As Object)

@@ -112,13 +112,13 @@ Module mdlGenericFunction
     ''' <summary>
     ''' Ritorna la stringa senza l'ultimo carattere come richiesto
     ''' </summary>
-    ''' <param name="str_Renamed">Stringa in ingresso</param>
+    ''' <param name="testo">Stringa in ingresso</param>
     ''' <param name="nCaratteri">Numero dei caratteri finali da eliminare.</param>
     ''' <returns>Una stringa senza l'ultimo carattere.</returns>
     ''' <remarks>La tutela dei null è già compresa all'interno della funzione stessa, qualora la stringa in ingresso risultasse vuota la funzione ritornerà stringa vuota</remarks>
-    Public Function getStringaSenzaFinale(ByVal str_Renamed As String, ByVal nCaratteri As Short) As String
-        If String.IsNullOrEmpty(str_Renamed) Then Return String.Empty
-        getStringaSenzaFinale = str_Renamed.Substring(0, Len(str_Renamed) - nCaratteri)
+    Public Function getStringaSenzaFinale(ByVal testo As String, ByVal nCaratteri As Short) As String
+        If String.IsNullOrEmpty(testo) Then Return String.Empty
+        getStringaSenzaFinale = testo.Substring(0, Len(testo) - nCaratteri)
     End Function
     ''' <summary>
     ''' Verifica che il periodo indicato in ingresso sia valido, ossia che la data INIZIO sia MINORE dalla data FINE
@@ -148,15 +148,15 @@ Module mdlGenericFunction
     ''' <summary>
     ''' Formatta un numero con due posizioni decimali
     ''' </summary>
-    ''' <param name="val_Renamed">Valore da formattare in formato euro.</param>
+    ''' <param name="valore">Valore da formattare in formato euro.</param>
     ''' <returns>Ritorna la stringa formatta, indipendentemente dal input in ingresso.</returns>
     ''' <remarks>Non vengono tutelate tutte e tre le formattazioni quali date, orari e date con orari</remarks>
-    Public Function FormattaInEuro(ByVal val_Renamed As Object) As String
-        If TypeOf val_Renamed Is Field Then
-            val_Renamed = Nullo(val_Renamed)
+    Public Function FormattaInEuro(ByVal valore As Object) As String
+        If TypeOf valore Is Field Then
+            valore = Nullo(valore)
         End If
-        val_Renamed = VuotoNumero(val_Renamed)
-        Return FormatNumber(CStr(val_Renamed), 2)
+        valore = VuotoNumero(valore)
+        Return FormatNumber(CStr(valore), 2)
     End Function
     ''' <summary>
     ''' Formatta una data
@@ -506,19 +506,19 @@ Module mdlGenericFunction
     ''' <summary>
     ''' Formatta la stringa
     ''' </summary>
-    ''' <param name="str_Renamed">Stringa</param>
+    ''' <param name="orario">Stringa</param>
     ''' <param name="bSecondi"></param>
     ''' <returns>Ritorna la stringa</returns>
     ''' <remarks></remarks>
-    Public Function FormattaInOreMinuti(ByVal str_Renamed As String, Optional ByVal bSecondi As Object = Nothing) As String
-        If String.IsNullOrEmpty(str_Renamed) Then Return String.Empty
-        If Len(str_Renamed) < 3 Then
-            str_Renamed = str_Renamed & ".00"
+    Public Function FormattaInOreMinuti(ByVal orario As String, Optional ByVal bSecondi As Object = Nothing) As String
+        If String.IsNullOrEmpty(orario) Then Return String.Empty
+        If Len(orario) < 3 Then
+            orario = orario & ".00"
         End If
         If IsNothing(bSecondi) Then
-            Return FormatDateTime(CDate(str_Renamed), DateFormat.ShortTime)
+            Return FormatDateTime(CDate(orario), DateFormat.ShortTime)
         Else
-            Return FormatDateTime(CDate(str_Renamed), DateFormat.LongTime)
+            Return FormatDateTime(CDate(orario), DateFormat.LongTime)
         End If
     End Function
     ''' <summary>
