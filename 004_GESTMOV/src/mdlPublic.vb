@@ -47,7 +47,7 @@ Module mdlPublic
             Case 0, 1, 2, 3
                 tipo += 10
         End Select
-        getStampaRicevuta(strTitolo, CLng(id), tipo, nTab, strTab)
+        getStampaRicevuta(strTitolo, id, tipo, nTab, strTab)
     End Sub
 
     ''' <summary>
@@ -70,7 +70,7 @@ Module mdlPublic
         Dim strSql As String
         Dim nTotale As Double
         Dim nAcconti As Double
-        Dim strTab() As Int16
+        Dim vtNTab() As Int16
         Dim i As Int16
         Dim lswRig As ListViewItem
 
@@ -108,11 +108,11 @@ Module mdlPublic
             End If
 
             i += 1
-            ' ReDim Preserve grows the array by one each row. After 3 modules strTab has indices 0
+            ' ReDim Preserve grows the array by one each row. After 3 modules vtNTab has indices 0
             ' to 3, and index 0 is unused.
-            ReDim Preserve strTab(i)
+            ReDim Preserve vtNTab(i)
 
-            strTab(i) = rs.Fields("nTab").Value
+            vtNTab(i) = rs.Fields("nTab").Value
 
             rs.MoveNext()
         Next
@@ -132,7 +132,7 @@ Module mdlPublic
                     nTotale = 0
 
                     ' SUM over no rows gives an empty result, which is mapped to 0.
-                    risultato = getCampoDaRs("tblTotali", "cod_cli=" & idcliente & " and nTab=" & strTab(j + 1), "SUM(totale)")
+                    risultato = getCampoDaRs("tblTotali", "cod_cli=" & idcliente & " and nTab=" & vtNTab(j + 1), "SUM(totale)")
                     nTotGen = IIf(Vuoto(risultato) = "", 0, risultato)
 
                     If lstView.Items(j).SubItems.Count > 1 Then
@@ -143,7 +143,7 @@ Module mdlPublic
                     End If
 
                     If Not IsNothing(bAcconti) Then
-                        risultato = getCampoDaRs("tblAcconti", "cod_cli=" & idcliente & " and nTab=" & strTab(j + 1), "SUM(acconto)")
+                        risultato = getCampoDaRs("tblAcconti", "cod_cli=" & idcliente & " and nTab=" & vtNTab(j + 1), "SUM(acconto)")
                         nTotTemp = IIf(Vuoto(risultato) = "", 0, risultato)
                         If lstView.Items(j).SubItems.Count > 2 Then
                             nTotTemp = nTotTemp + FormattaInEuro(VuotoNumero(lstView.Items(j).SubItems(2).Text))
@@ -170,7 +170,7 @@ Module mdlPublic
                 If Not IsNothing(idprog) Then
 
                     ' The all-customers totals skip rows whose totale is an empty string.
-                    risultato = getCampoDaRs("tblTotali", "totale<>'' and nTab=" & strTab(j + 1), "SUM(totale)")
+                    risultato = getCampoDaRs("tblTotali", "totale<>'' and nTab=" & vtNTab(j + 1), "SUM(totale)")
                     nTotGen = IIf(Vuoto(risultato) = "", 0, risultato)
 
                     If lstView.Items(j).SubItems.Count > 1 Then
@@ -181,7 +181,7 @@ Module mdlPublic
                     End If
 
                     If Not IsNothing(bAcconti) Then
-                        risultato = getCampoDaRs("tblAcconti", "acconto<>'' and nTab=" & strTab(j + 1), "SUM(acconto)")
+                        risultato = getCampoDaRs("tblAcconti", "acconto<>'' and nTab=" & vtNTab(j + 1), "SUM(acconto)")
                         nTotTemp = IIf(Vuoto(risultato) = "", 0, risultato)
 
 
@@ -211,7 +211,7 @@ Module mdlPublic
         Dim strSql As String
         Dim nTotale As Double
         Dim nAcconti As Double
-        Dim strTab() As Int16
+        Dim vtNTab() As Int16
         Dim i As Int16
 
 
@@ -246,11 +246,11 @@ Module mdlPublic
                     .Rows(nConta).Cells(0).Tag = rs.Fields("id").Value
                 End If
                 i += 1
-                ' strTab is 1-based: index 0 is never filled, and grid row j maps to strTab(j +
+                ' vtNTab is 1-based: index 0 is never filled, and grid row j maps to vtNTab(j +
                 ' 1).
-                ReDim Preserve strTab(i)
+                ReDim Preserve vtNTab(i)
 
-                strTab(i) = rs.Fields("nTab").Value
+                vtNTab(i) = rs.Fields("nTab").Value
 
                 rs.MoveNext()
             Next
@@ -278,11 +278,11 @@ Module mdlPublic
                         nTotTemp = 0
                         nTotGen = 0
 
-                        risultato = getCampoDaRs("tblTotali", "cod_cli=" & idcliente & " and nTab=" & strTab(j + 1), "SUM(totale)")
+                        risultato = getCampoDaRs("tblTotali", "cod_cli=" & idcliente & " and nTab=" & vtNTab(j + 1), "SUM(totale)")
                         nTotGen = IIf(Vuoto(risultato) = "", 0, risultato)
 
                         'CALCOLO L'ABBUONO
-                        risultato = getCampoDaRs("tblTotali", "cod_cli=" & idcliente & " and nTab=" & strTab(j + 1), "SUM(abbuono)")
+                        risultato = getCampoDaRs("tblTotali", "cod_cli=" & idcliente & " and nTab=" & vtNTab(j + 1), "SUM(abbuono)")
                         nTotTemp = IIf(Vuoto(risultato) = "", 0, risultato)
 
                         ' Values already in the cells are added, so a grid that was not cleared
@@ -295,7 +295,7 @@ Module mdlPublic
                         .Rows(j).Cells(4).Value = FormattaInEuro(nTotTemp) 'metto nella cella il valore dell'abbuono totale per il cliente
                         If Not IsNothing(bAcconti) Then
 
-                            risultato = getCampoDaRs("tblAcconti", "cod_cli=" & idcliente & " and nTab=" & strTab(j + 1), "SUM(acconto)")
+                            risultato = getCampoDaRs("tblAcconti", "cod_cli=" & idcliente & " and nTab=" & vtNTab(j + 1), "SUM(acconto)")
                             nAcconti = IIf(Vuoto(risultato) = "", 0, risultato)
                             nAcconti += FormattaInEuro(VuotoNumero(.Rows(j).Cells(2).Value))
                             .Rows(j).Cells(2).Value = FormattaInEuro(nAcconti)
@@ -314,10 +314,10 @@ Module mdlPublic
                     End If
 
                     If Not IsNothing(idprog) Then
-                        risultato = getCampoDaRs("tblTotali", "totale<>'' and nTab=" & strTab(j + 1), "SUM(totale)")
+                        risultato = getCampoDaRs("tblTotali", "totale<>'' and nTab=" & vtNTab(j + 1), "SUM(totale)")
                         nTotGen = IIf(Vuoto(risultato) = "", 0, risultato)
 
-                        risultato = getCampoDaRs("tblTotali", "totale<>'' and nTab=" & strTab(j + 1), "SUM(abbuono)")
+                        risultato = getCampoDaRs("tblTotali", "totale<>'' and nTab=" & vtNTab(j + 1), "SUM(abbuono)")
                         nTotTemp = IIf(Vuoto(risultato) = "", 0, risultato)
 
                         nTotGen += FormattaInEuro(VuotoNumero(.Rows(j).Cells(1).Value))
@@ -329,7 +329,7 @@ Module mdlPublic
 
                         'fine abbuono
                         If Not IsNothing(bAcconti) Then
-                            risultato = getCampoDaRs("tblAcconti", "acconto<>'' and nTab=" & strTab(j + 1), "SUM(acconto)")
+                            risultato = getCampoDaRs("tblAcconti", "acconto<>'' and nTab=" & vtNTab(j + 1), "SUM(acconto)")
                             nAcconti = IIf(Vuoto(risultato) = "", 0, risultato)
 
                             ' In the all-customers branch, deposits overwrite the cell rather than
@@ -758,7 +758,7 @@ Module mdlPublic
     ''' indices 1 to 3 only.
     ''' </summary>
     Public Sub calcolaPeriodoPrenotazione(ByRef data1 As Object, ByRef data2 As Object, ByRef nBassa As Object, ByRef nMedia As Object, ByRef nAlta As Object, ByRef nTot As Object)
-        Dim strStagione As Int16
+        Dim nStagione As Int16
         Dim dataPren1 As Date
         Dim dataPren2 As Date
         Dim bDivisione As Boolean
@@ -781,13 +781,13 @@ Module mdlPublic
         'Stagionali
         If Not bRsEOF("Select * from tblStagioni where nTab=" & nTabSelezionato & " order by idstagione", True) Then
             rs2.MoveFirst()
-            strStagione = 1
+            nStagione = 1
             Do
                 ' The days counted so far are passed in. Counting stops as soon as contaGiorni
                 ' sets bDivisione.
                 nParBassa = contaGiorni(rs2.Fields("dal1"), rs2.Fields("al1"), dataPren1, dataPren2, nTotGiorni, bDivisione)
                 nTotGiorni += nParBassa
-                nGiorni(strStagione) = nParBassa
+                nGiorni(nStagione) = nParBassa
                 If bDivisione Then
                     Exit Do
                 End If
@@ -795,13 +795,13 @@ Module mdlPublic
                 nTotGiorni += nParMedia
                 ' A season's days are the sum of both its periods. For example, 2 days in dal1-al1
                 ' plus 3 in dal2-al2 gives 5.
-                nGiorni(strStagione) = nParBassa + nParMedia
+                nGiorni(nStagione) = nParBassa + nParMedia
                 If bDivisione Then
                     Exit Do
                 End If
                 rs2.MoveNext()
-                strStagione += 1
-            Loop Until strStagione > 3 Or rs2.EOF
+                nStagione += 1
+            Loop Until nStagione > 3 Or rs2.EOF
 
             ' The targets are late-bound and must expose a text property. data1 and data2 must
             ' expose Value.
@@ -1122,15 +1122,15 @@ Module mdlPublic
     ''' </summary>
     Public Sub ClickRiepilogo(ByVal nR As Int32, ByRef frm As Form, ByRef msRiep As DataGridView, ByVal nTab As Int32, ByVal nTipo As tipoMovimenti)
         If nTipo = tipoMovimenti.PRENOTAZIONE Then
-            Dim strTab As Int32
-            strTab = nTabSelezionato
+            Dim nTabPrecedente As Int32
+            nTabPrecedente = nTabSelezionato
             nTabSelezionato = nTab
 
             With msRiep
                 visualizzaPacchetto(frm, msRiep, .Item(10, nR).Value, getCampoDaRs("tblListino", "idlistino=" & .Item(10, nR).Value, "idrif"), 3)
             End With
 
-            nTabSelezionato = strTab
+            nTabSelezionato = nTabPrecedente
         End If
     End Sub
 
