@@ -27,10 +27,7 @@ Friend Class frmAcconti
 		Dim risultato As Short
 		Dim msgTesto As String
 		Dim risposta As Short
-		Dim strSaldato As Short
-		Dim oPrenota As Object
 		Dim nTabDestinazione, i As Short
-		Dim nSposta As Boolean
 		
 		'Controllo se il credito a disposizione
 		'è maggiore dell'acconto da versare
@@ -66,8 +63,7 @@ Friend Class frmAcconti
 						' spostaCredito as type 3.
 						versato.Text = saldo.text 'SALDO LA PARTE CORRENTE...
 						nTabDestinazione = getIndiceProg(CStr(ntipo)) 'VISUALIZZO LA TAB CORRENTE....
-						nSposta = True
-						spostaCredito(nTabDestinazione, nSposta, nTabCorrente, Math.Abs(resto), 3, cod_cli, Nothing)
+						spostaCredito(nTabDestinazione, True, nTabCorrente, Math.Abs(resto), 3, cod_cli, Nothing)
 						
 						' If the operation button is disabled at this point, 2 tells
 						' ConfermaAcconto not to insert the payment again.
