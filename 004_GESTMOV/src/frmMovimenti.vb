@@ -455,13 +455,13 @@ Friend Class frmMovimenti
             ' Movement types 1 to 4 map to ntipo 10 to 13. Index 0 adds no type filter.
             Select Case nTipoMov
                 Case 1 'ORDINI
-                    filtroTipo = " AND ntipo=" & 10
+                    filtroTipo = " AND ntipo=" & tipoMovimenti.PRENOTAZIONE
                 Case 2 'NOLEGGI
-                    filtroTipo = " AND ntipo=" & 11
+                    filtroTipo = " AND ntipo=" & tipoMovimenti.NOLEGGIO
                 Case 3 'INGRESSI
-                    filtroTipo = " AND ntipo=" & 12
+                    filtroTipo = " AND ntipo=" & tipoMovimenti.INGRESSO
                 Case 4 'ATTIVITA' / CORSI
-                    filtroTipo = " AND ntipo=" & 13
+                    filtroTipo = " AND ntipo=" & tipoMovimenti.ISCRIZIONE_ATTIVITA
             End Select
 
             ' The # delimiters are the Access/Jet date literal syntax, so the dates must come from

@@ -289,7 +289,7 @@ Module mdlXQuery
                                         getCampoDaRs("tblAcconti", "cod_cli=" & CType(rs.Fields("cod_cli").Value, String) _
                                         & " AND idpren=" & CType(rs.Fields("idnoleggio").Value, String) & " AND nTab=" & _
                                         idLstProgramma & " AND ntipo=" & tipoMovimenti.NOLEGGIO, "SUM(acconto)", Nothing, Nothing), Nullo(rs.Fields("totale")) _
-                                        , CType(rs.Fields("saldato").Value, String), mdlParametriDaMain.vtStrMovimenti(0, 11), _
+                                        , CType(rs.Fields("saldato").Value, String), mdlParametriDaMain.vtStrMovimenti(0, tipoMovimenti.NOLEGGIO), _
                                         CStr(rs.Fields("idnoleggio").Value), tipoMovimenti.NOLEGGIO, "", "", idx, CType(rs.Fields("cod_cli").Value, String), _
                        getCampoDaRs("tblTotali", "cod_cli=" & CType(rs.Fields("cod_cli").Value, String) _
                         & " AND idpren=" & CType(rs.Fields("idnoleggio").Value, Long) & " AND nTab=" & idLstProgramma & " AND ntipo=" & _
@@ -339,7 +339,7 @@ Module mdlXQuery
                                         getCampoDaRs("tblAcconti", "cod_cli=" & rs.Fields("cod_cli").Value _
                                         & " AND idpren=" & rs.Fields("idingresso").Value & " AND nTab=" & idLstProgramma & " AND ntipo=" & _
                                         tipoMovimenti.INGRESSO, "SUM(acconto)", Nothing, Nothing), Nullo(rs.Fields("prezzo")) _
-                                        , CType(rs.Fields("saldato").Value, String), mdlParametriDaMain.vtStrMovimenti(0, 12), _
+                                        , CType(rs.Fields("saldato").Value, String), mdlParametriDaMain.vtStrMovimenti(0, tipoMovimenti.INGRESSO), _
                                         CStr(rs.Fields("idingresso").Value), tipoMovimenti.INGRESSO, "", "", idx, CType(rs.Fields("cod_cli").Value, String), _
                        getCampoDaRs("tblTotali", "cod_cli=" & CType(rs.Fields("cod_cli").Value, String) _
                         & " AND idpren=" & CType(rs.Fields("idingresso").Value, Long) & " AND nTab=" & idLstProgramma & " AND ntipo=" & _

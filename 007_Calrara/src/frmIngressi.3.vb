@@ -175,13 +175,13 @@ Partial Friend Class frmIngressi
 
     Private Sub ApriManualmenteVarco()
         If strCodice = "" Then
-            ' 9999 is passed both when no client is loaded and when the client has no fingerprint
+            ' ID_IMPRONTA_INGRESSO_MANUALE is passed both when no client is loaded and when the client has no fingerprint
             ' id.
-            AttivaIngressoUscitaManuale(9999)
+            AttivaIngressoUscitaManuale(ID_IMPRONTA_INGRESSO_MANUALE)
         Else
             Dim id As String = getIdImprontaFromCliente(strCodice)
             If String.IsNullOrEmpty(id) Then
-                AttivaIngressoUscitaManuale(9999)
+                AttivaIngressoUscitaManuale(ID_IMPRONTA_INGRESSO_MANUALE)
             Else
                 AttivaIngressoUscitaManuale(id)
             End If
@@ -248,8 +248,8 @@ Partial Friend Class frmIngressi
         eseguiQuery("DELETE FROM tblIngressi WHERE idingresso=" & idIngresso & " and nTab=" & nTabSelezionato)
         ' Rows with type 12 keyed by this entry id are removed from tblTotali, so the totals
         ' follow the deleted entry.
-        eseguiQuery("DELETE FROM tblTotali WHERE idpren=" & idIngresso & " and ntipo=" & 12 & " and nTab=" & nTabSelezionato)
-        eseguiQuery("DELETE FROM tblIngressiGiornalieri WHERE idpren=" & idIngresso & " and tipopren=" & 12)
+        eseguiQuery("DELETE FROM tblTotali WHERE idpren=" & idIngresso & " and ntipo=" & tipoMovimenti.INGRESSO & " and nTab=" & nTabSelezionato)
+        eseguiQuery("DELETE FROM tblIngressiGiornalieri WHERE idpren=" & idIngresso & " and tipopren=" & tipoMovimenti.INGRESSO)
     End Sub
 
     Private Sub stampaRicevuta()

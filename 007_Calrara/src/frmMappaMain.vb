@@ -345,7 +345,7 @@ Public Class frmMappaMain
         Dim opz As Short
 
         If Me.objSelezionato.CodicePrenotazione = "" OrElse CDbl(Me.objSelezionato.CodicePrenotazione) = 0 Then Exit Sub
-        st = "RICEVUTA '" & vtStrMovimenti(0, 10) & "' DEL " & getFormatoData(Now, Nothing)
+        st = "RICEVUTA '" & vtStrMovimenti(0, tipoMovimenti.PRENOTAZIONE) & "' DEL " & getFormatoData(Now, Nothing)
         idpren = CInt(Me.objSelezionato.CodicePrenotazione)
         opz = 0 'secondo intestazione
         stampaReportRicevuta(st, idpren, opz)

@@ -1212,7 +1212,7 @@ Module mdlImpronte
                             If strAllePren = "" Then
                                 strAllePren = vtOrariApplicazioni(rsStatus.Tables(0).Rows(i)("nTab") - 1, 1)
                             End If
-                            vtBloccati(contIngressi) = strAppoCliente & ",'" & strDalleSql & "','" & strAllePren & "'," & strIDUtenteLoggato & "," & rsStatus.Tables(0).Rows(i)("idpren").ToString & ",'" & getStringaXSql(strID) & "','" & getStringaXSql(rsStatus.Tables(0).Rows(i)("noteBlocco").ToString) & "'," & bNotModif & "," & nProg & "," & 10 & ",#" & getFormatoData(Now.ToShortDateString, True) & "#"
+                            vtBloccati(contIngressi) = strAppoCliente & ",'" & strDalleSql & "','" & strAllePren & "'," & strIDUtenteLoggato & "," & rsStatus.Tables(0).Rows(i)("idpren").ToString & ",'" & getStringaXSql(strID) & "','" & getStringaXSql(rsStatus.Tables(0).Rows(i)("noteBlocco").ToString) & "'," & bNotModif & "," & nProg & "," & tipoMovimenti.PRENOTAZIONE & ",#" & getFormatoData(Now.ToShortDateString, True) & "#"
 
                             strQueryInsert = getQueryInsertIngressoGiornaliero(False, nProg)
                             eseguiQuery(strQueryInsert & "(" & vtBloccati(contIngressi) & ")")

@@ -1124,7 +1124,7 @@ fine:
         eseguiQuery("DELETE FROM tblPrenotazioniPosti " & strWHERE)
         eseguiQuery("DELETE FROM tblTotali " & strWHERE & " and ntipo=10 and nTab=" & nTabSelezionato)
         eseguiQuery("DELETE FROM tblSconti " & strWHERE)
-        eseguiQuery("DELETE FROM tblIngressiGiornalieri WHERE idpren=" & id & " and tipopren=" & 10)
+        eseguiQuery("DELETE FROM tblIngressiGiornalieri WHERE idpren=" & id & " and tipopren=" & tipoMovimenti.PRENOTAZIONE)
         If bTutto Then
             eseguiQuery("DELETE FROM tblPrenotazioniArticoli " & strWHERE)
         End If

@@ -121,7 +121,7 @@ Module mdlXQueryRidotto
                     lastId = Dr.Item("id")
                     ' saldato is checked against both 1 and True so that numeric and boolean
                     ' columns both read as settled.
-                    ScriviInGriglia(ms, getCampoDaRs("tblClienti", "cod_cli=" & Dr.Item("cod_cli"), "nome,cognome", True, Nothing), Dr.Item("dataiscrizione"), Dr.Item("dal"), Dr.Item("al"), getCampoDaRs("tblAcconti", "cod_cli=" & Dr.Item("cod_cli") & " AND idpren=" & Dr.Item("id") & " AND nTab=" & idLstProgramma & " AND ntipo=" & tipoMovimenti.ISCRIZIONE_ATTIVITA, "SUM(acconto)", Nothing, Nothing), FormattaInEuro(VuotoNumero(Dr.Item("totale"))), IIf(Dr.Item("saldato") = 1 Or Dr.Item("saldato") = True, "SI", "NO"), vtStrMovimenti(0, 13), Dr.Item("id"), tipoMovimenti.ISCRIZIONE_ATTIVITA, "", "")
+                    ScriviInGriglia(ms, getCampoDaRs("tblClienti", "cod_cli=" & Dr.Item("cod_cli"), "nome,cognome", True, Nothing), Dr.Item("dataiscrizione"), Dr.Item("dal"), Dr.Item("al"), getCampoDaRs("tblAcconti", "cod_cli=" & Dr.Item("cod_cli") & " AND idpren=" & Dr.Item("id") & " AND nTab=" & idLstProgramma & " AND ntipo=" & tipoMovimenti.ISCRIZIONE_ATTIVITA, "SUM(acconto)", Nothing, Nothing), FormattaInEuro(VuotoNumero(Dr.Item("totale"))), IIf(Dr.Item("saldato") = 1 Or Dr.Item("saldato") = True, "SI", "NO"), vtStrMovimenti(0, tipoMovimenti.ISCRIZIONE_ATTIVITA), Dr.Item("id"), tipoMovimenti.ISCRIZIONE_ATTIVITA, "", "")
                 End If
             Next
             ds.Clear()
