@@ -567,10 +567,10 @@ Friend Class frmSceltaOrario
             _cmbFascia_2.Text = tmpDa2.ToString.PadLeft(2, "0")
             _cmbFascia_3.Text = tmpA2.ToString.PadLeft(2, "0")
         Else
-            _cmbFascia_0.Text = CStr(itmpDa1).ToString.PadLeft(2, "0")
-            _cmbFascia_1.Text = CStr(itmpA1).ToString.PadLeft(2, "0")
-            _cmbFascia_2.Text = CStr(itmpDa2).ToString.PadLeft(2, "0")
-            _cmbFascia_3.Text = CStr(itmpA2).ToString.PadLeft(2, "0")
+            _cmbFascia_0.Text = itmpDa1.PadLeft(2, "0")
+            _cmbFascia_1.Text = itmpA1.PadLeft(2, "0")
+            _cmbFascia_2.Text = itmpDa2.PadLeft(2, "0")
+            _cmbFascia_3.Text = itmpA2.PadLeft(2, "0")
         End If
 
         ' Called directly to highlight the first field and start keypad entry there.
