@@ -9,7 +9,7 @@ Partial Friend Class frmListino
     Public tmpStringaId As String = ""
 
     Public strListinoSelezionato As String = ""
-    Public strListinoSelezionatoID As Integer = 0
+    Public idListinoSelezionato As Integer = 0
 
     ''' <summary>
     ''' The debugger steps over this constructor instead of stopping inside it.

@@ -81,7 +81,7 @@ Partial Friend Class frmListino
         End If
         Select Case n
             Case 0
-                If strListinoSelezionatoID = 0 Then
+                If idListinoSelezionato = 0 Then
                     MessageBox.Show("Selezionare un listino!", "LISTINO NON SELEZIONATO", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return
                 End If
@@ -111,7 +111,7 @@ Partial Friend Class frmListino
 
     Private Sub Toolbar1_ButtonClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Toolbar1_Button1.Click, _Toolbar1_Button3.Click, _Toolbar1_Button6.Click, ToolStripButton1.Click, ToolStripButton2.Click, ToolStripButton3.Click, ToolStripButton4.Click
         Dim strTag As String = CStr(DirectCast(eventSender, ToolStripItem).Tag)
-        If strTag <> "aggiorna" And strTag <> "nuovo" And strListinoSelezionatoID = 0 Then
+        If strTag <> "aggiorna" And strTag <> "nuovo" And idListinoSelezionato = 0 Then
             MessageBox.Show("Selezionare un listino!", "LISTINO NON SELEZIONATO", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
@@ -127,17 +127,17 @@ Partial Friend Class frmListino
             Case "modifica"
                 bNew = False
                 txtNomeListino.Text = strListinoSelezionato
-                chkLstAttivo.Checked = CBool(EseguiQueryParametri("SELECT bAttivo FROM tblListaListini WHERE id=@p0 AND nTab=@p1", strListinoSelezionatoID, nTabSelezionato).Rows(0)(0))
+                chkLstAttivo.Checked = CBool(EseguiQueryParametri("SELECT bAttivo FROM tblListaListini WHERE id=@p0 AND nTab=@p1", idListinoSelezionato, nTabSelezionato).Rows(0)(0))
                 mostraPanListino(True)
             Case "copia"
-                If New frmListinoNuovo().visualizza(frmListinoNuovo.tipoApertureForm.COPIA_LISTINO, strListinoSelezionatoID) Then caricaListini()
+                If New frmListinoNuovo().visualizza(frmListinoNuovo.tipoApertureForm.COPIA_LISTINO, idListinoSelezionato) Then caricaListini()
             Case "elimina"
                 If MessageBox.Show("Eliminare il listino '" & strListinoSelezionato & "' e tutte le sue voci?", "ATTENZIONE!!!", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
-                    eliminaListino(strListinoSelezionatoID)
+                    eliminaListino(idListinoSelezionato)
                     caricaListini()
                 End If
             Case "stampa", "esporta"
-                CaricaListinoArticolo(dgvListino, "", strListinoSelezionatoID, "", True, True)
+                CaricaListinoArticolo(dgvListino, "", idListinoSelezionato, "", True, True)
                 If strTag = "stampa" Then
                     StampaGriglia(dgvListino, "LISTINO " & strListinoSelezionato)
                 Else
@@ -150,13 +150,13 @@ Partial Friend Class frmListino
     Friend Sub caricaListini()
         mostraPanListino(False)
         CaricaGrigliaListini(gridListaListini)
-        strListinoSelezionato = "" : strListinoSelezionatoID = 0
+        strListinoSelezionato = "" : idListinoSelezionato = 0
         lblSelezioni.Text = ""
     End Sub
 
     Private Sub gridListaListini_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles gridListaListini.CellClick
         If e.RowIndex < 0 Then Return
-        strListinoSelezionatoID = CInt(gridListaListini.Item(0, e.RowIndex).Value)
+        idListinoSelezionato = CInt(gridListaListini.Item(0, e.RowIndex).Value)
         strListinoSelezionato = CStr(gridListaListini.Item(1, e.RowIndex).Value)
         lblSelezioni.Text = strListinoSelezionato
     End Sub
@@ -183,17 +183,17 @@ Partial Friend Class frmListino
             Return False
         End If
         Dim t As DataTable = EseguiQueryParametri("SELECT id FROM tblListaListini WHERE descrizione=@p0 AND nTab=@p1", nome, nTabSelezionato)
-        If t.Rows.Count > 0 AndAlso (bNew OrElse CInt(t.Rows(0)(0)) <> strListinoSelezionatoID) Then
+        If t.Rows.Count > 0 AndAlso (bNew OrElse CInt(t.Rows(0)(0)) <> idListinoSelezionato) Then
             MessageBox.Show("Esiste già un listino con lo stesso nome! Cambiarlo e riprovare!", "NOME GIA' PRESENTE", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If
         If bAttivo Then EseguiQueryParametri("UPDATE tblListaListini SET bAttivo=false WHERE nTab=@p0", nTabSelezionato)
         If bNew Then
             Dim maxId As Object = EseguiQueryParametri("SELECT max(id) FROM tblListaListini WHERE nTab=@p0", nTabSelezionato).Rows(0)(0)
-            strListinoSelezionatoID = IIf(IsDBNull(maxId), 0, maxId) + 1
-            EseguiQueryParametri("INSERT INTO tblListaListini (id, dataCreazione, nTab) VALUES (@p0, @p1, @p2)", strListinoSelezionatoID, Now.Date, nTabSelezionato)
+            idListinoSelezionato = IIf(IsDBNull(maxId), 0, maxId) + 1
+            EseguiQueryParametri("INSERT INTO tblListaListini (id, dataCreazione, nTab) VALUES (@p0, @p1, @p2)", idListinoSelezionato, Now.Date, nTabSelezionato)
         End If
-        EseguiQueryParametri("UPDATE tblListaListini SET descrizione=@p0, bAttivo=@p1 WHERE id=@p2 AND nTab=@p3", nome, bAttivo, strListinoSelezionatoID, nTabSelezionato)
+        EseguiQueryParametri("UPDATE tblListaListini SET descrizione=@p0, bAttivo=@p1 WHERE id=@p2 AND nTab=@p3", nome, bAttivo, idListinoSelezionato, nTabSelezionato)
         Return True
     End Function
 
@@ -228,7 +228,7 @@ Partial Friend Class frmListino
     Friend Sub caricaVociArticoli()
         idVoceListino = 0 : txtVoceListinoSelezionata.Text = ""
         DisegnaGrigliaListino(dgvListino, False)
-        If tmpIdArticolo <> "" Then CaricaListinoArticolo(dgvListino, getStringaFiltri(), strListinoSelezionatoID, tmpIdArticolo, False, True)
+        If tmpIdArticolo <> "" Then CaricaListinoArticolo(dgvListino, getStringaFiltri(), idListinoSelezionato, tmpIdArticolo, False, True)
     End Sub
 
     Private Function getStringaFiltri() As String
@@ -525,7 +525,7 @@ Partial Friend Class frmListino
         End If
         EseguiQueryParametri("UPDATE tblListino SET idrif=@p0, descrizione=@p1, idarticolo=@p2, quantita=@p3, bore=@p4, ore=@p5, bfascia=@p6, idfascia=@p7, bgiorno=@p8, giorno=@p9, " &
                              "bformula=@p10, idformula=@p11, bsettore=@p12, idsettore=@p13, bpacco=@p14, bprezzofisso=@p15, prezzo1=@p16, prezzo2=@p17, prezzo3=@p18 WHERE idlistino=@p19",
-                             strListinoSelezionatoID, txtArticolo.Text, tmpStringaId, strQuantita, _chkRegole_0.Checked, IIf(_chkRegole_0.Checked, CInt(Val(cmbOre.Text)), 0),
+                             idListinoSelezionato, txtArticolo.Text, tmpStringaId, strQuantita, _chkRegole_0.Checked, IIf(_chkRegole_0.Checked, CInt(Val(cmbOre.Text)), 0),
                              _chkRegole_1.Checked, IIf(_chkRegole_1.Checked, idCombo(cmbFasciaOraria), 0), _chkRegole_2.Checked And _optG_0.Checked, IIf(_chkRegole_2.Checked And _optG_0.Checked, cmbGiorno.SelectedIndex + 1, 0),
                              _chkRegole_2.Checked And _optG_1.Checked, IIf(_chkRegole_2.Checked And _optG_1.Checked, idCombo(cmbFormule), 0), _chkRegole_3.Checked, IIf(_chkRegole_3.Checked, idCombo(cmbSettore), 0),
                              nPezzi > 1, _chkRegole_4.Checked, FormattaInEuro(_cmbPrezzo_0.Text), FormattaInEuro(_cmbPrezzo_1.Text), FormattaInEuro(_cmbPrezzo_2.Text), idVoceListino)
