@@ -612,19 +612,13 @@ prossimoRecord:
 		
 
 	End Sub
-	Private Sub salvaAccessorio(ByVal str_Renamed As String, ByRef cont As Short, ByRef tipo As Short, ByRef Riga As Short, ByRef colonna As Short)
-		Dim appCont As Short
-		Dim bNewAccessorio As Boolean
-
-        bNewAccessorio = False
-        appCont = cont
-        bNewAccessorio = True
+	Private Sub salvaAccessorio(ByVal visualizzato As String, ByRef cont As Short, ByRef tipo As Short, ByRef Riga As Short, ByRef colonna As Short)
         apriConnessione("Select * from tblSituazioneAccessori", True)
         rs2.AddNew()
 
-        ' This is always true, so cont is incremented before being stored. The caller's counter
-        ' advances by one per saved cell, and the codes of a type start at 1.
-        If cont = appCont Then cont = cont + 1
+        ' cont is incremented before being stored. The caller's counter advances by one per saved
+        ' cell, and the codes of a type start at 1.
+        cont = cont + 1
 
         rs2("cod_accessorio").Value = cont
         rs2("tipo").Value = tipo
@@ -632,7 +626,7 @@ prossimoRecord:
         rs2("colonna").Value = colonna
         rs2("bModificato").Value = 1
         rs2("nTab").Value = nTabSelezionato
-        rs2("visualizzato").Value = str_Renamed
+        rs2("visualizzato").Value = visualizzato
 
         rs2.Update()
 
