@@ -34,52 +34,52 @@ Module mdlSpeech
         If InStr(nota, TAG_SCADENZA_ISCRIZIONE, CompareMethod.Text) Then
             If bIsNumeric Then
                 Dim strDay As String = getScadenzaIscrizione(strNome, "ISCRIZ_SCADENZA")
-                If strDay = "" Then nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "")
+                If strDay = "" Then nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "", Compare:=CompareMethod.Text)
                 Dim nDay As Short = Val(strDay)
 
                 If nDay > 0 Then
                     Select Case nDay
                         Case 1
-                            nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "domani")
+                            nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "domani", Compare:=CompareMethod.Text)
                         Case Else
-                            nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "tra " & nDay & " giorni")
+                            nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "tra " & nDay & " giorni", Compare:=CompareMethod.Text)
                     End Select
                 Else
                     If nDay = 0 Then
-                        nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "oggi", 1)
+                        nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "oggi", 1, Compare:=CompareMethod.Text)
                     Else
                         nota = "Iscrizione scaduta;"
                     End If
                 End If
 
             Else
-                nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "27")
+                nota = Replace(nota, TAG_SCADENZA_ISCRIZIONE, "27", Compare:=CompareMethod.Text)
             End If
         End If
 
         If InStr(nota, TAG_SCADENZA_CERTIFICATO, CompareMethod.Text) Then
             If bIsNumeric Then
                 Dim strDay As String = getScadenzaIscrizione(strNome, "CERT_SCADENZA")
-                If strDay = "" Then nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "")
+                If strDay = "" Then nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "", Compare:=CompareMethod.Text)
                 Dim nDay As Short = Val(strDay)
 
                 If nDay > 0 Then
                     Select Case nDay
                         Case 1
-                            nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "domani")
+                            nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "domani", Compare:=CompareMethod.Text)
                         Case Else
-                            nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "tra " & nDay & " giorni")
+                            nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "tra " & nDay & " giorni", Compare:=CompareMethod.Text)
                     End Select
                 Else
                     If nDay = 0 Then
-                        nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "oggi", 1)
+                        nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "oggi", 1, Compare:=CompareMethod.Text)
                     Else
                         nota = "Certificato scaduto;"
                     End If
                 End If
 
             Else
-                nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "27")
+                nota = Replace(nota, TAG_SCADENZA_CERTIFICATO, "27", Compare:=CompareMethod.Text)
             End If
         End If
 
