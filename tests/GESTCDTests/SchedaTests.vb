@@ -125,32 +125,17 @@ Public Class SchedaTests
                 f.txtNuovoCampoPersonale.Text = "Misura"
                 f.ToolStripButton14.PerformClick()
                 colonne.Add(Valore("select p_misura from tblCampiPersonaliClienti where cod_cli=1"))
-                f.lstCampiPersonali.Items(0).Selected = True
-                f.ToolStripButton13.PerformClick()
-            End Sub)
-        Assert.Equal({"XL", "XL"}, colonne)
-        Assert.Equal(1L, Valore("select count(*) from pragma_table_info('tblCampiPersonaliClienti')"))
-    End Sub
-
-    <Fact>
-    Public Sub CampoPersonaleSvuotatoVieneSalvatoVuoto()
-        ClientiDiProva()
-        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
-            Sub(f As frmClienteDip)
-                f.TabControl1.SelectedTab = f.TabPage5
-                f.txtNuovoCampoPersonale.Text = "Taglia maglia"
-                f.ToolStripButton14.PerformClick()
-                f.lstCampiPersonali.Items(0).Selected = True
-                f.txtValoreCampoPersonale.Text = "XL"
-                f.btnConfermaCampoPersonale.PerformClick()
-                f._Toolbar1_Button3.PerformClick()
                 f.lstCampiPersonali.Items(0).Selected = False
                 f.lstCampiPersonali.Items(0).Selected = True
                 f.txtValoreCampoPersonale.Text = ""
                 f.btnConfermaCampoPersonale.PerformClick()
                 f._Toolbar1_Button3.PerformClick()
+                colonne.Add(Valore("select p_misura from tblCampiPersonaliClienti where cod_cli=1"))
+                f.lstCampiPersonali.Items(0).Selected = True
+                f.ToolStripButton13.PerformClick()
             End Sub)
-        Assert.Equal("", Valore("select p_taglia_maglia from tblCampiPersonaliClienti where cod_cli=1"))
+        Assert.Equal({"XL", "XL", ""}, colonne)
+        Assert.Equal(1L, Valore("select count(*) from pragma_table_info('tblCampiPersonaliClienti')"))
     End Sub
 
     <Fact>
