@@ -13,7 +13,7 @@ Public Class RegoleTests
 
     <Fact>
     Public Sub RegoleAttivatePerUtenteConParametri()
-        Dim visibile As Boolean, errore As String = ""
+        Dim visibile As Boolean, errore As String = "", riletto As String = ""
         Risposte.Enqueue(DialogResult.OK) : Risposte.Enqueue(DialogResult.OK) : Risposte.Enqueue(DialogResult.No)
         Azioni(GetType(frmFiltriIngresso)) = Sub(d)
                                                   Dim f = CType(d, frmFiltriIngresso)
@@ -25,6 +25,13 @@ Public Class RegoleTests
                                                   f.radioGiorniScadenza.Checked = True
                                                   f.txtGiorniScadenza.Text = "30"
                                                   f.cmbCountDownScadenza.Text = "5"
+                                                  f.chkPrivatoPositivo.Checked = False
+                                                  f.chkPrivatoNegativo.Checked = True
+                                                  f.cmdSceltaConfermaModificaRegola.PerformClick()
+                                                  f.chkPrivatoNegativo.Checked = False
+                                                  voce.Selected = True
+                                                  f.cmdSceltaModifica.PerformClick()
+                                                  riletto = f.chkPrivatoPositivo.Checked & "|" & f.chkPrivatoNegativo.Checked
                                                   f.cmdSceltaConfermaModificaRegola.PerformClick()
                                                   f.lstFiltriUtente.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "9").Checked = True
                                                   f.cmdRicercaConferma.PerformClick()
@@ -37,6 +44,8 @@ Public Class RegoleTests
         Assert.True(visibile)
         Assert.Equal("9|1", Valore("select idregola||'|'||bAbilitato from tblRegoleUtenti where idutente=1"))
         Assert.Equal("30|5", mdlINI.CaricaImpostazione("CERT_SCADENZA", "g_scadenza_giornaliera") & "|" & mdlINI.CaricaImpostazione("CERT_SCADENZA", "g_avviso"))
+        Assert.Equal("0|1", Valore("select abs(p.bPrivato)||'|'||abs(n.bPrivato) from tblRegoleNote p, tblRegoleNote n where p.idregola=9 and n.idregola=9 and p.bPositivo=1 and n.bPositivo=0"))
+        Assert.Equal("False|True", riletto)
     End Sub
 
     <Fact>
@@ -111,32 +120,6 @@ Public Class RegoleTests
         Assert.Contains("Nessun ingresso prenotato", mdlImpronte.strMotiviBloccoIngresso)
         Esegui("update tblFiltriIngresso set margine_in=15")
         Assert.True(mdlImpronte.ControllaFiltriIngresso(False, "1", "0001", True))
-    End Sub
-
-    <Fact>
-    Public Sub PrivatoDelMessaggioNegativoSalvatoERiletto()
-        Dim riletto As String = "", errore As String = ""
-        Azioni(GetType(frmFiltriIngresso)) = Sub(d)
-                                                  Dim f = CType(d, frmFiltriIngresso)
-                                                  Try
-                                                  f.lstFiltriUtente.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "9").Selected = True
-                                                  f.cmdSceltaModifica.PerformClick()
-                                                  f.chkPrivatoPositivo.Checked = False
-                                                  f.chkPrivatoNegativo.Checked = True
-                                                  f.cmdSceltaConfermaModificaRegola.PerformClick()
-                                                  f.chkPrivatoNegativo.Checked = False
-                                                  f.lstFiltriUtente.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "9").Selected = True
-                                                  f.cmdSceltaModifica.PerformClick()
-                                                  riletto = f.chkPrivatoPositivo.Checked & "|" & f.chkPrivatoNegativo.Checked
-                                                  f.Close()
-                                                  Catch ex As Exception
-                                                      errore = ex.ToString : f.Close()
-                                                  End Try
-                                              End Sub
-        Con(Sub() Calrara.My.MyProject.Forms.frmFiltriIngresso.visualizza("1", "Amministratore"))
-        Assert.Equal("", errore)
-        Assert.Equal("0|1", Valore("select abs(p.bPrivato)||'|'||abs(n.bPrivato) from tblRegoleNote p, tblRegoleNote n where p.idregola=9 and n.idregola=9 and p.bPositivo=1 and n.bPositivo=0"))
-        Assert.Equal("False|True", riletto)
     End Sub
 
 End Class
