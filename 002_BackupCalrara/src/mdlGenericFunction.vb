@@ -296,8 +296,8 @@ Module mdlGenericFunction
     End Function
 
     Public Sub OrdinaInLstView(lst As ListView, colonna As Short)
-        ' The column only leads back to the same ListView. Each call toggles the direction, and
-        ' Sort uses ListViewItemSorter if set, otherwise item text.
+        ' The column only leads back to the same ListView. Each call toggles the direction and
+        ' sorts the list by the text of column colonna.
         Dim lstView As ListView = lst.Columns(colonna).ListView
         If lstView.Sorting = SortOrder.Ascending Then
             lstView.Sorting = SortOrder.Descending
@@ -305,10 +305,28 @@ Module mdlGenericFunction
             lstView.Sorting = SortOrder.Ascending
         End If
 
+        lstView.ListViewItemSorter = New ComparatoreColonna(colonna, lstView.Sorting)
         lstView.Sort()
 
         lstView = Nothing
     End Sub
+    Private Class ComparatoreColonna
+        Implements System.Collections.IComparer
+        Private ReadOnly col As Integer
+        Private ReadOnly ordine As SortOrder
+        Public Sub New(colonna As Integer, verso As SortOrder)
+            col = colonna
+            ordine = verso
+        End Sub
+        Public Function Compare(x As Object, y As Object) As Integer Implements System.Collections.IComparer.Compare
+            Dim a As ListViewItem = CType(x, ListViewItem)
+            Dim b As ListViewItem = CType(y, ListViewItem)
+            Dim ta As String = If(col < a.SubItems.Count, a.SubItems(col).Text, "")
+            Dim tb As String = If(col < b.SubItems.Count, b.SubItems(col).Text, "")
+            Dim r As Integer = String.Compare(ta, tb)
+            Return If(ordine = SortOrder.Descending, -r, r)
+        End Function
+    End Class
 
 #End Region
 
