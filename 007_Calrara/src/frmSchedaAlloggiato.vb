@@ -106,8 +106,9 @@ Public Class frmSchedaAlloggiato
                 txtLuogoNascita.Text = rs!comune_nascita.Value
                 txtProvNascita.Text = rs!prov_nascita.Value
             Else
-                txtLuogoNascita.Text = ""
+                txtLuogoNascita.Text = rs!stato_nascita.Value
                 txtProvNascita.Text = ""
+                radioLN2.Checked = True
             End If
             txtCittadinanza.Text = rs!Cittadinanza.Value
 
@@ -119,8 +120,9 @@ Public Class frmSchedaAlloggiato
                     txtLuogoResidenza.Text = rs!comune_residenza.Value
                     txtProvResidenza.Text = rs!prov_residenza.Value
                 Else
-                    txtLuogoResidenza.Text = ""
+                    txtLuogoResidenza.Text = rs!stato_residenza.Value
                     txtProvResidenza.Text = ""
+                    radioLR2.Checked = True
                 End If
                 txtIndirizzo.Text = Nullo(rs!Indirizzo)
                 txtTipoDoc.Text = rs!Tipo_Doc.Value
@@ -129,6 +131,9 @@ Public Class frmSchedaAlloggiato
 
 
                 txtProvRDoc.Text = Nullo(rs!prov_rilascio_doc)
+                ' A place of issue abroad is stored without a province, as the police file reads it.
+                radioLD1.Checked = txtProvRDoc.Text <> ""
+                radioLD2.Checked = Not radioLD1.Checked
 
             Else
                 txtLuogoResidenza.Text = ""

@@ -6,7 +6,9 @@ Public Class AlloggiatiTests
 
     <Fact>
     Public Sub NuovoClienteResidenteAlleEsteroRifiutatoSenzaDocumentoPoiSalvatoConOspite()
-        Esegui("insert into tblAlloggiatiSchedeAlloggiati (id,idcliente,nome,cognome,bcapo) values (1,9,'Anna','Bianchi',1)")
+        Esegui("insert into tblClienti (cod_cli,nome,cognome,ndoc) values (9,'Anna','Bianchi','XY987');" &
+               "insert into tblAlloggiatiSchedeAlloggiati values (1,9,'OSPITE SINGOLO','Bianchi','Anna','F','1980-02-03 00:00:00','','','GERMANIA','GERMANIA'," &
+               "'','','FRANCIA','Rue de Paris 1','PASSAPORTO ORDINARIO','XY987','FRANCIA','',1)")
         Dim c As New frmCheck
         Dim rifiutata As Boolean, righePrima As Long = -1, capo As String = ""
         Con(Sub() c.visualizza(True, ""))
@@ -27,6 +29,16 @@ Public Class AlloggiatiTests
         Dim idCliente As Object = Valore("select cod_cli from tblClienti where nome='Mario' and cognome='Rossi' and ndoc='AB123'")
         ' A head guest living abroad keeps the country of residence and the document.
         Assert.Equal(idCliente & "|OSPITE SINGOLO||FRANCIA|AB123|1", Valore("select idcliente||'|'||tipo_alloggiato||'|'||comune_residenza||'|'||stato_residenza||'|'||numero_doc||'|'||bcapo from tblAlloggiatiSchedeAlloggiati where id=2"))
+
+        ' Reopened, the card of a guest born and living abroad, with a document issued abroad, shows
+        ' those places and saves an edited address with them.
+        Con(Of frmSchedaAlloggiato)(Sub() Calrara.My.MyProject.Forms.frmSchedaAlloggiato.visualizza(9, tipoOspite.ALLOGGIATO, 1),
+            Sub(f)
+                f.txtIndirizzo.Text = "Rue de Lyon 2"
+                f.cmdRicercaInserisci.PerformClick()
+                If f.Visible Then f.Close()
+            End Sub)
+        Assert.Equal("|GERMANIA|||FRANCIA|Rue de Lyon 2|FRANCIA||1", Valore("select comune_nascita||'|'||stato_nascita||'|'||comune_residenza||'|'||prov_residenza||'|'||stato_residenza||'|'||indirizzo||'|'||luogo_rilascio_doc||'|'||prov_rilascio_doc||'|'||bcapo from tblAlloggiatiSchedeAlloggiati where id=1"))
 
         ' A companion of the new customer names its head guest and is listed with him for the check IN.
         Con(Of frmSchedaAlloggiato)(AddressOf c.cmdNuovoOspite.PerformClick,
