@@ -83,7 +83,7 @@ Friend Class frmSale
         End If
         Dim sSQL As String = "Select * from tblSale"
         ' A room with no code is also saved as new. The id is never written here, so the code
-        ' shown by nuovo is only a preview.
+        ' shown by nuovo is only a preview; after the save the stored id is shown.
         If bNew = True Or lblCodice.Text = "" Then
             lblCodice.Text = String.Empty
             apriConnessione(sSQL)
@@ -100,6 +100,7 @@ Friend Class frmSale
         rs.Fields("descrizione").Value = txtSala.Text
         rs.Fields("ntab").Value = nTabSelezionato
         rs.Update()
+        lblCodice.Text = rs.Fields("id").Value
         Call chiudiConnessione()
         Call annulla()
     End Sub

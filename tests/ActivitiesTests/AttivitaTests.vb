@@ -10,6 +10,8 @@ Public Class AttivitaTests
                 f._Toolbar1_Button1.PerformClick()
                 f.txtSala.Text = "Sala pesi"
                 f._Toolbar1_Button3.PerformClick()
+                ' Saved again while still shown, the new room is updated, not added twice.
+                f._Toolbar1_Button3.PerformClick()
                 Clic(f.dgvSale, 0, 1)
                 f.txtSala.Text = "Sala corsi"
                 f._Toolbar1_Button3.PerformClick()
