@@ -358,8 +358,8 @@ Public Class frmMappaMain
             'nomi non compositi
             If ObjCercaCliente1.isClienteSelezionato = True Then
                 Dim strNome As String = ObjCercaCliente1.lblNome.Text.Replace("'", "''")
-                ObjCercaCliente1.lblNome.Tag = getCampoDaRs("tblClienti", "nome like '%" & strNome & "%' or cognome like '%" & strNome & "%'", "nome + ' ' + cognome as nominativo", Nothing, Nothing)
-                'se ho trovato nome e cognome eseguo la ricerca sulla mappa
+                ObjCercaCliente1.lblNome.Tag = getCampoDaRs("tblClienti", "nome like '%" & strNome & "%' or cognome like '%" & strNome & "%'", "cod_cli", Nothing, Nothing)
+                'se ho trovato il codice del cliente eseguo la ricerca sulla mappa
                 If IsNumeric(ObjCercaCliente1.lblNome.Tag) = True Then CercaClienteSuMappa(ObjCercaCliente1.lblNome.Tag)
             End If
         End If
@@ -518,7 +518,7 @@ Public Class frmMappaMain
 
             Call VisualizzaFormAttesa(tipoAttesa.Caricamento, "")
 
-            dataTruccata = getFormatoData(.CurrentCell.Value & "/" & .CurrentRow.Index + 1 & "/" & Year(Today), Nothing)
+            dataTruccata = getFormatoData(.CurrentCell.Value & "/" & (.CurrentRow.Index Mod 12) + 1 & "/" & Val(.CurrentRow.Cells(0).Value), Nothing)
             sql = "SELECT DISTINCT tblPrenotazioni.idpren, tblPrenotazioni.dal, tblPrenotazioni.al " &
                 " FROM (tblPrenotazioni INNER JOIN tblPrenotazioniPosti ON tblPrenotazioni.idpren = tblPrenotazioniPosti.idpren) INNER JOIN tblPrenotazioniDate ON tblPrenotazioni.idpren = tblPrenotazioniDate.idpren " &
                 " WHERE " & getQueryDateSelezionateIDInterno(dataTruccata, dataTruccata) &
@@ -577,7 +577,7 @@ Public Class frmMappaMain
             ObjCercaCliente1.lblNome.Tag = .CodiceCliente
 
             'CALENDARIO
-            getCalendarioGrigliaPrenotazioni(.CodiceOggetto, .Tipo_Oggetto)
+            getCalendarioGrigliaPrenotazioni(.Descrizione, .Tipo_Oggetto)
             txtStatoAccessorio.Text = .GetRiepilogoStato
 
             DisegnaECaricaGrigliaSelezionePosti(msSelezionePosti, .CodicePrenotazione, 40)
@@ -847,7 +847,7 @@ Public Class frmMappaMain
         Dim SQLstring As String
 
         If bForzaRidisegnoMappaMain = True Then
-            For Each ctl As Control In panOggettiMappa.Controls
+            For Each ctl As Control In New ArrayList(panOggettiMappa.Controls)
                 ctl.Dispose()
             Next
             panOggettiMappa.Controls.Clear()

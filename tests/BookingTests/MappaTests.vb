@@ -52,6 +52,12 @@ Public Class MappaTests
         ' Only offers: the confirmed booking leaves its place free.
         f.cmbTipoPrenotazione.SelectedIndex = 1
         Assert.Equal("Libero", Posto(f, "2").Stato)
+
+        ' A forced redraw disposes every old place and draws the map anew.
+        Dim vecchi As List(Of clsOggettoMappa) = f.panOggettiMappa.Controls.OfType(Of clsOggettoMappa)().ToList()
+        f.aggiornaSituazione(True)
+        Assert.All(vecchi, Sub(o) Assert.True(o.IsDisposed))
+        Assert.Equal(3, f.panOggettiMappa.Controls.OfType(Of clsOggettoMappa)().Count())
     End Sub
 
     <Fact>
@@ -80,9 +86,16 @@ Public Class MappaTests
     <Fact>
     Public Sub OperazioniRapideSulPostoOccupatoESulLibero()
         Chiudi(Prenota(#6/29/2027#, #7/2/2027#, 2))
+        ' The places' codes no longer match their labels, as after a place before them is removed from the map.
+        Esegui("update tblSituazioneAccessori set cod_accessorio=cod_accessorio-1")
         Dim f As frmMappaMain = Mappa(#6/30/2027#, #6/30/2027#)
         Evento(Posto(f, "2"), "OnClick", EventArgs.Empty)
         Assert.False(f.cmdRicercaOpRapida_4.Visible)
+        ' The place's calendar (of 2027) marks its booking; a click on 30 June shows that booking.
+        Assert.NotEqual(Color.White, f.dgvCalendario(30, 5).Style.BackColor)
+        f.txtStatoAccessorio.Text = ""
+        Clic(f.dgvCalendario, 30, 5)
+        Assert.StartsWith("Ombrellone 2 - OCCUPATO" & vbNewLine & "Cliente: Mario Rossi (codice: 1)", f.txtStatoAccessorio.Text)
         Con(AddressOf f.cmdRicercaOpRapida_0.PerformClick)
         Dim p As frmPrenotazione = Calrara.My.MyProject.Forms.frmPrenotazione
         Assert.Equal("1|Mario Rossi", p.lblCodPren.Text & "|" & p.ObjCercaCliente1.lblNome.Text)
