@@ -120,8 +120,10 @@ Module mdlEditorPosOggetti
 
         chiudiConnessione()
         funzMove.cForm = cForm
-        funzMove.nomePadreOggetti = ctrl_primo.Name
-        funzMove.strPadreOggetti = ctrl_primo
+        If ctrl_primo IsNot Nothing Then
+            funzMove.nomePadreOggetti = ctrl_primo.Name
+            funzMove.strPadreOggetti = ctrl_primo
+        End If
     End Sub
 
     Function TrovaOggettoInForm(ByRef ctrl_padre As Windows.Forms.Control, ByVal strNome As String) As Object

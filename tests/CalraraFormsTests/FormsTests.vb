@@ -142,4 +142,24 @@ Public Class FormsTests
         Assert.Equal("Anna Bianchi", f.msCertificati(1, 0).Value)
         Assert.StartsWith("Scadenza non impostata", f.lblIscrizioni.Text)
     End Sub
+
+    <Fact>
+    Public Sub EditorVisualeSenzaPosizioniSalvate()
+        ' The visual editor's db.mdb (in the current folder) before its first save: loading leaves the form empty.
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(cartella, "db.mdb") & ";Version=3")
+            c.Open()
+            Using q As New Mono.Data.Sqlite.SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(radice.FullName, "007_Calrara", "Data", "DB", "db.sql")), c)
+                q.ExecuteNonQuery()
+            End Using
+        End Using
+        Dim corrente As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = cartella
+        Try
+            Dim f As New Form
+            mdlEditorPosOggetti.CaricaPosizioneOggetti(f, False)
+            Assert.Equal(0, f.Controls.Count)
+        Finally
+            Environment.CurrentDirectory = corrente
+        End Try
+    End Sub
 End Class
