@@ -82,7 +82,7 @@ Public Class clsTreeCategorie
                 ' Nodes are keyed by category id so they can be looked up below. With duplicate
                 ' ids, the key lookup returns the first match.
                 Me.Nodes.Add(rs("id").Value.ToString, rs("descrizione").Value.ToString)
-                strSQL = getQueryArticoli(bSoloNumerati, " and idcat=" & rs("id").Value, "")
+                strSQL = getQueryArticoli(bSoloNumerati, " and idcat=" & rs("id").Value & strWhere, "")
                 If Not bRsEOF(strSQL, True) Then
                     Do Until rs2.EOF
                         Me.Nodes(rs("id").Value.ToString).Nodes.Add(CStr(rs2("idaccessorio").Value), CStr(rs2("descrizione").Value))

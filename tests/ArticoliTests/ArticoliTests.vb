@@ -108,6 +108,9 @@ Public Class ArticoliTests
         Dim albero As New clsTreeCategorie
         albero.CaricaTreeCategorieArticoli()
         Assert.Equal("Ombrellone", albero.Nodes("1").Nodes(0).Text)
+        ' A filter on the articles leaves only those that meet it under their category.
+        albero.CaricaTreeCategorieArticoli(False, False, " and max_occupanti>4")
+        Assert.Equal(0, albero.Nodes("1").Nodes.Count)
         Dim mappa As frmDisegnaArticoli = Calrara.My.MyProject.Forms.frmDisegnaArticoli
         mdlPublic.getImpostazioni()
         Con(AddressOf mappa.Show)
