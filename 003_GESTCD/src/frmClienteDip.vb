@@ -103,10 +103,11 @@ Partial Friend Class frmClienteDip
             End If
 
 
-            If dtDataCert.Visible Then
-                ' DESC applies only to ora_presentazione. Rows come in ascending date order with
-                ' the latest time first within a date, and the first row is used.
-                If Not bRsEOF("Select * from tblCertificati where cod_cli=" & id & " order by data_presentazione,ora_presentazione desc", False) Then
+            ' bCert, not dtDataCert.Visible: the picker reads as hidden until the form is shown,
+            ' as it is not yet when visualizza loads the first record.
+            If bCert Then
+                ' The most recently presented certificate comes first and is the one shown.
+                If Not bRsEOF("Select * from tblCertificati where cod_cli=" & id & " order by data_presentazione desc,ora_presentazione desc", False) Then
 
                     dtDataCert.Value = rs.Fields("data_cert").Value
                     dtDataCert.Checked = True
@@ -171,9 +172,9 @@ Partial Friend Class frmClienteDip
                     .InitialDirectory = objConnessioni.pathFotoDipendenti
             End Select
 
-            ' Cancelling clears the current photo instead of keeping it.
+            ' Cancelling keeps the current photo.
             If .ShowDialog() = DialogResult.Cancel Then
-                ImpostaPicFoto("")
+                Exit Sub
             Else
                 ImpostaPicFoto(.FileName)
             End If
@@ -374,7 +375,7 @@ Partial Friend Class frmClienteDip
             .Items.Clear()
             strSql = "Select * from " & strTblCampiPersonali
             ' With an empty or non-numeric code there is no filter, so the list still gets one
-            ' item per personal column when no record is loaded.
+            ' item per personal column when no record is loaded; its values are then left empty.
             If codcliente <> "" AndAlso IsNumeric(codcliente) Then
                 strSql = strSql & " where cod_cli=" & codcliente
             End If
@@ -383,7 +384,7 @@ Partial Friend Class frmClienteDip
             apriConnessione(strSql, False)
 
             ' One list item is built per column of the current record, not per row; with no record
-            ' (a person whose personal fields were never saved) the values are empty.
+            ' (a person whose personal fields were never saved) or no code the values are empty.
             For i = 0 To rs.Fields.Count - 1
                 Select Case rs.Fields(i).Name.ToLower
                     Case "cod_cli"
@@ -396,7 +397,7 @@ Partial Friend Class frmClienteDip
                         ' keeps p_data_visita for writing back.
                         campopersonale = rs.Fields(i).Name.Replace("p_", "").Replace("_", Space(1)).ToUpper
                         itmCampiPersonali.Text = campopersonale
-                        itmCampiPersonali.SubItems.Add(If(rs.EOF, "", Nullo(rs.Fields(i))))
+                        itmCampiPersonali.SubItems.Add(If(rs.EOF OrElse Not IsNumeric(codcliente), "", Nullo(rs.Fields(i))))
                         itmCampiPersonali.Tag = rs.Fields(i).Name
                         .Items.Add(itmCampiPersonali)
                 End Select
