@@ -226,7 +226,7 @@ Partial Friend Class frmClienteDip
         End If
 
         rs.Update()
-        If bNew Then
+        If bNew = True Or txtCodice.Text = "" Then
             ' Reads the new cod_cli, which relies on the added row being the last row of the
             ' recordset.
             rs.MoveLast()
@@ -246,10 +246,10 @@ Partial Friend Class frmClienteDip
             If dtDataCert.Checked = False Then
                 eseguiQuery("Delete from tblCertificati where cod_cli=" & Val(txtCodice.Text))
             Else
-                strsql = "Select * from tblCertificati where cod_cli=" & Val(txtCodice.Text)
+                strsql = "Select * from tblCertificati where cod_cli=" & Val(txtCodice.Text) & " order by data_presentazione desc,ora_presentazione desc"
                 apriConnessione(strsql, False)
-                ' A new certificate row gets the current date and time. An existing row is
-                ' restamped only when the certificate date changes.
+                ' A new certificate row gets the current date and time. The most recent existing
+                ' row, the one the card shows, is restamped only when the certificate date changes.
                 If rs.EOF = True Then
                     rs.AddNew()
                     rs.Fields("data_presentazione").Value = getFormatoData(CStr(Now), Nothing)
