@@ -243,7 +243,7 @@ Friend Class frmStampa
     End Sub
     ''' <summary>
     ''' Returns the print width for a label and may abbreviate the label in place. Unknown labels
-    ''' get width 0.
+    ''' get width 100.
     ''' </summary>
     Private Function getColWidthCampoDgv(ByRef campo As String) As Integer
         Select Case UCase(campo)
@@ -298,7 +298,7 @@ Friend Class frmStampa
             Case "CODICE INTERNO"
                 Return 110
             Case Else
-                Return 0
+                Return 100
         End Select
     End Function
     ''' <summary>
@@ -431,8 +431,8 @@ Friend Class frmStampa
             For i = 0 To rs.Fields.Count - 1
                 If bIncludiCampo(rs.Fields(i).Name) Then
                     ' With a cod_cli the condition column is prefilled with that record's current
-                    ' values. Otherwise it starts blank.
-                    .Rows.Add(False, getStrUtenteDaCampo(rs.Fields(i).Name), "=", If(cod_cli = "", "", rs.Fields(i).Value))
+                    ' values. Otherwise, or when no record has that code, it starts blank.
+                    .Rows.Add(False, getStrUtenteDaCampo(rs.Fields(i).Name), "=", If(cod_cli = "" OrElse rs.EOF, "", rs.Fields(i).Value))
                 End If
             Next i
             chiudiConnessione(False)
