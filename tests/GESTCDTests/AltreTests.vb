@@ -42,6 +42,21 @@ Public Class AltreTests
         Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Cartel*.xls").Except(prima).Single()
         Assert.Contains("Bianchi", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(libro)))
         IO.File.Delete(libro)
+
+        ' The employees' list, with the default fields (CODICE DIPENDENTE among them).
+        Esegui("insert into tblDipendenti (nome,cognome,qualifica,cancellato,dataiscrizione,data_prima_iscrizione) values ('Gino','Verdi','Bagnino',0,'2024-01-15 00:00:00','2024-01-15 00:00:00')")
+        celle.Clear()
+        Risposte.Enqueue(DialogResult.Cancel)
+        Azioni(GetType(frmStampa)) = Sub(f As frmStampa)
+                                    Try
+                                        f._Toolbar1_Button2.PerformClick()
+                                        celle.AddRange(f.dgvStampa.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).Select(Function(c) CStr(c.Value)))
+                                    Finally
+                                        f.Close()
+                                    End Try
+                                End Sub
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(2), Sub(f As frmClienteDip) f.StampaEsportaClientiToolStripMenuItem.PerformClick())
+        Assert.Contains("Verdi", celle)
     End Sub
 
     <Fact>

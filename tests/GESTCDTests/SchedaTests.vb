@@ -13,17 +13,33 @@ Public Class SchedaTests
 
     <Fact>
     Public Sub NuovoClienteEDipendenteSalvatiConIlLoroCodice()
-        Dim codice As String = ""
+        ' A customer with a personal field: the new card must not take her value.
+        Esegui("insert into tblClienti (nome,cognome,cancellato,dataiscrizione,data_prima_iscrizione) values ('Anna','Bianchi',0,'2024-01-15 00:00:00','2024-01-15 00:00:00')")
+        Esegui("alter table tblCampiPersonaliClienti add column p_taglia varchar(255)")
+        Esegui("insert into tblCampiPersonaliClienti values (1,'XL')")
+        Dim codice As String = "", taglia As String = Nothing, codiceDopoAnnulla As String = ""
         Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1),
             Sub(f As frmClienteDip)
                 f._Toolbar1_Button1.PerformClick()
+                taglia = f.lstCampiPersonali.Items(0).SubItems(1).Text
                 f.cmbNome.Text = "Mario"
                 f.cmbCognome.Text = "Rossi"
                 f._Toolbar1_Button3.PerformClick()
                 codice = f.txtCodice.Text
+                ' Annulla empties the card; filling it in and saving adds another customer.
+                f._Toolbar1_Button4.PerformClick()
+                f.cmbNome.Text = "Luca"
+                f.dtDataCert.Value = #3/10/2025#
+                f.dtDataCert.Checked = True
+                f._Toolbar1_Button3.PerformClick()
+                codiceDopoAnnulla = f.txtCodice.Text
             End Sub)
         Assert.Equal("Rossi", Valore("select cognome from tblClienti where nome='Mario'"))
         Assert.Equal(CStr(Valore("select cod_cli from tblClienti where nome='Mario'")), codice)
+        Assert.Equal("", taglia)
+        Assert.Equal(1L, Valore("select count(*) from tblCampiPersonaliClienti"))
+        Assert.Equal(CStr(Valore("select cod_cli from tblClienti where nome='Luca'")), codiceDopoAnnulla)
+        Assert.Equal(Valore("select cod_cli from tblClienti where nome='Luca'"), Valore("select cod_cli from tblCertificati"))
 
         Esegui("insert into tblQualifica values (1,'Bagnino')")
         Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(2),
@@ -103,6 +119,20 @@ Public Class SchedaTests
             End Sub)
         Assert.Equal({#3/10/2025#, #4/20/2025#}, date_cert)
         Assert.Equal(0L, Valore("select count(*) from tblCertificati"))
+
+        ' Two certificates: the card opens on the most recent one, and saving changes only that one.
+        Esegui("insert into tblCertificati values (2,'2024-03-01 00:00:00','2024-03-01 00:00:00','1899-12-30 10:00:00','2024-03-01 00:00:00'),(2,'2025-05-20 00:00:00','2025-05-20 00:00:00','1899-12-30 09:00:00','2025-05-20 00:00:00')")
+        Dim mostrato As Date, spuntato As Boolean
+        Pilota("frmClienteDip", Sub() Call New cls_CD().Mostra(1, Nothing, "2"),
+            Sub(f As frmClienteDip)
+                spuntato = f.dtDataCert.Checked
+                mostrato = f.dtDataCert.Value.Date
+                f.dtDataCert.Value = #6/1/2025#
+                f._Toolbar1_Button3.PerformClick()
+            End Sub)
+        Assert.True(spuntato)
+        Assert.Equal(#5/20/2025#, mostrato)
+        Assert.Equal({#3/1/2024#, #6/1/2025#}, {CDate(Valore("select min(data_cert) from tblCertificati where cod_cli=2")), CDate(Valore("select max(data_cert) from tblCertificati where cod_cli=2"))})
     End Sub
 
     <Fact>
@@ -154,6 +184,10 @@ Public Class SchedaTests
                 f.timerNotifiche.Start()
                 Attendi(Function() Not IO.File.Exists(IO.Path.Combine(cam, "Immagine.bmp")))
                 f.ToolStripButton11.PerformClick()
+                f._Toolbar1_Button3.PerformClick()
+                ' Browsing and cancelling keeps the photo, saved again.
+                Risposte.Enqueue(DialogResult.Cancel)
+                f.ToolStripButton8.PerformClick()
                 f._Toolbar1_Button3.PerformClick()
             End Sub)
         Dim foto = CStr(Valore("select foto from tblClienti where cod_cli=1"))
