@@ -402,7 +402,7 @@ dopo:
             End If
 
             If .ShowDialog = Windows.Forms.DialogResult.Cancel Then
-                Call ImpostaPicFoto("")
+                Exit Sub
             Else
                 Call ImpostaPicFoto(.FileName)
             End If

@@ -188,6 +188,8 @@ Public Class SchedaTests
                 ' Browsing and cancelling keeps the photo, saved again.
                 Risposte.Enqueue(DialogResult.Cancel)
                 f.ToolStripButton8.PerformClick()
+                Risposte.Enqueue(DialogResult.Cancel)
+                f.ToolStripButton12.PerformClick()
                 f._Toolbar1_Button3.PerformClick()
             End Sub)
         Dim foto = CStr(Valore("select foto from tblClienti where cod_cli=1"))
