@@ -869,23 +869,6 @@ OuttaHere:
             .Sort()
         End With
     End Sub
-    Private Class ComparatoreColonna
-        Implements System.Collections.IComparer
-        Private ReadOnly col As Integer
-        Private ReadOnly ordine As SortOrder
-        Public Sub New(ByVal colonna As Integer, ByVal verso As SortOrder)
-            col = colonna
-            ordine = verso
-        End Sub
-        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
-            Dim a As ListViewItem = CType(x, ListViewItem)
-            Dim b As ListViewItem = CType(y, ListViewItem)
-            Dim ta As String = If(col < a.SubItems.Count, a.SubItems(col).Text, "")
-            Dim tb As String = If(col < b.SubItems.Count, b.SubItems(col).Text, "")
-            Dim r As Integer = String.Compare(ta, tb)
-            Return If(ordine = SortOrder.Descending, -r, r)
-        End Function
-    End Class
     ''' <summary>
     ''' Formatta la stringa secondo il tipo indicato
     ''' </summary>
