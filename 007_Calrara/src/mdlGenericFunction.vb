@@ -546,7 +546,7 @@ Module mdlGenericFunction
 
     Public Function GetNomeFile(ByVal sFilename As String, Optional bSenzaEstensione As Boolean = False) As String
         If bSenzaEstensione Then
-            Return FileIO.FileSystem.GetFileInfo(sFilename).Name.Substring(0, FileIO.FileSystem.GetFileInfo(sFilename).Name.Length - FileIO.FileSystem.GetFileInfo(sFilename).Extension.Length)
+            Return IO.Path.GetFileNameWithoutExtension(FileIO.FileSystem.GetFileInfo(sFilename).Name)
         Else
             Return FileIO.FileSystem.GetFileInfo(sFilename).Name
         End If
